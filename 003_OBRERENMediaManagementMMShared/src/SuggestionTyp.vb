@@ -1,0 +1,7 @@
+''' <summary>
+''' standard is 0, the default value; extended is 1.
+''' </summary>
+Public Enum SuggestionTyp        '320_EAVPICTUREFOLDERTYP   
+    standard
+    extended
+End Enum
