@@ -17,8 +17,44 @@ namespace OBREREN.Cad.iLogicAddIn
         clsXmlFile cXml = null;
         clsCheckApps cApps = null;
 
+        private Inventor.ApplicationEvents oAppEvents;
+
         public StandardAddInServer()
         { }
+
+        /// <summary>
+        /// Called by Inventor when the AddIn is loaded: reads the jobs file InventorJobs.xml from the AddIn's
+        /// folder and hooks the document events that run its jobs.
+        /// </summary>
+        public void Activate(Inventor.ApplicationAddInSite addInSiteObject, bool firstTime)
+        {
+            _oApp = addInSiteObject.Application;
+            cXml = new clsXmlFile();
+            cApps = new clsCheckApps();
+
+            cXml.readXML(System.IO.Path.Combine(System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location), "InventorJobs.xml"));
+
+            oAppEvents = _oApp.ApplicationEvents;
+            oAppEvents.OnNewDocument += ApplicationEvents_OnNewDocument;
+            oAppEvents.OnOpenDocument += ApplicationEvents_OnOpenDocument;
+            oAppEvents.OnActivateDocument += DocumentEvents_OnActivateDocument;
+            oAppEvents.OnSaveDocument += ApplicationEvents_OnSaveDocument;
+            oAppEvents.OnCloseDocument += ApplicationEvents_OnCloseDocument;
+        }
+
+        /// <summary>
+        /// Called by Inventor when the AddIn is unloaded: unhooks the document events.
+        /// </summary>
+        public void Deactivate()
+        {
+            oAppEvents.OnNewDocument -= ApplicationEvents_OnNewDocument;
+            oAppEvents.OnOpenDocument -= ApplicationEvents_OnOpenDocument;
+            oAppEvents.OnActivateDocument -= DocumentEvents_OnActivateDocument;
+            oAppEvents.OnSaveDocument -= ApplicationEvents_OnSaveDocument;
+            oAppEvents.OnCloseDocument -= ApplicationEvents_OnCloseDocument;
+            oAppEvents = null;
+            _oApp = null;
+        }
 
         public void ExecuteCommand(int commandID)
         { }

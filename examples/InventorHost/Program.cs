@@ -1,0 +1,62 @@
+// Host example: does what Autodesk Inventor does for its add-ins, with the in-process stand-in of stubs/Inventor.
+// It creates each add-in server by its type, activates it with a site, performs the host actions given on the
+// command line, runs a message loop while an add-in window is open, and unloads the add-ins at the end.
+using System;
+using System.Threading;
+using Inventor;
+
+namespace InventorHost
+{
+    internal static class Program
+    {
+        // The add-in servers to load, by type name (assembly-qualified; their assemblies sit beside this program).
+        private static readonly string[] AddInTypes =
+        {
+            "OBREREN.Cad.iLogicAddIn.StandardAddInServer, OBREREN.Cad.iLogicAddIn",
+        };
+
+        private const string Usage = "usage: InventorHost.exe [new Part|Assembly|Drawing|Presentation] [open <file>] [activate <name>] [save] [close] [prop <name>=<value>] [click <ButtonInternalName>] ...";
+
+        private static int Main(string[] args)
+        {
+            var app = new StandInApplication();
+            foreach (string typeName in AddInTypes)
+            {
+                var server = (ApplicationAddInServer)Activator.CreateInstance(Type.GetType(typeName, true));
+                server.Activate(app.AddAddIn(server), true);
+            }
+
+            for (int i = 0; i < args.Length; i++)
+            {
+                string action = args[i];
+                string arg = action == "save" || action == "close" || i + 1 == args.Length ? "" : args[++i];
+                Console.WriteLine("> " + action + " " + arg);
+                switch (action)
+                {
+                    case "new": app.New(arg); break;
+                    case "open": app.Open(arg); break;
+                    case "activate": app.Activate(arg); break;
+                    case "save": app.Save(); break;
+                    case "close": app.Close(); break;
+                    case "prop": app.SetUserProperty(arg.Split('=')[0], arg.Substring(arg.IndexOf('=') + 1)); break;
+                    case "click": app.CommandManager.ControlDefinitions[arg].Execute(); break;
+                    default:
+                        Console.WriteLine(Usage);
+                        return 1;
+                }
+            }
+
+            // Inventor keeps running while an add-in's window is open: pump messages until the last one is closed.
+            while (System.Windows.Forms.Application.OpenForms.Count > 0)
+            {
+                System.Windows.Forms.Application.DoEvents();
+                Thread.Sleep(20);
+            }
+
+            foreach (ApplicationAddIn addIn in app.ApplicationAddIns) addIn.Deactivate();
+            Console.WriteLine("rules run: " + string.Join(", ", app.RulesRun));
+            Console.WriteLine("commands executed: " + string.Join(", ", app.CommandsExecuted));
+            return 0;
+        }
+    }
+}
