@@ -150,8 +150,16 @@ CREATE TABLE tblDimensioning (
     CommentTranslationID int,
     ChangedUser nvarchar(255) COLLATE NOCASE,
     PrintOnDemandTyp int,
-    Picture_CAD varbinary(max)
+    Picture_CAD varbinary(max),
+    Created datetime,
+    Modified datetime,
+    CreatedBy nvarchar(255) COLLATE NOCASE,
+    ModifiedBy nvarchar(255) COLLATE NOCASE,
+    CreatedHost nvarchar(255) COLLATE NOCASE,
+    ModifiedHost nvarchar(255) COLLATE NOCASE
 );
+-- 006 clsParamsDefinitionBase.AddNew reports a duplicate key as "a record with this name exists".
+CREATE UNIQUE INDEX IX_tblDimensioning_Comment ON tblDimensioning (Comment);
 
 CREATE TABLE tblDocument (
     tblDocumentID INTEGER PRIMARY KEY,

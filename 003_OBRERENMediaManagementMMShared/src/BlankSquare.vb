@@ -539,7 +539,7 @@ Public Class clsGroupSTSAllocationDataRecord
         Get
             Return _Tool
         End Get
-        Set(clsToolLight)
+        Set(clsToolLight As clsToolLight)
             _Tool = clsToolLight
         End Set
     End Property

@@ -10,13 +10,13 @@ Public Class clsCategorySet
 
     Private _dtKategorieSetList As New dsCategorySetDocument.KategorieSetDocumentDataTable
     ''' <summary>
-    ''' Filled only when SubCategoryTyp is Subkat1 or Subkat2. A load with Alle leaves its earlier
+    ''' Filled only when SubCategoryTyp is Subkat1 or Subkat2. A load with None leaves its earlier
     ''' rows in place.
     ''' </summary>
     Private _dtKategorieList As New dsCategorySetDocument.KategorieListDataTable
     ''' <summary>
     ''' Compared with D.DocumentHash for Subkat1 and with D.CommentHash for Subkat2. Ignored for
-    ''' Alle.
+    ''' None.
     ''' </summary>
     Private _strSubKategorieHash As String = ""
     Private _subkat As SubCategoryTyp
@@ -209,7 +209,7 @@ Public Class clsCategorySet
 
                     ' Only the filtered queries reference @SubkatHash, so the parameter is added
                     ' just for them.
-                    If _subkat <> SubCategoryTyp.Alle Then
+                    If _subkat <> SubCategoryTyp.None Then
                         cmd_read.Parameters.Add("SubkatHash", SqlDbType.NVarChar)
                         cmd_read.Parameters("SubkatHash").Value = _strSubKategorieHash
                     End If
@@ -231,7 +231,7 @@ Public Class clsCategorySet
                         .Parameters.Add("tblSpezifikationSetKategorieID", SqlDbType.Int)
                         .Parameters("tblSpezifikationSetKategorieID").Value = IDLoad
 
-                        If _subkat <> SubCategoryTyp.Alle Then
+                        If _subkat <> SubCategoryTyp.None Then
                             cmd_read.Parameters.Add("SubkatHash", SqlDbType.NVarChar)
                             cmd_read.Parameters("SubkatHash").Value = _strSubKategorieHash
                         End If
@@ -296,7 +296,7 @@ Public Class clsCategorySet
                     .Parameters.Add("tblSpezifikationSetKategorieID", SqlDbType.Int)
                     .Parameters("tblSpezifikationSetKategorieID").Value = IDLoad
 
-                    If _subkat <> SubCategoryTyp.Alle Then
+                    If _subkat <> SubCategoryTyp.None Then
                         cmd_read.Parameters.Add("SubkatHash", SqlDbType.NVarChar)
                         cmd_read.Parameters("SubkatHash").Value = _strSubKategorieHash
                     End If
@@ -316,7 +316,7 @@ Public Class clsCategorySet
                         .Parameters.Add("tblSpezifikationSetKategorieID", SqlDbType.Int)
                         .Parameters("tblSpezifikationSetKategorieID").Value = IDLoad
 
-                        If _subkat <> SubCategoryTyp.Alle Then
+                        If _subkat <> SubCategoryTyp.None Then
                             cmd_read.Parameters.Add("SubkatHash", SqlDbType.NVarChar)
                             cmd_read.Parameters("SubkatHash").Value = _strSubKategorieHash
                         End If

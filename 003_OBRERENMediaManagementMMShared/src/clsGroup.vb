@@ -49,7 +49,7 @@ Public Class clsGroup
 
     Public Function delete() As Boolean
         Dim ReturnValue As Boolean = False
-        Dim MySettings As clsAppSettings = AppSettings.NativSettingsObject
+        Dim MySettings As clsMyAppSettings = AppSettings.NativSettingsObject
         ' -1 means no group is loaded; the function then returns False.
         If _iGroupID = -1 Then Exit Function
         ' The list is reloaded first so that machines assigned since the last load still block the
@@ -105,7 +105,7 @@ Public Class clsGroup
 
     Private Function LoadList() As Boolean
         LoadList = False
-        Dim MySettings As clsAppSettings = AppSettings.NativSettingsObject
+        Dim MySettings As clsMyAppSettings = AppSettings.NativSettingsObject
         If _iGroupID = -1 Then Exit Function
         Using cnn As New SqlConnection(MySettings.GetSettingsBasedKatalogSQLConnection() & ";Application Name='MMShared - clsGroup'")
             cnn.Open()

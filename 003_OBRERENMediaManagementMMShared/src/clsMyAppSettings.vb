@@ -689,7 +689,7 @@ Public Class clsMyAppSettings
 
     End Function
 
-    Public Function CheckDBVersion() As Boolean
+    Public Function CheckDBVersion() As Boolean Implements ISettingsContainer.CheckDBVersion
 
         Dim _bNeedsUpdate As Boolean = False
 
@@ -877,7 +877,7 @@ Public Class clsMyAppSettings
 
     End Function
 
-    Function ValidateSettings() As Boolean
+    Function ValidateSettings() As Boolean Implements ISettingsContainer.ValidateSettings
 
         ' Only the MachineSpec settings are initialized here. The result is True unless that call
         ' throws.

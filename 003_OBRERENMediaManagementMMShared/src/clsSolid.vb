@@ -14,7 +14,7 @@ Public Class clsSolid
     ''' ERP lookup, used only to fill KTXT for MNRs that SearchCompassDORVEREN_MNR reports as known to
     ''' Dorveren.
     ''' </summary>
-    Dim _clsDorverenArtikel As New OBREREN.Global.ToolBox.Dorveren.Artikel.DorverenArtikel(Global.OBREREN.Global.ToolBox.Dorveren.DorverenDefinition.Company.MITEVAN, modObjects.AppSettings.NativSettingsObject.GetSettingsBasedDorverenSQLConnection)
+    Dim _clsDorverenArtikel As New OBREREN.Global.ToolBox.Dorveren.Artikel.DorverenArtikel(Global.OBREREN.Global.ToolBox.Dorveren.DorverenDefinition.Company.OBREREN, modObjects.AppSettings.NativSettingsObject.GetSettingsBasedDorverenSQLConnection)
     Private _dtSolid As New dsSolid.SolidListDataTable
     Private _afiSAT() As FileInfo
     Private _diSolidFolder3D As DirectoryInfo ' andere Eigenschaft mit Setting füllen
@@ -197,10 +197,10 @@ Public Class clsSolid
                     ' result leaves KTXT unset.
                     Select Case clsTool.SearchCompassDORVEREN_MNR(MNR.Trim)
 
-                        Case Global.OBREREN.Global.Enums.SearchCompassDORVERENReturnValue.Dorveren
+                        Case SearchCompassDORVERENReturnValue.Dorveren
                             r.KTXT = _clsDorverenArtikel.Get_KTXT_For_MNR(MNR.Trim)
 
-                        Case Global.OBREREN.Global.Enums.SearchCompassDORVERENReturnValue.Dorveren_Compass
+                        Case SearchCompassDORVERENReturnValue.Dorveren_Compass
                             r.KTXT = _clsDorverenArtikel.Get_KTXT_For_MNR(MNR.Trim)
 
                     End Select

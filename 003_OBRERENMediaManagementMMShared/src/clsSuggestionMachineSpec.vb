@@ -74,7 +74,7 @@ Public Class clsSuggestionMachineSpec
                                 ' SortedList.Add throws on a duplicate key, so only one allocation
                                 ' row per definition ID is expected. Entries are kept ordered by
                                 ' ID.
-                                _colSuggestions.Add(.Item("FK_tblSuggestionDefinitionID"), New clsSuggestionBase(.Item("FK_tblSuggestionDefinitionID")))
+                                _colSuggestions.Add(.Item("FK_tblSuggestionDefinitionID"), New clsSuggestionBase(CInt(.Item("FK_tblSuggestionDefinitionID"))))
                             End While
                         End If
                         .Close()

@@ -66,7 +66,7 @@ Partial Public Class clsTool
         ' dtToolSTS must already exist here. Exactly one row is expected; both zero and several
         ' rows count as an error.
         dtToolSTS.Rows.Clear()
-        dtToolSTS = _clsDorverenArtikel.Search(OBREREN.Global.ToolBox.Dorveren.DorverenDefinition.Artikel_Search.tblMNR, strMNR)
+        dtToolSTS = _clsDorverenArtikel.Search(OBREREN.Global.ToolBox.Dorveren.DorverenDefinition.Artikel_Search.SearchForMNR, strMNR)
         If dtToolSTS.Rows.Count <> 1 Then
             If ReturnErrStr Then
                 ' Messages are appended to _strErr with no separator, so several failures run

@@ -17,16 +17,16 @@ Partial Public Class clsTool
     ''' <summary>
     ''' Shared, so one Dorveren connection object serves all instances.
     ''' </summary>
-    Private Shared _clsDorverenArtikel As New OBREREN.Global.ToolBox.Dorveren.Artikel.DorverenArtikel(OBREREN.Global.ToolBox.Dorveren.DorverenDefinition.Company.DalteviaWerkzeugSystemeGmbH, AppSettings.NativSettingsObject.GetSettingsBasedDorverenSQLConnection)
+    Private Shared _clsDorverenArtikel As New OBREREN.Global.ToolBox.Dorveren.Artikel.DorverenArtikel(OBREREN.Global.ToolBox.Dorveren.DorverenDefinition.Company.OBREREN, AppSettings.NativSettingsObject.GetSettingsBasedDorverenSQLConnection)
 
     ''' <summary>
     ''' Fehlermeldungen, die nicht in try catch Anweisungen angezeigt werden können.
     ''' </summary>
     ''' <param name="ErrorArgs"></param>
     ''' <remarks></remarks>
-    Public Shared Event ErrorOccurred(ByVal ErrorArgs As OBREREN.Global.ToolBox.ErrorHandling.ErrorArgs)
+    Public Shared Event ErrorOccurred As ErrorOccurredEventHandler
 
-    Private _clsToolFileBuffer As files.clsToolFileBuffer
+    Private _clsToolFileBuffer As tool.files.clsToolFileBuffer
     Private _iPlmIdentity As Integer
 
     ''' <summary>
@@ -35,9 +35,9 @@ Partial Public Class clsTool
     Private Sub New()
     End Sub
 
-    Public ReadOnly Property FileBuffer() As files.clsToolFileBuffer
+    Public ReadOnly Property FileBuffer() As tool.files.clsToolFileBuffer
         Get
-            If IsNothing(_clsToolFileBuffer) Then _clsToolFileBuffer = New files.clsToolFileBuffer
+            If IsNothing(_clsToolFileBuffer) Then _clsToolFileBuffer = New tool.files.clsToolFileBuffer
             Return _clsToolFileBuffer
         End Get
     End Property
@@ -228,7 +228,7 @@ Partial Public Class clsTool
 
 
                         'Create File object
-                        _Files = New files.clsToolFile(_Theme)
+                        _Files = New tool.files.clsToolFile(_Theme)
 
                         'Load File list (in case the object has been used more than once - Clear list)
                         If _Files.LoadList(_iID) Then
@@ -248,7 +248,7 @@ Partial Public Class clsTool
                         clsSolidToDoDataRecord.AddNew(KTXT, MNR, CAD_DocNr, -1)
 
                         'Parameter Datenübernahme durchführen
-                        Dim _clsParamsBuffer As New params.clsParamsBuffer
+                        Dim _clsParamsBuffer As New tool.params.clsParamsBuffer
                         _clsParamsBuffer.LoadList(MNR)
                         _clsParamsBuffer.Datenuebernahme()
 
@@ -420,14 +420,14 @@ Partial Public Class clsTool
             'existiert ein PDF - wird angenommen, dass auch ein PNG vorhanden ist. So ist der Prozess vorgesehen: Inventor-Standard-Export
             'liefert immer ein PNG aus Inventor sowie Inventor exportiert aus der IDW die 2D Datei.
             ' Prepare PDF - PNG - add to _clsToolFiles
-            _Files.AddPDFOrig(FileInfo.FullName, clsDocument.enumThemeTypes.notThemeable.ToString)
+            _Files.AddPDFOrig(FileInfo.FullName, tool.files.clsDefinition.NotThemeabelString)
 
             If PNGFile.Exists Then
 
                 With _Files
 
                     ' PNG add to base object
-                    .AddPNGOrig(PNGFile.FullName, clsDocument.enumThemeTypes.notThemeable.ToString)
+                    .AddPNGOrig(PNGFile.FullName, tool.files.clsDefinition.NotThemeabelString)
 
                     ' All three PNG variants are built from FilePNGOrig, so AddPNGOrig must
                     ' run first. Names are taken from the original by replacing "_orig", so
@@ -435,19 +435,19 @@ Partial Public Class clsTool
                     .AddPNG_PDF(PrepPNG_PDF(.FilePNGOrig.FileStream) _
                                , .FilePNGOrig.Name.Replace("_orig", "_PDF") _
                                , .FilePNGOrig.Extension _
-                               , clsDocument.enumThemeTypes.notThemeable.ToString)
+                               , tool.files.clsDefinition.NotThemeabelString)
 
                     ' Preview PNG add to base object
                     .AddPreview(PrepPNGPreview(.FilePNGOrig.FileStream) _
                                , .FilePNGOrig.Name.Replace("_orig", "_Preview") _
                                , .FilePNGOrig.Extension _
-                               , clsDocument.enumThemeTypes.notThemeable.ToString)
+                               , tool.files.clsDefinition.NotThemeabelString)
 
                     ' Preview Thumb PNG add to base object
                     .AddPreview_Thumb(PrepPNGThumb(.FilePNGOrig.FileStream) _
                                , .FilePNGOrig.Name.Replace("_orig", "_PreviewThumb") _
                                , .FilePNGOrig.Extension _
-                               , clsDocument.enumThemeTypes.notThemeable.ToString)
+                               , tool.files.clsDefinition.NotThemeabelString)
 
                     ' load file list
                     .LoadList(_iID)
@@ -456,7 +456,7 @@ Partial Public Class clsTool
                     .AddPDF(PrepPDF(.FilePNG_PDF.FileStream) _
                                   , .FilePNG_PDF.Name.Replace("_PDF", "") _
                                   , ".PDF" _
-                                  , clsDocument.enumThemeTypes.notThemeable.ToString)
+                                  , tool.files.clsDefinition.NotThemeabelString)
 
                     ' remove ToDo Entry
                     If clsDrawingToDoDataRecord.CeckExists(strMNR) Then
@@ -474,7 +474,7 @@ Partial Public Class clsTool
 
             ' Extract DXF to gzip to add to base object
             If DXFFile.Exists Then
-                _Files.AddDxf(ZipFileTmp(DXFFile.FullName, strKTXT), clsDocument.enumThemeTypes.notThemeable.ToString)
+                _Files.AddDxf(ZipFileTmp(DXFFile.FullName, strKTXT), tool.files.clsDefinition.NotThemeabelString)
             Else
                 MsgBox("Keine DXF zu Werkzeug " & strMNR & " vorhanden.")
             End If
@@ -525,7 +525,7 @@ Partial Public Class clsTool
             .AddPNGOrig(PDFtoPNG(New Xfinium.Pdf.PdfFixedDocument(.FilePDFOrig.FileStream)) _
                         , .FilePDFOrig.Name.Replace(".PDF", ".PNG") _
                         , ".PNG" _
-                        , clsDocument.enumThemeTypes.notThemeable.ToString)
+                        , tool.files.clsDefinition.NotThemeabelString)
 
             ' load file list
             .LoadList(_iID)
@@ -534,19 +534,19 @@ Partial Public Class clsTool
             .AddPNG_PDF(PrepPNG_PDF(.FilePNGOrig.FileStream) _
                        , .FilePNGOrig.Name.Replace("_orig", "_PDF") _
                        , .FilePNGOrig.Extension _
-                       , clsDocument.enumThemeTypes.notThemeable.ToString)
+                       , tool.files.clsDefinition.NotThemeabelString)
 
             ' Preview PNG add to base object
             .AddPreview(PrepPNGPreview(.FilePNGOrig.FileStream) _
                         , .FilePNGOrig.Name.Replace("_orig", "_Preview") _
                         , .FilePNGOrig.Extension _
-                        , clsDocument.enumThemeTypes.notThemeable.ToString)
+                        , tool.files.clsDefinition.NotThemeabelString)
 
             ' Preview Thumb PNG add to base object
             .AddPreview_Thumb(PrepPNGThumb(.FilePNGOrig.FileStream) _
                         , .FilePNGOrig.Name.Replace("_orig", "_PreviewThumb") _
                         , .FilePNGOrig.Extension _
-                        , clsDocument.enumThemeTypes.notThemeable.ToString)
+                        , tool.files.clsDefinition.NotThemeabelString)
 
             ' load file list
             .LoadList(_iID)
@@ -555,7 +555,7 @@ Partial Public Class clsTool
             .AddPDF(PrepPDF(.FilePNG_PDF.FileStream) _
                           , .FilePNG_PDF.Name.Replace("_PDF", "") _
                           , ".PDF" _
-                          , clsDocument.enumThemeTypes.notThemeable.ToString)
+                          , tool.files.clsDefinition.NotThemeabelString)
 
             ' remove ToDo Entry
             If clsDrawingToDoDataRecord.CeckExists(strMNR) Then
@@ -596,7 +596,7 @@ Partial Public Class clsTool
 
         Try
             ' A new buffer object replaces any instance created earlier through FileBuffer.
-            _clsToolFileBuffer = New files.clsToolFileBuffer
+            _clsToolFileBuffer = New tool.files.clsToolFileBuffer
 
             Dim _b3DStartvorgabeInventorExist As Boolean = False
             Dim _b3DStartvorgabeSolidEdgeExist As Boolean = False
@@ -612,9 +612,9 @@ Partial Public Class clsTool
                 Dim clsTheme As New clsThemeBase
 
                 ' FileBuffer
-                Dim BaseObj As New files.clsToolFileBufferBase
+                Dim BaseObj As New tool.files.clsToolFileBufferBase
 
-                For Each BufferRow As files.dsFiles.tblToolFileBufferRow In _clsToolFileBuffer.tblToolFileBuffer
+                For Each BufferRow As tool.files.dsFiles.tblToolFileBufferRow In _clsToolFileBuffer.tblToolFileBuffer
 
                     ' create Theme Object from returned ID from filename
                     clsTheme.Clear()
@@ -628,8 +628,8 @@ Partial Public Class clsTool
 
                     ' delete existing drawing
                     If _Files.DocTyp = EnumDocumentType.Massblatt.GetHashCode Then
-                        If BufferRow.FileClass = files.clsDefinition.FileClass.Graphic.GetHashCode _
-                        AndAlso BufferRow.FileSubClass = files.clsDefinition.SubFileClass.CADDrawing.GetHashCode Then
+                        If BufferRow.FileClass = tool.files.clsDefinition.FileClass.Graphic.GetHashCode _
+                        AndAlso BufferRow.FileSubClass = tool.files.clsDefinition.SubFileClass.CADDrawing.GetHashCode Then
                             BaseObj.Delete(BufferRow.tblToolFileBufferID)
                         End If
                     End If
@@ -640,8 +640,8 @@ Partial Public Class clsTool
                                                                  , _iID _
                                                                  , BufferRow.Extension _
                                                                  , DirectCast([Enum].ToObject(GetType(OBREREN.Global.Enums.Definitions.Enums.DocTyp), BufferRow.DocTyp), OBREREN.Global.Enums.Definitions.Enums.DocTyp) _
-                                                                 , DirectCast([Enum].ToObject(GetType(files.clsDefinition.FileClass), BufferRow.FileClass), files.clsDefinition.FileClass) _
-                                                                 , DirectCast([Enum].ToObject(GetType(files.clsDefinition.SubFileClass), BufferRow.FileSubClass), files.clsDefinition.SubFileClass) _
+                                                                 , DirectCast([Enum].ToObject(GetType(tool.files.clsDefinition.FileClass), BufferRow.FileClass), tool.files.clsDefinition.FileClass) _
+                                                                 , DirectCast([Enum].ToObject(GetType(tool.files.clsDefinition.SubFileClass), BufferRow.FileSubClass), tool.files.clsDefinition.SubFileClass) _
                                                                  , clsTheme.Name _
                                                                  , BufferRow.RevPflicht _
                                                                  , BufferRow.GZipCompressed) > -1 Then
@@ -651,25 +651,25 @@ Partial Public Class clsTool
                             UpdateFromFileBuffer += 1
 
                             ' Prüfung der Dateierstellung eines konsistenten Startvorgabesatz
-                            If BufferRow.DocTyp = EnumDocumentType.TM_3DStartvorgabe.GetHashCode AndAlso BufferRow.FileClass = files.clsDefinition.FileClass.CADPresentation.GetHashCode AndAlso BufferRow.FileSubClass = files.clsDefinition.SubFileClass.Autodesk_Inventor.GetHashCode Then
+                            If BufferRow.DocTyp = EnumDocumentType.TM_3DStartvorgabe.GetHashCode AndAlso BufferRow.FileClass = tool.files.clsDefinition.FileClass.CADPresentation.GetHashCode AndAlso BufferRow.FileSubClass = tool.files.clsDefinition.SubFileClass.Autodesk_Inventor.GetHashCode Then
                                 _b3DStartvorgabeInventorExist = True
                             End If
 
-                            If BufferRow.DocTyp = EnumDocumentType.TM_3DStartvorgabe.GetHashCode AndAlso BufferRow.FileClass = files.clsDefinition.FileClass.CADPresentation.GetHashCode AndAlso BufferRow.FileSubClass = files.clsDefinition.SubFileClass.Dassault_Solid_Edge.GetHashCode Then
+                            If BufferRow.DocTyp = EnumDocumentType.TM_3DStartvorgabe.GetHashCode AndAlso BufferRow.FileClass = tool.files.clsDefinition.FileClass.CADPresentation.GetHashCode AndAlso BufferRow.FileSubClass = tool.files.clsDefinition.SubFileClass.Dassault_Solid_Edge.GetHashCode Then
                                 _b3DStartvorgabeSolidEdgeExist = True
                             End If
 
-                            If BufferRow.DocTyp = EnumDocumentType.TM_3DStartvorgabe.GetHashCode AndAlso BufferRow.FileClass = files.clsDefinition.FileClass.CADPresentation.GetHashCode AndAlso BufferRow.FileSubClass = files.clsDefinition.SubFileClass.Dassault_Solidworks.GetHashCode Then
+                            If BufferRow.DocTyp = EnumDocumentType.TM_3DStartvorgabe.GetHashCode AndAlso BufferRow.FileClass = tool.files.clsDefinition.FileClass.CADPresentation.GetHashCode AndAlso BufferRow.FileSubClass = tool.files.clsDefinition.SubFileClass.Dassault_Solidworks.GetHashCode Then
                                 _b3DStartvorgabeSolidworksExist = True
                             End If
 
                             ' Prüfung der Dateierstellung eines konsistenten 3D-Presentation-Satz
-                            If BufferRow.DocTyp = EnumDocumentType.TM_3DStartvorgabe.GetHashCode AndAlso BufferRow.FileClass = files.clsDefinition.FileClass.CADPresentation.GetHashCode AndAlso BufferRow.FileSubClass = files.clsDefinition.SubFileClass.Step_File.GetHashCode Then
+                            If BufferRow.DocTyp = EnumDocumentType.TM_3DStartvorgabe.GetHashCode AndAlso BufferRow.FileClass = tool.files.clsDefinition.FileClass.CADPresentation.GetHashCode AndAlso BufferRow.FileSubClass = tool.files.clsDefinition.SubFileClass.Step_File.GetHashCode Then
                                 _b3DPresentationExist = True
                             End If
 
                             ' Prüfung der Dateierstellung eines konsistenten CADDrawing-Satz
-                            If BufferRow.DocTyp = EnumDocumentType.TM_Werkzeugstamm.GetHashCode AndAlso BufferRow.FileClass = files.clsDefinition.FileClass.Graphic.GetHashCode AndAlso BufferRow.FileSubClass = files.clsDefinition.SubFileClass.CADDrawing.GetHashCode Then
+                            If BufferRow.DocTyp = EnumDocumentType.TM_Werkzeugstamm.GetHashCode AndAlso BufferRow.FileClass = tool.files.clsDefinition.FileClass.Graphic.GetHashCode AndAlso BufferRow.FileSubClass = tool.files.clsDefinition.SubFileClass.CADDrawing.GetHashCode Then
                                 _bCADDrawingExist = True
                             End If
 

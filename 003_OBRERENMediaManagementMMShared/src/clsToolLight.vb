@@ -381,11 +381,11 @@ NextGroupCheck:
 
     Private Function LoadSTS() As Boolean
         Dim blnResult As Boolean = False
-        Dim DorverenDBTool As New OBREREN.Global.ToolBox.Dorveren.Artikel.DorverenArtikel(Global.OBREREN.Global.ToolBox.Dorveren.DorverenDefinition.Company.OBREREN2012, modObjects.AppSettings.NativSettingsObject.GetSettingsBasedDorverenSQLConnection & ";Application Name='MMShared - clsToolLight'")
+        Dim DorverenDBTool As New OBREREN.Global.ToolBox.Dorveren.Artikel.DorverenArtikel(Global.OBREREN.Global.ToolBox.Dorveren.DorverenDefinition.Company.OBREREN, modObjects.AppSettings.NativSettingsObject.GetSettingsBasedDorverenSQLConnection & ";Application Name='MMShared - clsToolLight'")
 
         '<< Fill DataRecord
         'Use ConnectioString from DorverenDB to read out the values within tblArtikel Table
-        _dtToolSTS = DorverenDBTool.Search(Global.OBREREN.Global.ToolBox.Dorveren.DorverenDefinition.Artikel_Search.MNR, _strMNR)
+        _dtToolSTS = DorverenDBTool.Search(Global.OBREREN.Global.ToolBox.Dorveren.DorverenDefinition.Artikel_Search.SearchForMNR, _strMNR)
 
         ' Always True, whether or not the search returned rows. Callers test _dtToolSTS.Rows.Count
         ' instead.

@@ -432,6 +432,7 @@ class Session:
             if other != name:
                 self.db.execute('ATTACH DATABASE ? AS "%s"' % other, (opath,))
         self.db.create_function('NEWID', 0, lambda: str(uuid.uuid4()).upper())
+        self.db.create_function('GETDATE', 0, lambda: fmt_dt(datetime.datetime.now()))
         self.types = {}
         self.prepared = {}
 

@@ -330,9 +330,9 @@ Public Class FileHelper
         If png.SequenceEqual(bytes.Take(png.Length)) Then
             Return DocTyp.PNG
         ElseIf jpgApp0.SequenceEqual(bytes.Take(jpgApp0.Length)) Then
-            Return DocTyp.JPEG
+            Return DocTyp.JPG
         ElseIf jpgApp1.SequenceEqual(bytes.Take(jpgApp1.Length)) Then
-            Return DocTyp.JPEG
+            Return DocTyp.JPG
         ElseIf gif.SequenceEqual(bytes.Take(gif.Length)) Then
             Return DocTyp.GIF
         ElseIf bmp.SequenceEqual(bytes.Take(bmp.Length)) Then

@@ -180,8 +180,8 @@ Public MustInherit Class AppSettingsWrapperBase
             InitNdatabase()
         Catch ex As Exception
             'In some scenarios there is a problem, that the settings don't load correctly, try to solve with deleting the settings db
-            If File.Exists(_strSettingsDB) Then
-                File.Delete(_strSettingsDB)
+            If IO.File.Exists(_strSettingsDB) Then
+                IO.File.Delete(_strSettingsDB)
             End If
             InitNdatabase()
         End Try
@@ -195,8 +195,8 @@ Public MustInherit Class AppSettingsWrapperBase
             ' once more before throwing again; a mismatch can cause two rebuilds.
             If Not _Settings.CheckDBVersion Then
                 'DBVersion doesn't fit so probably the update didn't correctly work, so we try to delete the settings and restore them, so we can't get in an version error
-                If File.Exists(_strSettingsDB) Then
-                    File.Delete(_strSettingsDB)
+                If IO.File.Exists(_strSettingsDB) Then
+                    IO.File.Delete(_strSettingsDB)
                 End If
                 InitNdatabase()
                 BaseCheck()
@@ -206,8 +206,8 @@ Public MustInherit Class AppSettingsWrapperBase
                 End If
             End If
         Catch ex As Exception
-            If File.Exists(_strSettingsDB) Then
-                File.Delete(_strSettingsDB)
+            If IO.File.Exists(_strSettingsDB) Then
+                IO.File.Delete(_strSettingsDB)
             End If
             InitNdatabase()
             BaseCheck()
@@ -236,7 +236,7 @@ Public MustInherit Class AppSettingsWrapperBase
         'open the database which stores and provides the settings
         Using odb As IOdb = OdbFactory.Open(_strSettingsDB)
 
-            If File.Exists(_strSettingsDB) = False Then
+            If IO.File.Exists(_strSettingsDB) = False Then
                 'Save the samle settings
                 odb.Store(_Settings)
             End If

@@ -76,6 +76,18 @@ Public Class SettingsDefinition
         ''' </summary>
         SQL14_UserAuth
         SQL14_UserAuth_Pooling
+        ''' <summary>
+        ''' SQL Server login with user and password.
+        ''' </summary>
+        SQL
+        ''' <summary>
+        ''' Azure SQL Database: user and password, always encrypted.
+        ''' </summary>
+        AzureSQL
+        ''' <summary>
+        ''' Windows login of the current user.
+        ''' </summary>
+        IntegratedSecurity
     End Enum
 
 
@@ -211,6 +223,12 @@ Public Class SettingsSQL
                 _strServerConString = "Data Source=" & _strServer & ";Initial Catalog=" & _strDB & ";Integrated Security=True;MultipleActiveResultSets=true;"
             Case SettingsDefinition.SqlAuthType.SQL14_UserAuth_Pooling
                 _strServerConString = "Data Source=" & _strServer & ";Initial Catalog=" & _strDB & ";Integrated Security=True;MultipleActiveResultSets=true;Pooling=True;"
+            Case SettingsDefinition.SqlAuthType.SQL
+                _strServerConString = "Data Source=" & _strServer & ";Initial Catalog=" & _strDB & ";User ID=" & _strUser & ";Password=" & _strPW & ";MultipleActiveResultSets=true;"
+            Case SettingsDefinition.SqlAuthType.AzureSQL
+                _strServerConString = "Data Source=" & _strServer & ";Initial Catalog=" & _strDB & ";User ID=" & _strUser & ";Password=" & _strPW & ";Encrypt=True;MultipleActiveResultSets=true;"
+            Case SettingsDefinition.SqlAuthType.IntegratedSecurity
+                _strServerConString = "Data Source=" & _strServer & ";Initial Catalog=" & _strDB & ";Integrated Security=True;MultipleActiveResultSets=true;"
         End Select
     End Sub
 

@@ -24,6 +24,8 @@ Namespace ToolCatalogS3
 		Public Enum CatalogSchema As Integer
 			<EnumDescription("OBTAVEX")>
 			OBTAVEX = 0
+			<EnumDescription("WSW")>
+			WSW = 1
 		End Enum
 
 	End Class

@@ -1,5 +1,5 @@
 Imports OBREREN.MediaManagement.MMShared.Catalog.clsDefinition
-Imports OBREREN.MediaManagement.dsPropertyCatalog
+Imports OBREREN.MediaManagement.MMShared.ToolCatalogS3.dsPropertyCatalog
 Imports OBREREN.Global.Enums.Definitions
 Imports System.Runtime.Serialization
 Imports OBREREN.Global.ToolBox.ErrorHandling

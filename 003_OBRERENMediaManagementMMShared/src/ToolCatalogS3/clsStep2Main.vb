@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports OBREREN.MediaManagement.MMShared.ToolCatalogS3
 Imports System.Runtime.Serialization
-Imports OBREREN.MediaManagement.MMShared.dsPropertyCatalog
+Imports OBREREN.MediaManagement.MMShared.ToolCatalogS3.dsPropertyCatalog
 
 Namespace ToolCatalogS3
 

@@ -1400,7 +1400,7 @@ Public Class VertriebAutomation
             If LaenderKey = "de" Then
                 If DataType = clsDefinition.DataFound.AGFound Then
                     Select Case Geschlecht
-                        Case OBREREN.Global.ToolBox.Dorveren.Kommunikation.KommunikationDefinition.Geschlecht.männlich
+                        Case OBREREN.Global.ToolBox.Dorveren.Kommunikation.KommunikationDefinition.Geschlecht.Male
                             ' The key without a number is preferred over the numbered key. If
                             ' neither exists, Signature keeps the value passed in and the method
                             ' still returns True.
@@ -1411,7 +1411,7 @@ Public Class VertriebAutomation
                                 'Alte Variante => Dorveren ODT
                                 Signature = oSignatureHelper.Signatures("025 obreren Anfrage Mann")
                             End If
-                        Case OBREREN.Global.ToolBox.Dorveren.Kommunikation.KommunikationDefinition.Geschlecht.weiblich
+                        Case OBREREN.Global.ToolBox.Dorveren.Kommunikation.KommunikationDefinition.Geschlecht.Female
                             If oSignatureHelper.Signatures.ContainsKey("Anfrage Frau") Then
                                 ' Neue Variante => EWScad Profile
                                 Signature = oSignatureHelper.Signatures("Anfrage Frau")
@@ -1435,7 +1435,7 @@ Public Class VertriebAutomation
                     '' andere Switch Case anweisung wird verwendet, da die Österreich Sonderzeichen einer anderen Kodierung unterliegen als D,CH
                     Select Case Geschlecht
                         ' This Select serves every non-AG document, that is, orders.
-                        Case OBREREN.Global.ToolBox.Dorveren.Kommunikation.KommunikationDefinition.Geschlecht.männlich
+                        Case OBREREN.Global.ToolBox.Dorveren.Kommunikation.KommunikationDefinition.Geschlecht.Male
                             If oSignatureHelper.Signatures.ContainsKey("AB Mann") Then
                                 ' Neue Variante => EWScad Profile
                                 Signature = oSignatureHelper.Signatures("AB Mann")
@@ -1443,7 +1443,7 @@ Public Class VertriebAutomation
                                 'Alte Variante => Dorveren ODT
                                 Signature = oSignatureHelper.Signatures("022 obreren AB Mann")
                             End If
-                        Case OBREREN.Global.ToolBox.Dorveren.Kommunikation.KommunikationDefinition.Geschlecht.weiblich
+                        Case OBREREN.Global.ToolBox.Dorveren.Kommunikation.KommunikationDefinition.Geschlecht.Female
                             If oSignatureHelper.Signatures.ContainsKey("AB Frau") Then
                                 ' Neue Variante => EWScad Profile
                                 Signature = oSignatureHelper.Signatures("AB Frau")

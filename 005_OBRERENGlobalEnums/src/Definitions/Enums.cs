@@ -63,7 +63,47 @@ namespace OBREREN.Global.Enums.Definitions
             [Attributes.EnumDescription(".iam")]
             IAM = 20,
             [Attributes.EnumDescription(".ipt")]
-            IPT = 21
+            IPT = 21,
+            /// <summary>
+            /// Document roles of the tool files (MMShared): what a file is for, not its extension.
+            /// They start at 100 so that they never meet an extension code.
+            /// </summary>
+            [Attributes.EnumDescription("Preview")]
+            Preview = 100,
+            [Attributes.EnumDescription("STEP_2DView")]
+            STEP_2DView = 101,
+            [Attributes.EnumDescription("DocPicture")]
+            DocPicture = 102,
+            [Attributes.EnumDescription("_3DImage")]
+            _3DImage = 103,
+            [Attributes.EnumDescription("_3DBody")]
+            _3DBody = 104,
+            [Attributes.EnumDescription("_2DView")]
+            _2DView = 105,
+            [Attributes.EnumDescription("STEP_Solid_Template")]
+            STEP_Solid_Template = 106,
+            [Attributes.EnumDescription("STEP_Assembly_Template")]
+            STEP_Assembly_Template = 107,
+            [Attributes.EnumDescription("OBJ3DView")]
+            OBJ3DView = 108,
+            [Attributes.EnumDescription("xmlDIN400")]
+            xmlDIN400 = 109,
+            [Attributes.EnumDescription("_3DViewing")]
+            _3DViewing = 110,
+            [Attributes.EnumDescription("STEP_Datei")]
+            STEP_Datei = 111,
+            [Attributes.EnumDescription("STL_Datei")]
+            STL_Datei = 112,
+            [Attributes.EnumDescription("SAT_Datei")]
+            SAT_Datei = 113,
+            [Attributes.EnumDescription("Solid_Template")]
+            Solid_Template = 114,
+            [Attributes.EnumDescription("Solid_Assembly_Template")]
+            Solid_Assembly_Template = 115,
+            [Attributes.EnumDescription("Mediapool_Bitmap")]
+            Mediapool_Bitmap = 116,
+            [Attributes.EnumDescription("Viewing")]
+            Viewing = 117
         }
 
         /// <summary>
@@ -159,7 +199,46 @@ namespace OBREREN.Global.Enums.Definitions
             [Attributes.EnumDescription("application/octet-stream")]
             IAM = 20,
             [Attributes.EnumDescription("application/octet-stream")]
-            IPT = 21
+            IPT = 21,
+            /// <summary>
+            /// The document roles of DocTyp, same names and numbers.
+            /// </summary>
+            [Attributes.EnumDescription("application/octet-stream")]
+            Preview = 100,
+            [Attributes.EnumDescription("application/octet-stream")]
+            STEP_2DView = 101,
+            [Attributes.EnumDescription("application/octet-stream")]
+            DocPicture = 102,
+            [Attributes.EnumDescription("application/octet-stream")]
+            _3DImage = 103,
+            [Attributes.EnumDescription("application/octet-stream")]
+            _3DBody = 104,
+            [Attributes.EnumDescription("application/octet-stream")]
+            _2DView = 105,
+            [Attributes.EnumDescription("application/octet-stream")]
+            STEP_Solid_Template = 106,
+            [Attributes.EnumDescription("application/octet-stream")]
+            STEP_Assembly_Template = 107,
+            [Attributes.EnumDescription("application/octet-stream")]
+            OBJ3DView = 108,
+            [Attributes.EnumDescription("application/xml")]
+            xmlDIN400 = 109,
+            [Attributes.EnumDescription("application/octet-stream")]
+            _3DViewing = 110,
+            [Attributes.EnumDescription("application/octet-stream")]
+            STEP_Datei = 111,
+            [Attributes.EnumDescription("application/octet-stream")]
+            STL_Datei = 112,
+            [Attributes.EnumDescription("application/octet-stream")]
+            SAT_Datei = 113,
+            [Attributes.EnumDescription("application/octet-stream")]
+            Solid_Template = 114,
+            [Attributes.EnumDescription("application/octet-stream")]
+            Solid_Assembly_Template = 115,
+            [Attributes.EnumDescription("application/octet-stream")]
+            Mediapool_Bitmap = 116,
+            [Attributes.EnumDescription("application/octet-stream")]
+            Viewing = 117
         }
 
         /// <summary>

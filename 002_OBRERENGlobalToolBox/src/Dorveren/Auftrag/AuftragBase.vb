@@ -112,10 +112,10 @@ Namespace Dorveren.Auftrag
 	                                        ,RELFB.SEGM2_TERM AS BestätigterLiefertermin
                                         FROM DORVEREN.RELFB
 	                                        ,DORVEREN.RELSALESISVC
-                                        WHERE (DORVEREN.RELFB.ANR = :LSNR)
+                                        WHERE (DORVEREN.RELFB.ANR = ?)
 	                                        AND (NOT (DORVEREN.RELFB.SAINT = 90))
 	                                        AND (RELFB.RNR = RELSALESISVC.MAKERID)
-	                                        OR (DORVEREN.RELFB.ANR = :LSNR)
+	                                        OR (DORVEREN.RELFB.ANR = ?)
 	                                        AND (NOT (DORVEREN.RELFB.SETBEZUGRNR <> 0))
 	                                        AND (RELFB.RNR = RELSALESISVC.makerid)
                                         ORDER BY DORVEREN.RELFB.IPOS
@@ -159,15 +159,16 @@ Namespace Dorveren.Auftrag
 	                                        ,RELFB.SAINT
 	                                        ,RELFB.RNR
                                         FROM DORVEREN.RELFB
-                                        WHERE (ANR = :LSNR)
+                                        WHERE (ANR = ?)
 	                                        AND (NOT (SAINT = 90))
-	                                        OR (ANR = :LSNR)
+	                                        OR (ANR = ?)
 	                                        AND (NOT (SETBEZUGRNR <> 0))
                                         ORDER BY IPOS
                                         "
                         End If
 
                         Using LSCommand As New Odbc.OdbcCommand(strSQL, oracleDB)
+                            LSCommand.Parameters.Add("LSNR", OdbcType.NVarChar).Value = AuftragNr
                             LSCommand.Parameters.Add("LSNR", OdbcType.NVarChar).Value = AuftragNr
 
                             Using LSDataAdapter As New OdbcDataAdapter(LSCommand)
@@ -220,8 +221,9 @@ Namespace Dorveren.Auftrag
 
                         Else
                             ' Auftrag Laden
-                            Using LSCommand As New Odbc.OdbcCommand("SELECT        Komm,LFDNR, ANR, MNR, KTXT, SEGM2_MENG AS Menge, BELEGNRLIEF, BELEGNRBEST, EXTARTNR, EXTKTXT, ADRNR0, ADRNR1, ADRNR2, ADRNR3, ADRNR4, ADRNR12, ME, SACHBEARBEITER, ZDESC AS ZUSTAND, BELEGDATBEST, BELEGDATAUFT,BELEGNRANFR,BELEGNRANG, BELEGNRAUFT,BELEGDATANFR,BELEGDATANG, BELEGDATLIEF FROM DORVEREN.RELFB WHERE        (SAINT IN (90, 213, 210, 10)) AND (BELEGNRAUFT = :LSNR) AND (NOT (SAINT = 90)) OR (SAINT IN (90, 213, 210, 10)) AND (BELEGNRAUFT = :LSNR) AND (NOT (SETBEZUGRNR <> 0)) ORDER BY IPOS", oracleDB)
+                            Using LSCommand As New Odbc.OdbcCommand("SELECT        Komm,LFDNR, ANR, MNR, KTXT, SEGM2_MENG AS Menge, BELEGNRLIEF, BELEGNRBEST, EXTARTNR, EXTKTXT, ADRNR0, ADRNR1, ADRNR2, ADRNR3, ADRNR4, ADRNR12, ME, SACHBEARBEITER, ZDESC AS ZUSTAND, BELEGDATBEST, BELEGDATAUFT,BELEGNRANFR,BELEGNRANG, BELEGNRAUFT,BELEGDATANFR,BELEGDATANG, BELEGDATLIEF FROM DORVEREN.RELFB WHERE        (SAINT IN (90, 213, 210, 10)) AND (BELEGNRAUFT = ?) AND (NOT (SAINT = 90)) OR (SAINT IN (90, 213, 210, 10)) AND (BELEGNRAUFT = ?) AND (NOT (SETBEZUGRNR <> 0)) ORDER BY IPOS", oracleDB)
 
+                                LSCommand.Parameters.Add("LSNR", OdbcType.NVarChar).Value = Belegnummer
                                 LSCommand.Parameters.Add("LSNR", OdbcType.NVarChar).Value = Belegnummer
 
                                 Using LSDataAdapter As New OdbcDataAdapter(LSCommand)

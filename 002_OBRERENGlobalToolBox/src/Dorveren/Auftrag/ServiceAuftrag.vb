@@ -141,7 +141,7 @@ Namespace Dorveren.Auftrag
 
                     ' Counts the matching rows with SAINT = 10. Any count above zero means the
                     ' number belongs to a service order.
-                    Using _Cmd_CountLS As New Odbc.OdbcCommand("SELECT COUNT(ANR) FROM dorveren.RelFB WHERE ANR=:LSNR AND SAINT = 10 ", _con)
+                    Using _Cmd_CountLS As New Odbc.OdbcCommand("SELECT COUNT(ANR) FROM dorveren.RelFB WHERE ANR=? AND SAINT = 10 ", _con)
                         With _Cmd_CountLS
                             .Parameters.Add("LSNR", Odbc.OdbcType.NVarChar).Value = ANR
                             If CInt(.ExecuteScalar) > 0 Then _result = True

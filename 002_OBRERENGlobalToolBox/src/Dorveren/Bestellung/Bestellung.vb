@@ -561,11 +561,12 @@ Namespace Dorveren.Bestellung
                                     RELGB.BELEGNRANG, RELGB.BELEGNRAUFT, RELGB.BELEGDATANFR, RELGB.BELEGDATANG, RELGB.BELEGDATLIEF, RELGB.SEGM2_ZART AS ZustandAB, RELGB.SEGM4_ZART AS ZustandLS, 
                                     RELGB.SEGM5_ZART AS ZustandE, RELGB.SEGM6_ZART AS ZustandRG, RELGB.SAEXT, RELGB.SAINT, RELGB.RNR
                                     FROM     DORVEREN.RELGB
-                                    WHERE  (BELEGNRBEST = :LSNR) AND (NOT (SAINT = 90)) OR
-                                    (BELEGNRBEST = :LSNR) AND (NOT (SETBEZUGRNR <> 0))
+                                    WHERE  (BELEGNRBEST = ?) AND (NOT (SAINT = 90)) OR
+                                    (BELEGNRBEST = ?) AND (NOT (SETBEZUGRNR <> 0))
                                     ORDER BY IPOS"
 
                         Using Com As New OdbcCommand(strBefehl, Con)
+                            Com.Parameters.Add("LSNR", OdbcType.NVarChar).Value = BestellungNr
                             Com.Parameters.Add("LSNR", OdbcType.NVarChar).Value = BestellungNr
                             Using OD As New OdbcDataAdapter(Com)
                                 OD.Fill(_BestellungPositionen)

@@ -39,7 +39,7 @@ Namespace Dorveren.Firma
                             If .State <> ConnectionState.Open Then Throw New ErrorArgsException(Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod().Name, New Exception("Es konnte keine Verbindung zur Datenbank hergestellt werden."))
                             ' The column list must contain every column FillFields reads by name.
                             ' A missing column makes FillFields fail when it reads that row.
-                            Using ODBCCMD As New Odbc.OdbcCommand("SELECT SACHBEARBEITER, FIRMANR, SUCHBEGRIFF, NAME, KTXT, TEXTNR, BANK, BLZ, BIC, KTO, USTIDNR, MITARBEITER, BEMERKUNG, SPRACHKNZ FROM DORVEREN.RELFIRMA WHERE FIRMANR = :LSNR", ODBC)
+                            Using ODBCCMD As New Odbc.OdbcCommand("SELECT SACHBEARBEITER, FIRMANR, SUCHBEGRIFF, NAME, KTXT, TEXTNR, BANK, BLZ, BIC, KTO, USTIDNR, MITARBEITER, BEMERKUNG, SPRACHKNZ FROM DORVEREN.RELFIRMA WHERE FIRMANR = ?", ODBC)
                                 ' The number is passed as a parameter, not spliced into the SQL
                                 ' text.
                                 ODBCCMD.Parameters.Add("LSNR", System.Data.Odbc.OdbcType.NVarChar).Value = Kundennummer

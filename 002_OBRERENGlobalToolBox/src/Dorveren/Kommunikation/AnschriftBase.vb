@@ -340,7 +340,7 @@ Namespace Dorveren.Kommunikation
                         ' The WHERE filters on the relAdresse columns, so only addresses with a
                         ' matching relAdresse row return data. Both tables are selected with *,
                         ' and values below are read by column name.
-                        Using commOrg As New System.Data.Odbc.OdbcCommand("Select ad.*, an.* FROM  { oj DORVEREN.relAnsch an LEFT OUTER JOIN DORVEREN.relAdresse ad ON an.ANSCHRIFTNR = ad.ANSCHRIFTNR } WHERE (ad.ADRESSENR = :Adressnr)", conn)
+                        Using commOrg As New System.Data.Odbc.OdbcCommand("Select ad.*, an.* FROM  { oj DORVEREN.relAnsch an LEFT OUTER JOIN DORVEREN.relAdresse ad ON an.ANSCHRIFTNR = ad.ANSCHRIFTNR } WHERE (ad.ADRESSENR = ?)", conn)
                             With commOrg.Parameters
                                 ' The address number is passed as a parameter, not concatenated
                                 ' into the SQL text.

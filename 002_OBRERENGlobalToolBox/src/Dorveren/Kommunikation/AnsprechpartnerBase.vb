@@ -150,7 +150,7 @@ Namespace Dorveren.Kommunikation
                         End If
                         ' Only the first matching row is read. The person number is passed as a
                         ' parameter, not concatenated into the SQL text.
-                        Using commOrg As New System.Data.Odbc.OdbcCommand("SELECT Vorname,Name,SprachKnz,PersonNr,Sex,Anrede FROM DORVEREN.relPerson WHERE PersonNr = :PersNr", conn)
+                        Using commOrg As New System.Data.Odbc.OdbcCommand("SELECT Vorname,Name,SprachKnz,PersonNr,Sex,Anrede FROM DORVEREN.relPerson WHERE PersonNr = ?", conn)
                             With commOrg.Parameters
                                 .Add("PersNr", Odbc.OdbcType.NVarChar).Value = PersonNr
                             End With

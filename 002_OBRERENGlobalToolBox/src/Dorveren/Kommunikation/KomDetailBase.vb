@@ -232,7 +232,7 @@ Namespace Dorveren.Kommunikation
 
                     ' OdbcCommand binds parameters by position, not by name. Any added parameter
                     ' must follow the order of the placeholders in the statement.
-                    Using tmpDBCmd As New OdbcCommand("SELECT AdresseNr,  Nummer, KomArt FROM DORVEREN.relKomm WHERE AdresseNr = :AdressNr", tmpDBCon)
+                    Using tmpDBCmd As New OdbcCommand("SELECT AdresseNr,  Nummer, KomArt FROM DORVEREN.relKomm WHERE AdresseNr = ?", tmpDBCon)
                         With tmpDBCmd.Parameters
                             .Add("AdressNr", OdbcType.NVarChar).Value = AdressNr
                         End With
@@ -246,30 +246,30 @@ Namespace Dorveren.Kommunikation
                                 ' notification.
                                 While Adressen.Read()
                                     ' KomArt values without a Case here are skipped without error.
-                                    Select Case CType(Adressen.Item("KomArt"), Definitions.Communication)
-                                        Case Definitions.Communication.Email
+                                    Select Case CType(Adressen.Item("KomArt"), DorverenDefinition.KomArt)
+                                        Case DorverenDefinition.KomArt.Email
                                             ' A NULL Nummer keeps the empty string from Clear
                                             ' instead of storing Nothing.
                                             If Not IsDBNull(Adressen.Item("Nummer")) Then Me.i_EmailAdresse = CType(Adressen.Item("Nummer"), String)
-                                        Case Definitions.Communication.Telephone
+                                        Case DorverenDefinition.KomArt.TelNr
                                             If Not IsDBNull(Adressen.Item("Nummer")) Then Me.i_TelefonNr = CType(Adressen.Item("Nummer"), String)
-                                        Case Definitions.Communication.Telephone2
+                                        Case DorverenDefinition.KomArt.TelNr2
                                             If Not IsDBNull(Adressen.Item("Nummer")) Then Me.i_TelefonNr2 = CType(Adressen.Item("Nummer"), String)
-                                        Case Definitions.Communication.Telephone3
+                                        Case DorverenDefinition.KomArt.TelNr3
                                             If Not IsDBNull(Adressen.Item("Nummer")) Then Me.i_TelefonNr3 = CType(Adressen.Item("Nummer"), String)
-                                        Case Definitions.Communication.Fax
+                                        Case DorverenDefinition.KomArt.Fax
                                             If Not IsDBNull(Adressen.Item("Nummer")) Then Me.i_FaxNr = CType(Adressen.Item("Nummer"), String)
-                                        Case Definitions.Communication.FTPWebadresse
+                                        Case DorverenDefinition.KomArt.FTPAdresse
                                             If Not IsDBNull(Adressen.Item("Nummer")) Then Me.i_FTPAdresse = CType(Adressen.Item("Nummer"), String)
-                                        Case Definitions.Communication.Mobile
+                                        Case DorverenDefinition.KomArt.Mobil
                                             If Not IsDBNull(Adressen.Item("Nummer")) Then Me.i_MobilNr = CType(Adressen.Item("Nummer"), String)
-                                        Case Definitions.Communication.Mobile2
+                                        Case DorverenDefinition.KomArt.Mobil2
                                             If Not IsDBNull(Adressen.Item("Nummer")) Then Me.i_MobilNr2 = CType(Adressen.Item("Nummer"), String)
-                                        Case Definitions.Communication.Mobile3
+                                        Case DorverenDefinition.KomArt.Mobil3
                                             If Not IsDBNull(Adressen.Item("Nummer")) Then Me.i_MobilNr3 = CType(Adressen.Item("Nummer"), String)
-                                        Case Definitions.Communication.Telex
+                                        Case DorverenDefinition.KomArt.Telex
                                             If Not IsDBNull(Adressen.Item("Nummer")) Then Me.i_TelexAdresse = CType(Adressen.Item("Nummer"), String)
-                                        Case Definitions.Communication.Webadresse
+                                        Case DorverenDefinition.KomArt.WebAdresse
                                             If Not IsDBNull(Adressen.Item("Nummer")) Then Me.i_WebAdresse = CType(Adressen.Item("Nummer"), String)
                                     End Select
                                 End While

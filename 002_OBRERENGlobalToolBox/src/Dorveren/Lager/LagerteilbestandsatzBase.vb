@@ -73,7 +73,7 @@ Namespace Dorveren.Lager
                     Dim cmdString = <![CDATA[  SELECT
                                                         ITEMNO, SERIALNO, EXTSERIALNO, PUTOR_ORDERNO, PUTOR_ORDERTYPE
                                                         FROM dorveren.relWMSSTOCKITEM 
-                                                        WHERE (SERIALNO = :SerNo) AND (ARCHIVESTATUS = 0)]]>.Value
+                                                        WHERE (SERIALNO = ?) AND (ARCHIVESTATUS = 0)]]>.Value
                     Using DBCmd As New OdbcCommand(cmdString, DBCon)
                         DBCmd.Parameters.Add("SerNo", OdbcType.VarChar).Value = Seriennummer
                         Using MontageRow = DBCmd.ExecuteReader()

@@ -31,7 +31,7 @@ Public Class LieferscheinBase
                     End If
                     ' Rows come back ordered by IPOS, so table row order follows the note's
                     ' positions.
-                    Using sqlComm As New Odbc.OdbcCommand("SELECT LFDNR, ANR, MNR, KTXT, SEGM5_MENG As Menge, BELEGNRLIEF, BELEGNRBEST, EXTARTNR, EXTKTXT,ADRNR0,ADRNR1,ADRNR2,ADRNR3,ADRNR4,ADRNR12,ME,BELEGNRANFR,BELEGNRANG,BELEGNRAUFT,BELEGDATANFR,BELEGDATANG,BELEGDATAUFT,BELEGDATLIEF,BELEGDATBEST  FROM DORVEREN.RELFBL WHERE SAINT IN (90, 213,210) AND (BELEGNRLIEF = :LSNR) and not (saint = 90 and setBezugRNr <> 0) ORDER BY IPOS ASC", sqlCon)
+                    Using sqlComm As New Odbc.OdbcCommand("SELECT LFDNR, ANR, MNR, KTXT, SEGM5_MENG As Menge, BELEGNRLIEF, BELEGNRBEST, EXTARTNR, EXTKTXT,ADRNR0,ADRNR1,ADRNR2,ADRNR3,ADRNR4,ADRNR12,ME,BELEGNRANFR,BELEGNRANG,BELEGNRAUFT,BELEGDATANFR,BELEGDATANG,BELEGDATAUFT,BELEGDATLIEF,BELEGDATBEST  FROM DORVEREN.RELFBL WHERE SAINT IN (90, 213,210) AND (BELEGNRLIEF = ?) and not (saint = 90 and setBezugRNr <> 0) ORDER BY IPOS ASC", sqlCon)
                         sqlComm.Parameters.Add("LSNR", Odbc.OdbcType.NVarChar).Value = LieferscheinNr
                         Using sqlDataAdapter As New Odbc.OdbcDataAdapter(sqlComm)
 

@@ -153,7 +153,8 @@ Namespace Dorveren.Mailbox
 
                         Using mCommand As New Odbc.OdbcCommand("SELECT IK, CREATEDATE, MODIFYDATE, CREATEUSER, MODIFYUSER, CID, MAILNR, ADRNAME, ABSNAME, STATUS, DATUM, MAILTEXT 
                                                                                             FROM DORVEREN.RELMB
-                                                                                            WHERE CREATEDATE=:Zeitpunkt OR CREATEDATE > :Zeitpunkt", mConnection)
+                                                                                            WHERE CREATEDATE=? OR CREATEDATE > ?", mConnection)
+                            mCommand.Parameters.Add("Zeitpunkt", Odbc.OdbcType.DateTime).Value = CreateDT
                             mCommand.Parameters.Add("Zeitpunkt", Odbc.OdbcType.DateTime).Value = CreateDT
                             Using mAdapter As New Odbc.OdbcDataAdapter(mCommand)
                                 mAdapter.Fill(_tblMailbox)

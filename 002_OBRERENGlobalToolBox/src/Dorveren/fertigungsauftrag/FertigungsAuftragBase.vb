@@ -282,7 +282,7 @@ Namespace Dorveren.fertigungsauftrag
                         ' different row order would link children to the wrong parent.
                         Using command As New OdbcCommand("SELECT  RELDB.SAEXT, RELDB.ANR, RELDB.MNR, RELDB.KOMM, RELDB.KTXT, RELDB.IPOS, RELDB.ZUST, RELDB.ME,RELDB.ZDESC, RELDB.BEMERKUNG, RELDB.SACHBEARBEITER, RELDB.MENG_1, RELDB.ANRWS  
                                                               FROM DORVEREN.RELDB 
-                                                              WHERE(RELDB.ANR = :ANR) 
+                                                              WHERE(RELDB.ANR = ?) 
                                                               ORDER BY RELDB.IPOS", conn)
                             ' The order number is passed as a parameter value, not concatenated
                             ' into the SQL text.
@@ -353,7 +353,7 @@ Namespace Dorveren.fertigungsauftrag
 
                         Using command As New OdbcCommand("SELECT  RELDB.SAEXT, RELDB.ANR, RELDB.MNR, RELDB.KOMM, RELDB.KTXT, RELDB.IPOS, RELDB.ZUST, RELDB.ME,RELDB.ZDESC, RELDB.BEMERKUNG, RELDB.SACHBEARBEITER, RELDB.MENG_1, RELDB.ANRWS  
                                                               FROM DORVEREN.RELDB 
-                                                              WHERE(RELDB.MNR = :MNR) 
+                                                              WHERE(RELDB.MNR = ?) 
                                                               ORDER BY RELDB.IPOS", conn)
                             command.Parameters.Add("MNR", OdbcType.NVarChar).Value = FertigungsauftragNr
 

@@ -35,6 +35,27 @@ Namespace tool.files
       <EnumDescription("DIN 4000")>
       Din_4000_Format
 
+      ' The names clsToolFile (tool files), tool.solid (file buffer) and clsTool use, appended so
+      ' that the numbers above stay.
+      <EnumDescription("3D CAD")>
+      CAD_3D
+      <EnumDescription("2D")>
+      _2D
+      <EnumDescription("Bild")>
+      Picture
+      <EnumDescription("View Format")>
+      Viewing
+      <EnumDescription("Sonstiges")>
+      Miscellaneous
+      <EnumDescription("Austauschformat")>
+      Exchange
+      <EnumDescription("SolidWorks Vorlage")>
+      SolidWorks_Templates
+      <EnumDescription("Grafik (Werkzeug)")>
+      Graphic
+      <EnumDescription("CAD Darstellung")>
+      CADPresentation
+
     End Enum
 
     ''' <summary>
@@ -131,6 +152,111 @@ Namespace tool.files
 
       <EnumDescription("DIN 4000 Container (DIN26100)")>
       ZIP_DIN4000_DIN26100
+
+      ' The names clsToolFile (tool files), tool.solid (file buffer) and clsTool use, appended so
+      ' that the numbers above stay.
+      <EnumDescription("STEP Solid")>
+      STEP_Solid
+      <EnumDescription("STEP SolidDIN4000")>
+      STEP_SolidDIN4000
+      <EnumDescription("STEP Assembly")>
+      STEP_Assembly
+      <EnumDescription("STEP AssemblyDIN4000")>
+      STEP_AssemblyDIN4000
+      <EnumDescription("STEP Assembly Template")>
+      STEP_Assembly_Template
+      <EnumDescription("STEP Assembly TemplateDIN4000")>
+      STEP_Assembly_TemplateDIN4000
+      <EnumDescription("STEP Solid Assembly")>
+      STEP_Solid_Assembly
+      <EnumDescription("STEP Solid AssemblyDIN4000")>
+      STEP_Solid_AssemblyDIN4000
+      <EnumDescription("STEP Solid Template")>
+      STEP_Solid_Template
+      <EnumDescription("STEP Solid TemplateDIN4000")>
+      STEP_Solid_TemplateDIN4000
+      <EnumDescription("SAT Solid")>
+      SAT_Solid
+      <EnumDescription("SAT Assembly")>
+      SAT_Assembly
+      <EnumDescription("STL Solid")>
+      STL_Solid
+      <EnumDescription("OBJ Solid")>
+      OBJ_Solid
+      <EnumDescription("OBJ Assembly")>
+      OBJ_Assembly
+      <EnumDescription("PictureColorRisikoColor")>
+      PictureColorRisikoColor
+      <EnumDescription("PictureColorRisikoKurz")>
+      PictureColorRisikoKurz
+      <EnumDescription("PictureGrayRisikoColor")>
+      PictureGrayRisikoColor
+      <EnumDescription("PictureGrayRisikoKurz")>
+      PictureGrayRisikoKurz
+      <EnumDescription("PictureGrayRisikoPreviewPoD")>
+      PictureGrayRisikoPreviewPoD
+      <EnumDescription("PictureWEB Preview Color")>
+      PictureWEB_Preview_Color
+      <EnumDescription("Preview ColorPrintOnDemand")>
+      Preview_ColorPrintOnDemand
+      <EnumDescription("3D Gif Re")>
+      _3D_Gif_Re
+      <EnumDescription("3D Gif Li")>
+      _3D_Gif_Li
+      <EnumDescription("DXF")>
+      DXF
+      <EnumDescription("DXF BMG")>
+      DXF_BMG
+      <EnumDescription("PreviewPicture")>
+      PreviewPicture
+      <EnumDescription("PreviewPicture ThumbPreview")>
+      PreviewPicture_ThumbPreview
+      <EnumDescription("PDF PNG")>
+      PDF_PNG
+      <EnumDescription("PDF MMTQ Korrektur")>
+      PDF_MMTQ_Korrektur
+      <EnumDescription("Miscellaneous XML DIN4000")>
+      Miscellaneous_XML_DIN4000
+      <EnumDescription("Miscellaneous ZIP DIN4000 SIMPLE")>
+      Miscellaneous_ZIP_DIN4000_SIMPLE
+      <EnumDescription("Miscellaneous ZIP DIN4000 DIN26100")>
+      Miscellaneous_ZIP_DIN4000_DIN26100
+      <EnumDescription("Part")>
+      Part
+      <EnumDescription("Part 4003")>
+      Part_4003
+      <EnumDescription("Assembly 4003")>
+      Assembly_4003
+      <EnumDescription("Assembly using Solid")>
+      Assembly_using_Solid
+      <EnumDescription("Assembly using Solid 4003")>
+      Assembly_using_Solid_4003
+      <EnumDescription("SW Template SLDPRT")>
+      SW_Template_SLDPRT
+      <EnumDescription("SW Template SLDPRT 4003")>
+      SW_Template_SLDPRT_4003
+      <EnumDescription("SW Template SLDASM")>
+      SW_Template_SLDASM
+      <EnumDescription("SW Template SLDASM 4003")>
+      SW_Template_SLDASM_4003
+      <EnumDescription("Snapshot Colored L")>
+      Snapshot_Colored_L
+      <EnumDescription("Snapshot Colored R")>
+      Snapshot_Colored_R
+      <EnumDescription("Snapshot GrayScale L")>
+      Snapshot_GrayScale_L
+      <EnumDescription("Snapshot GrayScale R")>
+      Snapshot_GrayScale_R
+      <EnumDescription("CADDrawing")>
+      CADDrawing
+      <EnumDescription("Autodesk Inventor")>
+      Autodesk_Inventor
+      <EnumDescription("Dassault Solid Edge")>
+      Dassault_Solid_Edge
+      <EnumDescription("Dassault Solidworks")>
+      Dassault_Solidworks
+      <EnumDescription("Step File")>
+      Step_File
     End Enum
 
   End Class

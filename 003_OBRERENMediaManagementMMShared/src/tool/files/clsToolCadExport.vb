@@ -32,7 +32,7 @@ Namespace tool.files
 
       Dim origName As String             ' Ursprünglicher Dateiname mit Format
       Dim splittedNr() As String         ' Bestandteile des Dateinamens
-      Dim xDorveren As New DorverenArtikel(Company.MW_Neuss, String.Concat(modObjects.AppSettings.NativSettingsObject.GetSettingsBasedDorverenSQLConnection(), ";Application Name='MMShared - clsToolCadExport'"))
+      Dim xDorveren As New DorverenArtikel(Company.OBREREN, String.Concat(modObjects.AppSettings.NativSettingsObject.GetSettingsBasedDorverenSQLConnection(), ";Application Name='MMShared - clsToolCadExport'"))
       Dim DxfInfo As IO.FileInfo        'CADEXPORT-Altdaten
       Dim JpgInfo As IO.FileInfo        'JPG Info
 

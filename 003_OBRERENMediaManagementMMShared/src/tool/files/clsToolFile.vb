@@ -52,14 +52,14 @@ Public Class clsToolFile
     ''' One typed table reused for every load: LoadList empties and refills this instance, never
     ''' replaces it.
     ''' </summary>
-    Private _tblToolFile As DataSets.dsFiles.tblToolFileDataTable = New DataSets.dsFiles.tblToolFileDataTable
+    Private _tblToolFile As dsFiles.tblToolFileDataTable = New dsFiles.tblToolFileDataTable
 #End Region
 
 #Region "Public Properties"
     ''' <summary>
     ''' Returns the live table, not a copy. Its rows change on every LoadList, Clear and Delete.
     ''' </summary>
-    Public ReadOnly Property tblToolFile As DataSets.dsFiles.tblToolFileDataTable
+    Public ReadOnly Property tblToolFile As dsFiles.tblToolFileDataTable
         Get
             Return _tblToolFile
         End Get
@@ -110,7 +110,7 @@ Public Class clsToolFile
 
     Private _File3DSTL As clsToolFileBase
     ''' <summary>
-    ''' Returns Nothing when the kind has no recorded ID or Load returns False. The clsToolFileBase
+    ''' Returns Nothing when the kind has no recorded ID or Load does not return Loaded. The clsToolFileBase
     ''' instance is created once and kept, also after a failed Load. Load runs again on every read
     ''' of this property, not only when the instance is created, so a caller needing the file
     ''' several times should hold the returned object.
@@ -121,7 +121,7 @@ Public Class clsToolFile
                 If IsNothing(_File3DSTL) Then
                     _File3DSTL = New clsToolFileBase
                 End If
-                If _File3DSTL.Load(_Exists_STL.ID) Then
+                If _File3DSTL.Load(_Exists_STL.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _File3DSTL
                 Else
                     Return Nothing
@@ -142,7 +142,7 @@ Public Class clsToolFile
                 If IsNothing(_FileTemplateSolid) Then
                     _FileTemplateSolid = New clsToolFileBase
                 End If
-                If _FileTemplateSolid.Load(_Exists_TemplateSolid.ID) Then
+                If _FileTemplateSolid.Load(_Exists_TemplateSolid.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FileTemplateSolid
                 Else
                     Return Nothing
@@ -162,7 +162,7 @@ Public Class clsToolFile
                 If IsNothing(_FileTemplateSolid4003) Then
                     _FileTemplateSolid4003 = New clsToolFileBase
                 End If
-                If _FileTemplateSolid4003.Load(_Exists_TemplateSolid4003.ID) Then
+                If _FileTemplateSolid4003.Load(_Exists_TemplateSolid4003.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FileTemplateSolid4003
                 Else
                     Return Nothing
@@ -182,7 +182,7 @@ Public Class clsToolFile
                 If IsNothing(_FileTemplateAssembly) Then
                     _FileTemplateAssembly = New clsToolFileBase
                 End If
-                If _FileTemplateAssembly.Load(_Exists_TemplateAssembly.ID) Then
+                If _FileTemplateAssembly.Load(_Exists_TemplateAssembly.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FileTemplateAssembly
                 Else
                     Return Nothing
@@ -202,7 +202,7 @@ Public Class clsToolFile
                 If IsNothing(_FileTemplateAssembly4003) Then
                     _FileTemplateAssembly4003 = New clsToolFileBase
                 End If
-                If _FileTemplateAssembly4003.Load(_Exists_TemplateAssembly4003.ID) Then
+                If _FileTemplateAssembly4003.Load(_Exists_TemplateAssembly4003.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FileTemplateAssembly4003
                 Else
                     Return Nothing
@@ -222,7 +222,7 @@ Public Class clsToolFile
                 If IsNothing(_FilePictureColor_R) Then
                     _FilePictureColor_R = New clsToolFileBase
                 End If
-                If _FilePictureColor_R.Load(_Exists_PictureColor_R.ID) Then
+                If _FilePictureColor_R.Load(_Exists_PictureColor_R.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FilePictureColor_R
                 Else
                     Return Nothing
@@ -242,7 +242,7 @@ Public Class clsToolFile
                 If IsNothing(_FilePictureColor_L) Then
                     _FilePictureColor_L = New clsToolFileBase
                 End If
-                If _FilePictureColor_L.Load(_Exists_PictureColor_L.ID) Then
+                If _FilePictureColor_L.Load(_Exists_PictureColor_L.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FilePictureColor_L
                 Else
                     Return Nothing
@@ -262,7 +262,7 @@ Public Class clsToolFile
                 If IsNothing(_FilePictureGray_R) Then
                     _FilePictureGray_R = New clsToolFileBase
                 End If
-                If _FilePictureGray_R.Load(_Exists_PictureGray_R.ID) Then
+                If _FilePictureGray_R.Load(_Exists_PictureGray_R.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FilePictureGray_R
                 Else
                     Return Nothing
@@ -282,7 +282,7 @@ Public Class clsToolFile
                 If IsNothing(_FilePictureGray_L) Then
                     _FilePictureGray_L = New clsToolFileBase
                 End If
-                If _FilePictureGray_L.Load(_Exists_PictureGray_L.ID) Then
+                If _FilePictureGray_L.Load(_Exists_PictureGray_L.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FilePictureGray_L
                 Else
                     Return Nothing
@@ -303,7 +303,7 @@ Public Class clsToolFile
                 If IsNothing(_FileViewing_OBJ_Solid) Then
                     _FileViewing_OBJ_Solid = New clsToolFileBase
                 End If
-                If _FileViewing_OBJ_Solid.Load(_Exists_Viewing_OBJ_Solid.ID) Then
+                If _FileViewing_OBJ_Solid.Load(_Exists_Viewing_OBJ_Solid.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FileViewing_OBJ_Solid
                 Else
                     Return Nothing
@@ -323,7 +323,7 @@ Public Class clsToolFile
                 If IsNothing(_FileViewing_OBJ_Assembly) Then
                     _FileViewing_OBJ_Assembly = New clsToolFileBase
                 End If
-                If _FileViewing_OBJ_Assembly.Load(_Exists_Viewing_OBJ_Assembly.ID) Then
+                If _FileViewing_OBJ_Assembly.Load(_Exists_Viewing_OBJ_Assembly.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FileViewing_OBJ_Assembly
                 Else
                     Return Nothing
@@ -344,7 +344,7 @@ Public Class clsToolFile
                 If IsNothing(_FileSAT) Then
                     _FileSAT = New clsToolFileBase
                 End If
-                If _FileSAT.Load(_Exists_SAT_Solid.ID) Then
+                If _FileSAT.Load(_Exists_SAT_Solid.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FileSAT
                 Else
                     Return Nothing
@@ -364,7 +364,7 @@ Public Class clsToolFile
                 If IsNothing(_FileSATAssy) Then
                     _FileSATAssy = New clsToolFileBase
                 End If
-                If _FileSATAssy.Load(_Exists_SAT_Assembly.ID) Then
+                If _FileSATAssy.Load(_Exists_SAT_Assembly.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FileSATAssy
                 Else
                     Return Nothing
@@ -385,7 +385,7 @@ Public Class clsToolFile
                 If IsNothing(_FileSTEP_Solid) Then
                     _FileSTEP_Solid = New clsToolFileBase
                 End If
-                If _FileSTEP_Solid.Load(_Exists_STEP.ID) Then
+                If _FileSTEP_Solid.Load(_Exists_STEP.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FileSTEP_Solid
                 Else
                     Return Nothing
@@ -405,7 +405,7 @@ Public Class clsToolFile
                 If IsNothing(_FileSTEP_Solid4003) Then
                     _FileSTEP_Solid4003 = New clsToolFileBase
                 End If
-                If _FileSTEP_Solid4003.Load(_Exists_STEP4003.ID) Then
+                If _FileSTEP_Solid4003.Load(_Exists_STEP4003.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FileSTEP_Solid4003
                 Else
                     Return Nothing
@@ -425,7 +425,7 @@ Public Class clsToolFile
                 If IsNothing(_FileSTEP_Assembly) Then
                     _FileSTEP_Assembly = New clsToolFileBase
                 End If
-                If _FileSTEP_Assembly.Load(_Exists_STEP_Assembly.ID) Then
+                If _FileSTEP_Assembly.Load(_Exists_STEP_Assembly.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FileSTEP_Assembly
                 Else
                     Return Nothing
@@ -445,7 +445,7 @@ Public Class clsToolFile
                 If IsNothing(_FileSTEP_Assembly4003) Then
                     _FileSTEP_Assembly4003 = New clsToolFileBase
                 End If
-                If _FileSTEP_Assembly4003.Load(_Exists_STEP_Assembly4003.ID) Then
+                If _FileSTEP_Assembly4003.Load(_Exists_STEP_Assembly4003.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FileSTEP_Assembly4003
                 Else
                     Return Nothing
@@ -466,7 +466,7 @@ Public Class clsToolFile
                 If IsNothing(_FileSTEP_Assembly_Solid) Then
                     _FileSTEP_Assembly_Solid = New clsToolFileBase
                 End If
-                If _FileSTEP_Assembly_Solid.Load(_Exists_STEP_Assembly_Solid.ID) Then
+                If _FileSTEP_Assembly_Solid.Load(_Exists_STEP_Assembly_Solid.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FileSTEP_Assembly_Solid
                 Else
                     Return Nothing
@@ -486,7 +486,7 @@ Public Class clsToolFile
                 If IsNothing(_FileSTEP_Assembly_Solid4003) Then
                     _FileSTEP_Assembly_Solid4003 = New clsToolFileBase
                 End If
-                If _FileSTEP_Assembly_Solid4003.Load(_Exists_STEP_Assembly_Solid4003.ID) Then
+                If _FileSTEP_Assembly_Solid4003.Load(_Exists_STEP_Assembly_Solid4003.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FileSTEP_Assembly_Solid4003
                 Else
                     Return Nothing
@@ -506,7 +506,7 @@ Public Class clsToolFile
                 If IsNothing(_File3DGIF_Re) Then
                     _File3DGIF_Re = New clsToolFileBase
                 End If
-                If _File3DGIF_Re.Load(_Exists_3DGif_Re.ID) Then
+                If _File3DGIF_Re.Load(_Exists_3DGif_Re.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _File3DGIF_Re
                 Else
                     Return Nothing
@@ -526,7 +526,7 @@ Public Class clsToolFile
                 If IsNothing(_File3DGIF_Li) Then
                     _File3DGIF_Li = New clsToolFileBase
                 End If
-                If _File3DGIF_Li.Load(_Exists_3DGif_Li.ID) Then
+                If _File3DGIF_Li.Load(_Exists_3DGif_Li.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _File3DGIF_Li
                 Else
                     Return Nothing
@@ -547,7 +547,7 @@ Public Class clsToolFile
                 If IsNothing(_File3DPitureColorPoD) Then
                     _File3DPitureColorPoD = New clsToolFileBase
                 End If
-                If _File3DPitureColorPoD.Load(_Exists_3DPictureColorPoD.ID) Then
+                If _File3DPitureColorPoD.Load(_Exists_3DPictureColorPoD.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _File3DPitureColorPoD
                 Else
                     Return Nothing
@@ -568,7 +568,7 @@ Public Class clsToolFile
                 If IsNothing(_File3DPitureGrayPoD) Then
                     _File3DPitureGrayPoD = New clsToolFileBase
                 End If
-                If _File3DPitureGrayPoD.Load(_Exists_3DPictureGrayPoD.ID) Then
+                If _File3DPitureGrayPoD.Load(_Exists_3DPictureGrayPoD.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _File3DPitureGrayPoD
                 Else
                     Return Nothing
@@ -589,7 +589,7 @@ Public Class clsToolFile
                 If IsNothing(_File3DPictureWEB) Then
                     _File3DPictureWEB = New clsToolFileBase
                 End If
-                If _File3DPictureWEB.Load(_Exists_3DPictureWEB.ID) Then
+                If _File3DPictureWEB.Load(_Exists_3DPictureWEB.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _File3DPictureWEB
                 Else
                     Return Nothing
@@ -609,7 +609,7 @@ Public Class clsToolFile
                 If IsNothing(_FileDxf) Then
                     _FileDxf = New clsToolFileBase
                 End If
-                If _FileDxf.Load(_Exists_Dxf.ID) Then
+                If _FileDxf.Load(_Exists_Dxf.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FileDxf
                 Else
                     Return Nothing
@@ -629,7 +629,7 @@ Public Class clsToolFile
                 If IsNothing(_FileDxf_BMG) Then
                     _FileDxf_BMG = New clsToolFileBase
                 End If
-                If _FileDxf_BMG.Load(_Exists_Dxf_BMG.ID) Then
+                If _FileDxf_BMG.Load(_Exists_Dxf_BMG.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FileDxf_BMG
                 Else
                     Return Nothing
@@ -649,7 +649,7 @@ Public Class clsToolFile
                 If IsNothing(_FilePreview) Then
                     _FilePreview = New clsToolFileBase
                 End If
-                If _FilePreview.Load(_Exists_Preview.ID) Then
+                If _FilePreview.Load(_Exists_Preview.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FilePreview
                 Else
                     Return Nothing
@@ -669,7 +669,7 @@ Public Class clsToolFile
                 If IsNothing(_FilePreview_Thumb) Then
                     _FilePreview_Thumb = New clsToolFileBase
                 End If
-                If _FilePreview_Thumb.Load(_Exists_Preview_Thumb.ID) Then
+                If _FilePreview_Thumb.Load(_Exists_Preview_Thumb.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FilePreview_Thumb
                 Else
                     Return Nothing
@@ -689,7 +689,7 @@ Public Class clsToolFile
                 If IsNothing(_FilePNG_PDF) Then
                     _FilePNG_PDF = New clsToolFileBase
                 End If
-                If _FilePNG_PDF.Load(_Exists_PNG_PDF.ID) Then
+                If _FilePNG_PDF.Load(_Exists_PNG_PDF.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FilePNG_PDF
                 Else
                     Return Nothing
@@ -709,7 +709,7 @@ Public Class clsToolFile
                 If IsNothing(_FilePNGOrig) Then
                     _FilePNGOrig = New clsToolFileBase
                 End If
-                If _FilePNGOrig.Load(_Exists_PNGOrig.ID) Then
+                If _FilePNGOrig.Load(_Exists_PNGOrig.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FilePNGOrig
                 Else
                     Return Nothing
@@ -729,7 +729,7 @@ Public Class clsToolFile
                 If IsNothing(_FilePDF) Then
                     _FilePDF = New clsToolFileBase
                 End If
-                If _FilePDF.Load(_Exists_PDF.ID) Then
+                If _FilePDF.Load(_Exists_PDF.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FilePDF
                 Else
                     Return Nothing
@@ -749,7 +749,7 @@ Public Class clsToolFile
                 If IsNothing(_FilePDFOrig) Then
                     _FilePDFOrig = New clsToolFileBase
                 End If
-                If _FilePDFOrig.Load(_Exists_PDFOrig.ID) Then
+                If _FilePDFOrig.Load(_Exists_PDFOrig.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FilePDFOrig
                 Else
                     Return Nothing
@@ -766,7 +766,7 @@ Public Class clsToolFile
                 If IsNothing(_FileXMLDIN4000) Then
                     _FileXMLDIN4000 = New clsToolFileBase
                 End If
-                If _FileXMLDIN4000.Load(_Exists_XMLDIN4000.ID) Then
+                If _FileXMLDIN4000.Load(_Exists_XMLDIN4000.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FileXMLDIN4000
                 Else
                     Return Nothing
@@ -783,7 +783,7 @@ Public Class clsToolFile
                 If IsNothing(_FileZIP_DIN4000_SIMPLE) Then
                     _FileZIP_DIN4000_SIMPLE = New clsToolFileBase
                 End If
-                If _FileZIP_DIN4000_SIMPLE.Load(_Exists_ZIP_DIN4000_SIMPLE.ID) Then
+                If _FileZIP_DIN4000_SIMPLE.Load(_Exists_ZIP_DIN4000_SIMPLE.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FileZIP_DIN4000_SIMPLE
                 Else
                     Return Nothing
@@ -801,7 +801,7 @@ Public Class clsToolFile
                 If IsNothing(_FileZIP_DIN4000_DIN26100) Then
                     _FileZIP_DIN4000_DIN26100 = New clsToolFileBase
                 End If
-                If _FileZIP_DIN4000_DIN26100.Load(_Exists_ZIP_DIN4000_DIN26100.ID) Then
+                If _FileZIP_DIN4000_DIN26100.Load(_Exists_ZIP_DIN4000_DIN26100.ID) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                     Return _FileZIP_DIN4000_DIN26100
                 Else
                     Return Nothing
@@ -902,8 +902,8 @@ Public Class clsToolFile
         ' VB and takes the same path. Otherwise both the named theme and "notThemeable" must
         ' resolve to an ID of 0 or more.
         If Theme <> "" Then
-            ThemeID = OBREREN.Global.ToolBox.DB.clsThemeBase.SearchID(Theme, OBREREN.Global.ToolBox.DB.clsThemeBase.ThemeSearchTyp.Name)
-            ThemeIDNotThemeable = OBREREN.Global.ToolBox.DB.clsThemeBase.SearchID("notThemeable", OBREREN.Global.ToolBox.DB.clsThemeBase.ThemeSearchTyp.Name)
+            ThemeID = clsThemeBase.SearchID(Theme, clsThemeBase.ThemeSearchTyp.Name)
+            ThemeIDNotThemeable = clsThemeBase.SearchID("notThemeable", clsThemeBase.ThemeSearchTyp.Name)
             ' A negative ID from either lookup ends the load with an error and a False result;
             ' there is no fallback to the unfiltered query.
             If ThemeID < 0 Or ThemeIDNotThemeable < 0 Then
@@ -987,7 +987,7 @@ Public Class clsToolFile
 
         ' Add signals failure with a negative result, mapped here to False. No Add... method
         ' updates the Exists_... entries. They change only when the list is loaded again.
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Solid_Template, clsToolFileBase.FileClass.Template, clsToolFileBase.SubFileClass.STEP_Solid_Template, Theme) < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Solid_Template, clsDefinition.FileClass.Template, clsDefinition.SubFileClass.STEP_Solid_Template, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -999,7 +999,7 @@ Public Class clsToolFile
         End If
         ' The 4003 variants differ from their plain counterparts only in the ...DIN4000
         ' SubFileClass; DocTyp and FileClass are shared.
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Solid_Template, clsToolFileBase.FileClass.Template, clsToolFileBase.SubFileClass.STEP_Solid_TemplateDIN4000, Theme) < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Solid_Template, clsDefinition.FileClass.Template, clsDefinition.SubFileClass.STEP_Solid_TemplateDIN4000, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1009,7 +1009,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Assembly_Template, clsToolFileBase.FileClass.Template, clsToolFileBase.SubFileClass.STEP_Assembly_Template, Theme) < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Assembly_Template, clsDefinition.FileClass.Template, clsDefinition.SubFileClass.STEP_Assembly_Template, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1019,7 +1019,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Assembly_Template, clsToolFileBase.FileClass.Template, clsToolFileBase.SubFileClass.STEP_Assembly_TemplateDIN4000, Theme) < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Assembly_Template, clsDefinition.FileClass.Template, clsDefinition.SubFileClass.STEP_Assembly_TemplateDIN4000, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1032,7 +1032,7 @@ Public Class clsToolFile
         End If
         ' _R stores SubFileClass PictureColorRisikoColor and _L stores PictureColorRisikoKurz. The
         ' gray pair follows the same pairing, and CheckFilesExist maps them back the same way.
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture, clsToolFileBase.FileClass.Picture, clsToolFileBase.SubFileClass.PictureColorRisikoColor, Theme) < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture, clsDefinition.FileClass.Picture, clsDefinition.SubFileClass.PictureColorRisikoColor, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1042,7 +1042,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture, clsToolFileBase.FileClass.Picture, clsToolFileBase.SubFileClass.PictureColorRisikoKurz, Theme) < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture, clsDefinition.FileClass.Picture, clsDefinition.SubFileClass.PictureColorRisikoKurz, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1053,7 +1053,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture, clsToolFileBase.FileClass.Picture, clsToolFileBase.SubFileClass.PictureGrayRisikoColor, Theme) < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture, clsDefinition.FileClass.Picture, clsDefinition.SubFileClass.PictureGrayRisikoColor, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1064,7 +1064,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture, clsToolFileBase.FileClass.Picture, clsToolFileBase.SubFileClass.PictureGrayRisikoKurz, Theme) < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture, clsDefinition.FileClass.Picture, clsDefinition.SubFileClass.PictureGrayRisikoKurz, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1078,7 +1078,7 @@ Public Class clsToolFile
 
         ' The OBJ kinds share DocTyp OBJ3DView and FileClass Viewing; only OBJ_Solid versus
         ' OBJ_Assembly separates them.
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.OBJ3DView, clsToolFileBase.FileClass.Viewing, clsToolFileBase.SubFileClass.OBJ_Solid, Theme) < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.OBJ3DView, clsDefinition.FileClass.Viewing, clsDefinition.SubFileClass.OBJ_Solid, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1089,7 +1089,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.OBJ3DView, clsToolFileBase.FileClass.Viewing, clsToolFileBase.SubFileClass.OBJ_Assembly, Theme) < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.OBJ3DView, clsDefinition.FileClass.Viewing, clsDefinition.SubFileClass.OBJ_Assembly, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1103,7 +1103,7 @@ Public Class clsToolFile
 
         ' Must stay DocTyp _3DViewing with STL_Solid, the triple CheckFilesExist reads into
         ' Exists_STL.
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DViewing, clsToolFileBase.FileClass.CAD_3D, clsToolFileBase.SubFileClass.STL_Solid, Theme) < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DViewing, clsDefinition.FileClass.CAD_3D, clsDefinition.SubFileClass.STL_Solid, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1116,7 +1116,7 @@ Public Class clsToolFile
 
         ' SAT kinds use DocTyp _3DBody; SAT_Solid versus SAT_Assembly decides between FileSAT and
         ' FileSATAssy.
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DBody, clsToolFileBase.FileClass.CAD_3D, clsToolFileBase.SubFileClass.SAT_Solid, Theme) < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DBody, clsDefinition.FileClass.CAD_3D, clsDefinition.SubFileClass.SAT_Solid, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1127,7 +1127,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DBody, clsToolFileBase.FileClass.CAD_3D, clsToolFileBase.SubFileClass.SAT_Assembly, Theme) < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DBody, clsDefinition.FileClass.CAD_3D, clsDefinition.SubFileClass.SAT_Assembly, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1141,7 +1141,7 @@ Public Class clsToolFile
 
         ' All six STEP kinds share DocTyp STEP_2DView and FileClass CAD_3D; only SubFileClass
         ' tells them apart.
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsToolFileBase.FileClass.CAD_3D, clsToolFileBase.SubFileClass.STEP_Solid, Theme) < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsDefinition.FileClass.CAD_3D, clsDefinition.SubFileClass.STEP_Solid, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1152,7 +1152,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsToolFileBase.FileClass.CAD_3D, clsToolFileBase.SubFileClass.STEP_SolidDIN4000, Theme) < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsDefinition.FileClass.CAD_3D, clsDefinition.SubFileClass.STEP_SolidDIN4000, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1163,7 +1163,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsToolFileBase.FileClass.CAD_3D, clsToolFileBase.SubFileClass.STEP_Assembly, Theme) < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsDefinition.FileClass.CAD_3D, clsDefinition.SubFileClass.STEP_Assembly, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1174,7 +1174,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsToolFileBase.FileClass.CAD_3D, clsToolFileBase.SubFileClass.STEP_AssemblyDIN4000, Theme) < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsDefinition.FileClass.CAD_3D, clsDefinition.SubFileClass.STEP_AssemblyDIN4000, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1185,7 +1185,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsToolFileBase.FileClass.CAD_3D, clsToolFileBase.SubFileClass.STEP_Solid_Assembly, Theme) < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsDefinition.FileClass.CAD_3D, clsDefinition.SubFileClass.STEP_Solid_Assembly, Theme) < 0 Then
             Return False
         End If
 
@@ -1197,7 +1197,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsToolFileBase.FileClass.CAD_3D, clsToolFileBase.SubFileClass.STEP_Solid_AssemblyDIN4000, Theme) < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsDefinition.FileClass.CAD_3D, clsDefinition.SubFileClass.STEP_Solid_AssemblyDIN4000, Theme) < 0 Then
             Return False
         End If
 
@@ -1214,7 +1214,7 @@ Public Class clsToolFile
         ' The Theme parameter is ignored. The file is always stored under "notThemeable", so a
         ' themed LoadList returns it for every theme. The same holds for all 3D picture, DXF,
         ' preview, PDF and PNG adders below.
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DImage, clsToolFileBase.FileClass.Picture, clsToolFileBase.SubFileClass._3D_Gif_Re, "notThemeable") < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DImage, clsDefinition.FileClass.Picture, clsDefinition.SubFileClass._3D_Gif_Re, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -1224,7 +1224,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DImage, clsToolFileBase.FileClass.Picture, clsToolFileBase.SubFileClass._3D_Gif_Li, "notThemeable") < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DImage, clsDefinition.FileClass.Picture, clsDefinition.SubFileClass._3D_Gif_Li, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -1237,7 +1237,7 @@ Public Class clsToolFile
         End If
         ' Stored with FileClass Picture under DocTyp Preview. CheckFilesExist reads it into
         ' Exists_3DPictureWEB, not the 2D preview entries.
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsToolFileBase.FileClass.Picture, clsToolFileBase.SubFileClass.PictureWEB_Preview_Color, "notThemeable") < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsDefinition.FileClass.Picture, clsDefinition.SubFileClass.PictureWEB_Preview_Color, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -1247,7 +1247,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsToolFileBase.FileClass.Picture, clsToolFileBase.SubFileClass.Preview_ColorPrintOnDemand, "notThemeable") < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsDefinition.FileClass.Picture, clsDefinition.SubFileClass.Preview_ColorPrintOnDemand, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -1257,7 +1257,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsToolFileBase.FileClass.Picture, clsToolFileBase.SubFileClass.PictureGrayRisikoPreviewPoD, "notThemeable") < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsDefinition.FileClass.Picture, clsDefinition.SubFileClass.PictureGrayRisikoPreviewPoD, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -1269,7 +1269,7 @@ Public Class clsToolFile
             Exit Function
         End If
         ' Of the three kinds that use SubFileClass DXF, DocTyp _2DView makes this one Exists_Dxf.
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._2DView, clsToolFileBase.FileClass._2D, clsToolFileBase.SubFileClass.DXF, "notThemeable") < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._2DView, clsDefinition.FileClass._2D, clsDefinition.SubFileClass.DXF, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -1279,7 +1279,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._2DView, clsToolFileBase.FileClass._2D, clsToolFileBase.SubFileClass.DXF_BMG, "notThemeable") < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._2DView, clsDefinition.FileClass._2D, clsDefinition.SubFileClass.DXF_BMG, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -1291,7 +1291,7 @@ Public Class clsToolFile
         End If
         ' FileClass _2D separates this preview from the Picture-class previews that share DocTyp
         ' Preview.
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsToolFileBase.FileClass._2D, clsToolFileBase.SubFileClass.PreviewPicture, "notThemeable") < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsDefinition.FileClass._2D, clsDefinition.SubFileClass.PreviewPicture, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -1301,7 +1301,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsToolFileBase.FileClass._2D, clsToolFileBase.SubFileClass.PreviewPicture_ThumbPreview, "notThemeable") < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsDefinition.FileClass._2D, clsDefinition.SubFileClass.PreviewPicture_ThumbPreview, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -1314,7 +1314,7 @@ Public Class clsToolFile
         End If
 
         ' SubFileClass PDF_MMTQ_Korrektur is what CheckFilesExist reads into Exists_PDF.
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.PDF, clsToolFileBase.FileClass._2D, clsToolFileBase.SubFileClass.PDF_MMTQ_Korrektur, "notThemeable") < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.PDF, clsDefinition.FileClass._2D, clsDefinition.SubFileClass.PDF_MMTQ_Korrektur, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -1328,7 +1328,7 @@ Public Class clsToolFile
 
         ' SubFileClass DXF with DocTyp PDF. The DocTyp makes CheckFilesExist file this under
         ' Exists_PDFOrig and not Exists_Dxf, so it must stay PDF.
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.PDF, clsToolFileBase.FileClass._2D, clsToolFileBase.SubFileClass.DXF, "notThemeable") < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.PDF, clsDefinition.FileClass._2D, clsDefinition.SubFileClass.DXF, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -1340,7 +1340,7 @@ Public Class clsToolFile
         End If
 
         ' DocTyp Preview with SubFileClass PDF_PNG becomes Exists_PNG_PDF.
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsToolFileBase.FileClass._2D, clsToolFileBase.SubFileClass.PDF_PNG, "notThemeable") < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsDefinition.FileClass._2D, clsDefinition.SubFileClass.PDF_PNG, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -1354,7 +1354,7 @@ Public Class clsToolFile
 
         ' SubFileClass DXF with DocTyp Preview becomes Exists_PNGOrig. Changing either value moves
         ' the file to another entry.
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsToolFileBase.FileClass._2D, clsToolFileBase.SubFileClass.DXF, "notThemeable") < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsDefinition.FileClass._2D, clsDefinition.SubFileClass.DXF, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -1367,7 +1367,7 @@ Public Class clsToolFile
         End If
 
         ' Unlike the 2D kinds above, the DIN4000 adders keep the caller's Theme.
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.xmlDIN400, clsToolFileBase.FileClass.Miscellaneous, clsToolFileBase.SubFileClass.Miscellaneous_XML_DIN4000, Theme) < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.xmlDIN400, clsDefinition.FileClass.Miscellaneous, clsDefinition.SubFileClass.Miscellaneous_XML_DIN4000, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1378,7 +1378,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Zip, clsToolFileBase.FileClass.Miscellaneous, clsToolFileBase.SubFileClass.Miscellaneous_ZIP_DIN4000_SIMPLE, Theme) < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Zip, clsDefinition.FileClass.Miscellaneous, clsDefinition.SubFileClass.Miscellaneous_ZIP_DIN4000_SIMPLE, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1390,7 +1390,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Zip, clsToolFileBase.FileClass.Miscellaneous, clsToolFileBase.SubFileClass.Miscellaneous_ZIP_DIN4000_DIN26100, Theme) < 0 Then
+        If Add(FilePath, _ifk_tblDocumentID, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Zip, clsDefinition.FileClass.Miscellaneous, clsDefinition.SubFileClass.Miscellaneous_ZIP_DIN4000_DIN26100, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1404,7 +1404,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Solid_Template, clsToolFileBase.FileClass.Template, clsToolFileBase.SubFileClass.STEP_Solid_Template, Theme) < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Solid_Template, clsDefinition.FileClass.Template, clsDefinition.SubFileClass.STEP_Solid_Template, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1414,7 +1414,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Solid_Template, clsToolFileBase.FileClass.Template, clsToolFileBase.SubFileClass.STEP_Solid_TemplateDIN4000, Theme) < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Solid_Template, clsDefinition.FileClass.Template, clsDefinition.SubFileClass.STEP_Solid_TemplateDIN4000, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1424,7 +1424,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Assembly_Template, clsToolFileBase.FileClass.Template, clsToolFileBase.SubFileClass.STEP_Assembly_Template, Theme) < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Assembly_Template, clsDefinition.FileClass.Template, clsDefinition.SubFileClass.STEP_Assembly_Template, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1434,7 +1434,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Assembly_Template, clsToolFileBase.FileClass.Template, clsToolFileBase.SubFileClass.STEP_Assembly_TemplateDIN4000, Theme) < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Assembly_Template, clsDefinition.FileClass.Template, clsDefinition.SubFileClass.STEP_Assembly_TemplateDIN4000, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1445,7 +1445,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture, clsToolFileBase.FileClass.Picture, clsToolFileBase.SubFileClass.PictureColorRisikoColor, Theme) < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture, clsDefinition.FileClass.Picture, clsDefinition.SubFileClass.PictureColorRisikoColor, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1455,7 +1455,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture, clsToolFileBase.FileClass.Picture, clsToolFileBase.SubFileClass.PictureColorRisikoKurz, Theme) < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture, clsDefinition.FileClass.Picture, clsDefinition.SubFileClass.PictureColorRisikoKurz, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1465,7 +1465,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture, clsToolFileBase.FileClass.Picture, clsToolFileBase.SubFileClass.PictureGrayRisikoColor, Theme) < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture, clsDefinition.FileClass.Picture, clsDefinition.SubFileClass.PictureGrayRisikoColor, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1475,7 +1475,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture, clsToolFileBase.FileClass.Picture, clsToolFileBase.SubFileClass.PictureGrayRisikoKurz, Theme) < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture, clsDefinition.FileClass.Picture, clsDefinition.SubFileClass.PictureGrayRisikoKurz, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1487,7 +1487,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.OBJ3DView, clsToolFileBase.FileClass.Viewing, clsToolFileBase.SubFileClass.OBJ_Solid, Theme) < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.OBJ3DView, clsDefinition.FileClass.Viewing, clsDefinition.SubFileClass.OBJ_Solid, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1498,7 +1498,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.OBJ3DView, clsToolFileBase.FileClass.Viewing, clsToolFileBase.SubFileClass.OBJ_Assembly, Theme) < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.OBJ3DView, clsDefinition.FileClass.Viewing, clsDefinition.SubFileClass.OBJ_Assembly, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1510,7 +1510,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DViewing, clsToolFileBase.FileClass.CAD_3D, clsToolFileBase.SubFileClass.STL_Solid, Theme) < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DViewing, clsDefinition.FileClass.CAD_3D, clsDefinition.SubFileClass.STL_Solid, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1521,7 +1521,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DBody, clsToolFileBase.FileClass.CAD_3D, clsToolFileBase.SubFileClass.SAT_Solid, Theme) < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DBody, clsDefinition.FileClass.CAD_3D, clsDefinition.SubFileClass.SAT_Solid, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1532,7 +1532,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DBody, clsToolFileBase.FileClass.CAD_3D, clsToolFileBase.SubFileClass.SAT_Assembly, Theme) < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DBody, clsDefinition.FileClass.CAD_3D, clsDefinition.SubFileClass.SAT_Assembly, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1543,7 +1543,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsToolFileBase.FileClass.CAD_3D, clsToolFileBase.SubFileClass.STEP_Solid, Theme) < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsDefinition.FileClass.CAD_3D, clsDefinition.SubFileClass.STEP_Solid, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1554,7 +1554,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsToolFileBase.FileClass.CAD_3D, clsToolFileBase.SubFileClass.STEP_SolidDIN4000, Theme) < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsDefinition.FileClass.CAD_3D, clsDefinition.SubFileClass.STEP_SolidDIN4000, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1565,7 +1565,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsToolFileBase.FileClass.CAD_3D, clsToolFileBase.SubFileClass.STEP_Assembly, Theme) < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsDefinition.FileClass.CAD_3D, clsDefinition.SubFileClass.STEP_Assembly, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1576,7 +1576,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsToolFileBase.FileClass.CAD_3D, clsToolFileBase.SubFileClass.STEP_AssemblyDIN4000, Theme) < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsDefinition.FileClass.CAD_3D, clsDefinition.SubFileClass.STEP_AssemblyDIN4000, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1587,7 +1587,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsToolFileBase.FileClass.CAD_3D, clsToolFileBase.SubFileClass.STEP_Solid_Assembly, Theme) < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsDefinition.FileClass.CAD_3D, clsDefinition.SubFileClass.STEP_Solid_Assembly, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1597,7 +1597,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsToolFileBase.FileClass.CAD_3D, clsToolFileBase.SubFileClass.STEP_Solid_AssemblyDIN4000, Theme) < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsDefinition.FileClass.CAD_3D, clsDefinition.SubFileClass.STEP_Solid_AssemblyDIN4000, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1611,7 +1611,7 @@ Public Class clsToolFile
             Exit Function
         End If
         ' Theme is ignored here too; the file goes under "notThemeable".
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DImage, clsToolFileBase.FileClass.Picture, clsToolFileBase.SubFileClass._3D_Gif_Re, "notThemeable") < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DImage, clsDefinition.FileClass.Picture, clsDefinition.SubFileClass._3D_Gif_Re, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -1621,7 +1621,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DImage, clsToolFileBase.FileClass.Picture, clsToolFileBase.SubFileClass._3D_Gif_Li, "notThemeable") < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DImage, clsDefinition.FileClass.Picture, clsDefinition.SubFileClass._3D_Gif_Li, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -1631,7 +1631,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsToolFileBase.FileClass.Picture, clsToolFileBase.SubFileClass.PictureWEB_Preview_Color, "notThemeable") < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsDefinition.FileClass.Picture, clsDefinition.SubFileClass.PictureWEB_Preview_Color, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -1641,7 +1641,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsToolFileBase.FileClass.Picture, clsToolFileBase.SubFileClass.Preview_ColorPrintOnDemand, "notThemeable") < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsDefinition.FileClass.Picture, clsDefinition.SubFileClass.Preview_ColorPrintOnDemand, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -1651,7 +1651,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsToolFileBase.FileClass.Picture, clsToolFileBase.SubFileClass.PictureGrayRisikoPreviewPoD, "notThemeable") < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsDefinition.FileClass.Picture, clsDefinition.SubFileClass.PictureGrayRisikoPreviewPoD, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -1661,7 +1661,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._2DView, clsToolFileBase.FileClass._2D, clsToolFileBase.SubFileClass.DXF, "notThemeable") < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._2DView, clsDefinition.FileClass._2D, clsDefinition.SubFileClass.DXF, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -1671,7 +1671,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._2DView, clsToolFileBase.FileClass._2D, clsToolFileBase.SubFileClass.DXF_BMG, "notThemeable") < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._2DView, clsDefinition.FileClass._2D, clsDefinition.SubFileClass.DXF_BMG, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -1681,7 +1681,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsToolFileBase.FileClass._2D, clsToolFileBase.SubFileClass.PreviewPicture, "notThemeable") < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsDefinition.FileClass._2D, clsDefinition.SubFileClass.PreviewPicture, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -1691,7 +1691,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsToolFileBase.FileClass._2D, clsToolFileBase.SubFileClass.PreviewPicture_ThumbPreview, "notThemeable") < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsDefinition.FileClass._2D, clsDefinition.SubFileClass.PreviewPicture_ThumbPreview, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -1701,7 +1701,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.PDF, clsToolFileBase.FileClass._2D, clsToolFileBase.SubFileClass.PDF_MMTQ_Korrektur, "notThemeable") < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.PDF, clsDefinition.FileClass._2D, clsDefinition.SubFileClass.PDF_MMTQ_Korrektur, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -1712,7 +1712,7 @@ Public Class clsToolFile
             Exit Function
         End If
         ' Same SubFileClass DXF with DocTyp PDF as the path overload, read back as Exists_PDFOrig.
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.PDF, clsToolFileBase.FileClass._2D, clsToolFileBase.SubFileClass.DXF, "notThemeable") < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.PDF, clsDefinition.FileClass._2D, clsDefinition.SubFileClass.DXF, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -1722,7 +1722,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsToolFileBase.FileClass._2D, clsToolFileBase.SubFileClass.PDF_PNG, "notThemeable") < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsDefinition.FileClass._2D, clsDefinition.SubFileClass.PDF_PNG, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -1734,7 +1734,7 @@ Public Class clsToolFile
         End If
         ' Same SubFileClass DXF with DocTyp Preview as the path overload, read back as
         ' Exists_PNGOrig.
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsToolFileBase.FileClass._2D, clsToolFileBase.SubFileClass.DXF, "notThemeable") < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsDefinition.FileClass._2D, clsDefinition.SubFileClass.DXF, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -1744,7 +1744,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.xmlDIN400, clsToolFileBase.FileClass.Miscellaneous, clsToolFileBase.SubFileClass.Miscellaneous_XML_DIN4000, Theme) < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.xmlDIN400, clsDefinition.FileClass.Miscellaneous, clsDefinition.SubFileClass.Miscellaneous_XML_DIN4000, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1754,7 +1754,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.xmlDIN400, clsToolFileBase.FileClass.Miscellaneous, clsToolFileBase.SubFileClass.Miscellaneous_ZIP_DIN4000_SIMPLE, Theme) < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.xmlDIN400, clsDefinition.FileClass.Miscellaneous, clsDefinition.SubFileClass.Miscellaneous_ZIP_DIN4000_SIMPLE, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1764,7 +1764,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.xmlDIN400, clsToolFileBase.FileClass.Miscellaneous, clsToolFileBase.SubFileClass.Miscellaneous_ZIP_DIN4000_DIN26100, Theme) < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.xmlDIN400, clsDefinition.FileClass.Miscellaneous, clsDefinition.SubFileClass.Miscellaneous_ZIP_DIN4000_DIN26100, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1778,7 +1778,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Solid_Template, clsToolFileBase.FileClass.Template, clsToolFileBase.SubFileClass.STEP_Solid_Template, Theme) < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Solid_Template, clsDefinition.FileClass.Template, clsDefinition.SubFileClass.STEP_Solid_Template, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1788,7 +1788,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Solid_Template, clsToolFileBase.FileClass.Template, clsToolFileBase.SubFileClass.STEP_Solid_TemplateDIN4000, Theme) < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Solid_Template, clsDefinition.FileClass.Template, clsDefinition.SubFileClass.STEP_Solid_TemplateDIN4000, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1798,7 +1798,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Assembly_Template, clsToolFileBase.FileClass.Template, clsToolFileBase.SubFileClass.STEP_Assembly_Template, Theme) < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Assembly_Template, clsDefinition.FileClass.Template, clsDefinition.SubFileClass.STEP_Assembly_Template, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1808,7 +1808,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Assembly_Template, clsToolFileBase.FileClass.Template, clsToolFileBase.SubFileClass.STEP_Assembly_TemplateDIN4000, Theme) < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Assembly_Template, clsDefinition.FileClass.Template, clsDefinition.SubFileClass.STEP_Assembly_TemplateDIN4000, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1819,7 +1819,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture, clsToolFileBase.FileClass.Picture, clsToolFileBase.SubFileClass.PictureColorRisikoColor, Theme) < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture, clsDefinition.FileClass.Picture, clsDefinition.SubFileClass.PictureColorRisikoColor, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1829,7 +1829,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture, clsToolFileBase.FileClass.Picture, clsToolFileBase.SubFileClass.PictureColorRisikoKurz, Theme) < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture, clsDefinition.FileClass.Picture, clsDefinition.SubFileClass.PictureColorRisikoKurz, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1839,7 +1839,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture, clsToolFileBase.FileClass.Picture, clsToolFileBase.SubFileClass.PictureGrayRisikoColor, Theme) < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture, clsDefinition.FileClass.Picture, clsDefinition.SubFileClass.PictureGrayRisikoColor, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1849,7 +1849,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture, clsToolFileBase.FileClass.Picture, clsToolFileBase.SubFileClass.PictureGrayRisikoKurz, Theme) < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture, clsDefinition.FileClass.Picture, clsDefinition.SubFileClass.PictureGrayRisikoKurz, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1861,7 +1861,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.OBJ3DView, clsToolFileBase.FileClass.Viewing, clsToolFileBase.SubFileClass.OBJ_Solid, Theme) < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.OBJ3DView, clsDefinition.FileClass.Viewing, clsDefinition.SubFileClass.OBJ_Solid, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1872,7 +1872,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.OBJ3DView, clsToolFileBase.FileClass.Viewing, clsToolFileBase.SubFileClass.OBJ_Assembly, Theme) < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.OBJ3DView, clsDefinition.FileClass.Viewing, clsDefinition.SubFileClass.OBJ_Assembly, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1884,7 +1884,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DViewing, clsToolFileBase.FileClass.CAD_3D, clsToolFileBase.SubFileClass.STL_Solid, Theme) < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DViewing, clsDefinition.FileClass.CAD_3D, clsDefinition.SubFileClass.STL_Solid, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1895,7 +1895,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DBody, clsToolFileBase.FileClass.CAD_3D, clsToolFileBase.SubFileClass.SAT_Solid, Theme) < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DBody, clsDefinition.FileClass.CAD_3D, clsDefinition.SubFileClass.SAT_Solid, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1906,7 +1906,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DBody, clsToolFileBase.FileClass.CAD_3D, clsToolFileBase.SubFileClass.SAT_Assembly, Theme) < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DBody, clsDefinition.FileClass.CAD_3D, clsDefinition.SubFileClass.SAT_Assembly, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1917,7 +1917,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsToolFileBase.FileClass.CAD_3D, clsToolFileBase.SubFileClass.STEP_Solid, Theme) < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsDefinition.FileClass.CAD_3D, clsDefinition.SubFileClass.STEP_Solid, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1928,7 +1928,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsToolFileBase.FileClass.CAD_3D, clsToolFileBase.SubFileClass.STEP_SolidDIN4000, Theme) < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsDefinition.FileClass.CAD_3D, clsDefinition.SubFileClass.STEP_SolidDIN4000, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1939,7 +1939,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsToolFileBase.FileClass.CAD_3D, clsToolFileBase.SubFileClass.STEP_Assembly, Theme) < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsDefinition.FileClass.CAD_3D, clsDefinition.SubFileClass.STEP_Assembly, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1950,7 +1950,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsToolFileBase.FileClass.CAD_3D, clsToolFileBase.SubFileClass.STEP_AssemblyDIN4000, Theme) < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsDefinition.FileClass.CAD_3D, clsDefinition.SubFileClass.STEP_AssemblyDIN4000, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1961,7 +1961,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsToolFileBase.FileClass.CAD_3D, clsToolFileBase.SubFileClass.STEP_Solid_Assembly, Theme) < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsDefinition.FileClass.CAD_3D, clsDefinition.SubFileClass.STEP_Solid_Assembly, Theme) < 0 Then
             Return False
         End If
 
@@ -1972,7 +1972,7 @@ Public Class clsToolFile
             Exit Function
         End If
 
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsToolFileBase.FileClass.CAD_3D, clsToolFileBase.SubFileClass.STEP_Solid_AssemblyDIN4000, Theme) < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView, clsDefinition.FileClass.CAD_3D, clsDefinition.SubFileClass.STEP_Solid_AssemblyDIN4000, Theme) < 0 Then
             Return False
         End If
 
@@ -1987,7 +1987,7 @@ Public Class clsToolFile
             Exit Function
         End If
         ' Theme is ignored; stored under "notThemeable".
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DImage, clsToolFileBase.FileClass.Picture, clsToolFileBase.SubFileClass._3D_Gif_Re, "notThemeable") < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DImage, clsDefinition.FileClass.Picture, clsDefinition.SubFileClass._3D_Gif_Re, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -1997,7 +1997,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DImage, clsToolFileBase.FileClass.Picture, clsToolFileBase.SubFileClass._3D_Gif_Li, "notThemeable") < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DImage, clsDefinition.FileClass.Picture, clsDefinition.SubFileClass._3D_Gif_Li, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -2007,7 +2007,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsToolFileBase.FileClass.Picture, clsToolFileBase.SubFileClass.PictureWEB_Preview_Color, "notThemeable") < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsDefinition.FileClass.Picture, clsDefinition.SubFileClass.PictureWEB_Preview_Color, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -2017,7 +2017,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsToolFileBase.FileClass.Picture, clsToolFileBase.SubFileClass.Preview_ColorPrintOnDemand, "notThemeable") < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsDefinition.FileClass.Picture, clsDefinition.SubFileClass.Preview_ColorPrintOnDemand, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -2027,7 +2027,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsToolFileBase.FileClass.Picture, clsToolFileBase.SubFileClass.PictureGrayRisikoPreviewPoD, "notThemeable") < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsDefinition.FileClass.Picture, clsDefinition.SubFileClass.PictureGrayRisikoPreviewPoD, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -2038,7 +2038,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._2DView, clsToolFileBase.FileClass._2D, clsToolFileBase.SubFileClass.DXF, "notThemeable") < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._2DView, clsDefinition.FileClass._2D, clsDefinition.SubFileClass.DXF, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -2048,7 +2048,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._2DView, clsToolFileBase.FileClass._2D, clsToolFileBase.SubFileClass.DXF_BMG, "notThemeable") < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._2DView, clsDefinition.FileClass._2D, clsDefinition.SubFileClass.DXF_BMG, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -2058,7 +2058,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsToolFileBase.FileClass._2D, clsToolFileBase.SubFileClass.PreviewPicture, "notThemeable") < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsDefinition.FileClass._2D, clsDefinition.SubFileClass.PreviewPicture, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -2068,7 +2068,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsToolFileBase.FileClass._2D, clsToolFileBase.SubFileClass.PreviewPicture_ThumbPreview, "notThemeable") < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsDefinition.FileClass._2D, clsDefinition.SubFileClass.PreviewPicture_ThumbPreview, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -2078,7 +2078,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.PDF, clsToolFileBase.FileClass._2D, clsToolFileBase.SubFileClass.PDF_MMTQ_Korrektur, "notThemeable") < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.PDF, clsDefinition.FileClass._2D, clsDefinition.SubFileClass.PDF_MMTQ_Korrektur, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -2089,7 +2089,7 @@ Public Class clsToolFile
             Exit Function
         End If
         ' DocTyp PDF with SubFileClass DXF, read back as Exists_PDFOrig.
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.PDF, clsToolFileBase.FileClass._2D, clsToolFileBase.SubFileClass.DXF, "notThemeable") < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.PDF, clsDefinition.FileClass._2D, clsDefinition.SubFileClass.DXF, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -2099,7 +2099,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsToolFileBase.FileClass._2D, clsToolFileBase.SubFileClass.PDF_PNG, "notThemeable") < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsDefinition.FileClass._2D, clsDefinition.SubFileClass.PDF_PNG, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -2110,7 +2110,7 @@ Public Class clsToolFile
             Exit Function
         End If
         ' DocTyp Preview with SubFileClass DXF, read back as Exists_PNGOrig.
-        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsToolFileBase.FileClass._2D, clsToolFileBase.SubFileClass.DXF, "notThemeable") < 0 Then
+        If Add(theMemoryStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview, clsDefinition.FileClass._2D, clsDefinition.SubFileClass.DXF, "notThemeable") < 0 Then
             Return False
         End If
         Return True
@@ -2138,135 +2138,135 @@ Public Class clsToolFile
             ' does not decide which entry a row lands in. CShort throws InvalidCastException for a
             ' DBNull in any of the three columns. When called from LoadListFromDatabase, that ends
             ' in its Catch and the load returns False.
-            If CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass.CAD_3D AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.STEP_Solid Then
+            If CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass.CAD_3D AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.STEP_Solid Then
                 ' An entry already set holds a newer row of this kind, so this older row is
                 ' skipped.
                 If _Exists_STEP.Exists = True Then Continue For
                 _Exists_STEP.Exists = True
                 _Exists_STEP.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass.CAD_3D AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.STEP_Assembly Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass.CAD_3D AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.STEP_Assembly Then
                 If _Exists_STEP_Assembly.Exists = True Then Continue For
                 _Exists_STEP_Assembly.Exists = True
                 _Exists_STEP_Assembly.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass.CAD_3D AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.STEP_SolidDIN4000 Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass.CAD_3D AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.STEP_SolidDIN4000 Then
                 If _Exists_STEP4003.Exists = True Then Continue For
                 _Exists_STEP4003.Exists = True
                 _Exists_STEP4003.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass.CAD_3D AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.STEP_AssemblyDIN4000 Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass.CAD_3D AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.STEP_AssemblyDIN4000 Then
                 If _Exists_STEP_Assembly4003.Exists = True Then Continue For
                 _Exists_STEP_Assembly4003.Exists = True
                 _Exists_STEP_Assembly4003.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass.CAD_3D AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.STEP_Solid_Assembly Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass.CAD_3D AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.STEP_Solid_Assembly Then
                 If _Exists_STEP_Assembly_Solid.Exists = True Then Continue For
                 _Exists_STEP_Assembly_Solid.Exists = True
                 _Exists_STEP_Assembly_Solid.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass.CAD_3D AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.STEP_Solid_AssemblyDIN4000 Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_2DView AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass.CAD_3D AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.STEP_Solid_AssemblyDIN4000 Then
                 If _Exists_STEP_Assembly_Solid4003.Exists = True Then Continue For
                 _Exists_STEP_Assembly_Solid4003.Exists = True
                 _Exists_STEP_Assembly_Solid4003.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DBody AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass.CAD_3D AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.SAT_Solid Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DBody AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass.CAD_3D AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.SAT_Solid Then
                 If _Exists_SAT_Solid.Exists = True Then Continue For
                 _Exists_SAT_Solid.Exists = True
                 _Exists_SAT_Solid.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DBody AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass.CAD_3D AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.SAT_Assembly Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DBody AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass.CAD_3D AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.SAT_Assembly Then
                 If _Exists_SAT_Assembly.Exists = True Then Continue For
                 _Exists_SAT_Assembly.Exists = True
                 _Exists_SAT_Assembly.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DViewing AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass.CAD_3D AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.STL_Solid Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DViewing AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass.CAD_3D AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.STL_Solid Then
                 If _Exists_STL.Exists = True Then Continue For
                 _Exists_STL.Exists = True
                 _Exists_STL.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass.Picture AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.PictureColorRisikoColor Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass.Picture AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.PictureColorRisikoColor Then
                 If _Exists_PictureColor_R.Exists = True Then Continue For
                 _Exists_PictureColor_R.Exists = True
                 _Exists_PictureColor_R.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass.Picture AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.PictureColorRisikoKurz Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass.Picture AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.PictureColorRisikoKurz Then
                 If _Exists_PictureColor_L.Exists = True Then Continue For
                 _Exists_PictureColor_L.Exists = True
                 _Exists_PictureColor_L.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass.Picture AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.PictureGrayRisikoColor Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass.Picture AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.PictureGrayRisikoColor Then
                 If _Exists_PictureGray_R.Exists = True Then Continue For
                 _Exists_PictureGray_R.Exists = True
                 _Exists_PictureGray_R.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass.Picture AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.PictureGrayRisikoKurz Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.DocPicture AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass.Picture AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.PictureGrayRisikoKurz Then
                 If _Exists_PictureGray_L.Exists = True Then Continue For
                 _Exists_PictureGray_L.Exists = True
                 _Exists_PictureGray_L.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.OBJ3DView AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass.Viewing AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.OBJ_Solid Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.OBJ3DView AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass.Viewing AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.OBJ_Solid Then
                 If _Exists_Viewing_OBJ_Solid.Exists = True Then Continue For
                 _Exists_Viewing_OBJ_Solid.Exists = True
                 _Exists_Viewing_OBJ_Solid.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.OBJ3DView AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass.Viewing AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.OBJ_Assembly Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.OBJ3DView AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass.Viewing AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.OBJ_Assembly Then
                 If _Exists_Viewing_OBJ_Assembly.Exists = True Then Continue For
                 _Exists_Viewing_OBJ_Assembly.Exists = True
                 _Exists_Viewing_OBJ_Assembly.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Solid_Template AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass.Template AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.STEP_Solid_Template Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Solid_Template AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass.Template AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.STEP_Solid_Template Then
                 If _Exists_TemplateSolid.Exists = True Then Continue For
                 _Exists_TemplateSolid.Exists = True
                 _Exists_TemplateSolid.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Solid_Template AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass.Template AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.STEP_Solid_TemplateDIN4000 Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Solid_Template AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass.Template AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.STEP_Solid_TemplateDIN4000 Then
                 If _Exists_TemplateSolid4003.Exists = True Then Continue For
                 _Exists_TemplateSolid4003.Exists = True
                 _Exists_TemplateSolid4003.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Assembly_Template AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass.Template AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.STEP_Assembly_Template Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Assembly_Template AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass.Template AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.STEP_Assembly_Template Then
                 If _Exists_TemplateAssembly.Exists = True Then Continue For
                 _Exists_TemplateAssembly.Exists = True
                 _Exists_TemplateAssembly.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Assembly_Template AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass.Template AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.STEP_Assembly_TemplateDIN4000 Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.STEP_Assembly_Template AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass.Template AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.STEP_Assembly_TemplateDIN4000 Then
                 If _Exists_TemplateAssembly4003.Exists = True Then Continue For
                 _Exists_TemplateAssembly4003.Exists = True
                 _Exists_TemplateAssembly4003.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DImage AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass.Picture AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass._3D_Gif_Re Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DImage AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass.Picture AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass._3D_Gif_Re Then
                 If _Exists_3DGif_Re.Exists = True Then Continue For
                 _Exists_3DGif_Re.Exists = True
                 _Exists_3DGif_Re.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DImage AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass.Picture AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass._3D_Gif_Li Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._3DImage AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass.Picture AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass._3D_Gif_Li Then
                 If _Exists_3DGif_Li.Exists = True Then Continue For
                 _Exists_3DGif_Li.Exists = True
                 _Exists_3DGif_Li.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass.Picture AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.PictureWEB_Preview_Color Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass.Picture AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.PictureWEB_Preview_Color Then
                 If _Exists_3DPictureWEB.Exists = True Then Continue For
                 _Exists_3DPictureWEB.Exists = True
                 _Exists_3DPictureWEB.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass.Picture AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.Preview_ColorPrintOnDemand Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass.Picture AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.Preview_ColorPrintOnDemand Then
                 If _Exists_3DPictureColorPoD.Exists = True Then Continue For
                 _Exists_3DPictureColorPoD.Exists = True
                 _Exists_3DPictureColorPoD.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass.Picture AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.PictureGrayRisikoPreviewPoD Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass.Picture AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.PictureGrayRisikoPreviewPoD Then
                 If _Exists_3DPictureGrayPoD.Exists = True Then Continue For
                 _Exists_3DPictureGrayPoD.Exists = True
                 _Exists_3DPictureGrayPoD.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._2DView AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass._2D AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.DXF Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._2DView AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass._2D AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.DXF Then
                 If _Exists_Dxf.Exists = True Then Continue For
                 _Exists_Dxf.Exists = True
                 _Exists_Dxf.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._2DView AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass._2D AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.DXF_BMG Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp._2DView AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass._2D AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.DXF_BMG Then
                 If _Exists_Dxf_BMG.Exists = True Then Continue For
                 _Exists_Dxf_BMG.Exists = True
                 _Exists_Dxf_BMG.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass._2D AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.PreviewPicture Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass._2D AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.PreviewPicture Then
                 If _Exists_Preview.Exists = True Then Continue For
                 _Exists_Preview.Exists = True
                 _Exists_Preview.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass._2D AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.PreviewPicture_ThumbPreview Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass._2D AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.PreviewPicture_ThumbPreview Then
                 If _Exists_Preview_Thumb.Exists = True Then Continue For
                 _Exists_Preview_Thumb.Exists = True
                 _Exists_Preview_Thumb.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.PDF AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass._2D AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.PDF_MMTQ_Korrektur Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.PDF AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass._2D AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.PDF_MMTQ_Korrektur Then
                 If _Exists_PDF.Exists = True Then Continue For
                 _Exists_PDF.Exists = True
                 _Exists_PDF.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.PDF AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass._2D AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.DXF Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.PDF AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass._2D AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.DXF Then
                 ' PDFOrig, PNGOrig and Dxf all carry SubFileClass DXF with FileClass _2D. Only
                 ' DocTyp (PDF, Preview, _2DView) tells them apart here.
                 If _Exists_PDFOrig.Exists = True Then Continue For
                 _Exists_PDFOrig.Exists = True
                 _Exists_PDFOrig.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass._2D AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.PDF_PNG Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass._2D AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.PDF_PNG Then
                 If _Exists_PNG_PDF.Exists = True Then Continue For
                 _Exists_PNG_PDF.Exists = True
                 _Exists_PNG_PDF.ID = CInt(theRow.Item("tblToolFileID"))
-            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview AndAlso CShort(theRow.Item("FileClass")) = clsToolFileBase.FileClass._2D AndAlso CShort(theRow.Item("FileSubClass")) = clsToolFileBase.SubFileClass.DXF Then
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Preview AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass._2D AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.DXF Then
                 If _Exists_PNGOrig.Exists = True Then Continue For
                 _Exists_PNGOrig.Exists = True
                 _Exists_PNGOrig.ID = CInt(theRow.Item("tblToolFileID"))

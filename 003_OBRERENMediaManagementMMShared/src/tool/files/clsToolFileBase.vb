@@ -141,7 +141,7 @@ Public Class clsToolFileBase
         Return intReturn
     End Function
 
-    Public Function Add(ByVal FullPath As String, ByVal DocID As Integer, ByVal DocTyp As Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp, ByVal FileClass As clsDefinition.FileClass, ByVal SubFileClass As clsDefinition.SubFileClass, ByVal ThemeName As String, ByVal RevisionsPflicht As Boolean, ByVal Compressed As Boolean) As Integer
+    Public Function Add(ByVal FullPath As String, ByVal DocID As Integer, ByVal DocTyp As Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp, ByVal FileClass As clsDefinition.FileClass, ByVal SubFileClass As clsDefinition.SubFileClass, ByVal ThemeName As String, Optional ByVal RevisionsPflicht As Boolean = False, Optional ByVal Compressed As Boolean = False) As Integer
         Dim intReturn As Integer = -1
         Try
             Dim FiFile As New FileInfo(FullPath)
@@ -156,7 +156,7 @@ Public Class clsToolFileBase
         Return intReturn
     End Function
 
-    Public Function Add(ByVal File As FileStream, ByVal FileName As String, ByVal DocID As Integer, ByVal Extension As String, ByVal DocTyp As Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp, ByVal FileClass As clsDefinition.FileClass, ByVal SubFileClass As clsDefinition.SubFileClass, ByVal ThemeName As String, ByVal RevisionsPflicht As Boolean, ByVal Compressed As Boolean) As Integer
+    Public Function Add(ByVal File As FileStream, ByVal FileName As String, ByVal DocID As Integer, ByVal Extension As String, ByVal DocTyp As Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp, ByVal FileClass As clsDefinition.FileClass, ByVal SubFileClass As clsDefinition.SubFileClass, ByVal ThemeName As String, Optional ByVal RevisionsPflicht As Boolean = False, Optional ByVal Compressed As Boolean = False) As Integer
         Dim intReturn As Integer = -1
         Try
             intReturn = Add(OBREREN.Global.ToolBox.Functions.FileHelper.FileStreamToByte(File), FileName, DocID, Extension, DocTyp, FileClass, SubFileClass, ThemeName, RevisionsPflicht, Compressed)
@@ -167,7 +167,7 @@ Public Class clsToolFileBase
         Return intReturn
     End Function
 
-    Public Function Add(ByVal MemoryStream As MemoryStream, ByVal FileName As String, ByVal DocID As Integer, ByVal Extension As String, ByVal DocTyp As Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp, ByVal FileClass As clsDefinition.FileClass, ByVal SubFileClass As clsDefinition.SubFileClass, ByVal ThemeName As String, ByVal RevisionsPflicht As Boolean, ByVal Compressed As Boolean) As Integer
+    Public Function Add(ByVal MemoryStream As MemoryStream, ByVal FileName As String, ByVal DocID As Integer, ByVal Extension As String, ByVal DocTyp As Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp, ByVal FileClass As clsDefinition.FileClass, ByVal SubFileClass As clsDefinition.SubFileClass, ByVal ThemeName As String, Optional ByVal RevisionsPflicht As Boolean = False, Optional ByVal Compressed As Boolean = False) As Integer
         Dim intReturn As Integer = -1
         Try
             ' ToArray copies the whole buffer regardless of the stream's current position.
@@ -189,7 +189,7 @@ Public Class clsToolFileBase
         Try
             'Check Theme
             AddHandler clsThemeBase.ErrorOccurred, AddressOf HandleErrorOccurred
-            Dim ThemeID As Integer = clsThemeBase.SearchID(ThemeName, OBREREN.MediaManagement.MMShared.tool.clsThemeBase.ThemeSearchTyp.Name)
+            Dim ThemeID As Integer = clsThemeBase.SearchID(ThemeName, clsThemeBase.ThemeSearchTyp.Name)
 
             ' SearchID gives -1 when no theme has this name, and then nothing is written to the
             ' database.

@@ -13,7 +13,7 @@ Namespace tool.params
     ''' single loaded row and also the list tables filled by LoadList.
     ''' </summary>
     Public Class clsParamsBuffer
-        Implements ComponentModel.INotifyPropertyChanged
+        Implements System.ComponentModel.INotifyPropertyChanged
         ''' <summary>
         ''' Every data method reports its failures here instead of throwing.
         ''' </summary>

@@ -133,7 +133,7 @@ Public Class clsSolidHelpPicture
     Public Function Parse(ByVal TabletoParse As DataTable) As Integer
         Debug.Print("clsSolidHelpPicture Parse")
         ' Parsed rows go into the same table the loaders fill, and it is not cleared first.
-        Return Params.Parser.Parser.ParseTablesWithSTS1(TabletoParse, _tblSolidHelpPicture)
+        Return Global.OBREREN.MediaManagement.Params.Parser.Parser.ParseTablesWithSTS1(TabletoParse, _tblSolidHelpPicture)
     End Function
 
 End Class

@@ -101,7 +101,7 @@ Namespace tool.solid
             ' _MNR alone. The buffered Add calls later use this value.
             _MNR = MNR
 
-            Dim ToolDorverenArtikel As New Artikel.DorverenArtikel(Dorveren.DorverenDefinition.Company.OBREREN_GmbH, AppSettings.NativSettingsObject.GetSettingsBasedDorverenSQLConnection)
+            Dim ToolDorverenArtikel As New Artikel.DorverenArtikel(Dorveren.DorverenDefinition.Company.OBREREN, AppSettings.NativSettingsObject.GetSettingsBasedDorverenSQLConnection)
 
             ClearMe()
 
@@ -111,7 +111,7 @@ Namespace tool.solid
 
             ' The search result replaces the table object. The Rows.Clear in ClearMe only emptied
             ' the previous table.
-            _tblArtikel = ToolDorverenArtikel.Search(Dorveren.DorverenDefinition.Artikel_Search.MNR, MNR)
+            _tblArtikel = ToolDorverenArtikel.Search(Dorveren.DorverenDefinition.Artikel_Search.SearchForMNR, MNR)
 
             If _tblArtikel.Rows.Count = 1 Then
 

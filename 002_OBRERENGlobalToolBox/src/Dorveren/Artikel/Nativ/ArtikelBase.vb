@@ -184,7 +184,7 @@ Namespace Dorveren.Artikel.Nativ
                              relqis.ATTRIB16, relqis.ATTRIB17, relqis.ATTRIB18, relqis.ATTRIB19, relqis.ATTRIB20, relqis.ITEMTEXT, relqis.INTERNALTEXT, relAcd.RESSPL_NFT_IDNR AS PLMID, relAc.SetType AS SetArtikel, 
                              relac.rverwend_1 AS Einkaufsteil, relac.rverwend_2 AS Verkaufsteil, relac.rverwend_3 AS Eigenfertigung
     FROM            DORVEREN.relac, DORVEREN.relqis, DORVEREN.relAcd
-    WHERE        (relac.MNR = relqis.MNR) AND (relac.MNR = relAcd.MNR) and relac.MNR=:MNR ", myConnection)
+    WHERE        (relac.MNR = relqis.MNR) AND (relac.MNR = relAcd.MNR) and relac.MNR=? ", myConnection)
 
                         myCommand.Parameters.Add("MNR", Odbc.OdbcType.NVarChar).Value = MNR
 
@@ -336,7 +336,7 @@ Namespace Dorveren.Artikel.Nativ
                     End If
 
                     ' Only EXTARTNR and EXTKTXT are read from the selected row.
-                    Using myCommand As New Odbc.OdbcCommand("SELECT * FROM DORVEREN.RelFA WHERE RELFA.MNR=:MNR AND RELFA.GP=:GP", myConnection)
+                    Using myCommand As New Odbc.OdbcCommand("SELECT * FROM DORVEREN.RelFA WHERE RELFA.MNR=? AND RELFA.GP=?", myConnection)
                         ' The ODBC provider binds parameters by position, not by name. MNR must
                         ' therefore be added before GP to match their order in the statement.
                         myCommand.Parameters.Add("MNR", Odbc.OdbcType.NVarChar).Value = MNR

@@ -1,0 +1,534 @@
+Option Strict Off
+Option Explicit On
+
+'''<summary>
+'''Represents a strongly typed in-memory cache of data.
+'''</summary>
+<Global.System.Serializable(),  _
+ Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ Global.System.ComponentModel.ToolboxItem(true),  _
+ Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedDataSetSchema"),  _
+ Global.System.Xml.Serialization.XmlRootAttribute("dsCommonCatalogBase"),  _
+ Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.DataSet")>  _
+Partial Public Class dsCommonCatalogBase
+    Inherits Global.System.Data.DataSet
+    
+    Private tableCommonCatalogSource As CommonCatalogSourceDataTable
+    
+    Private _schemaSerializationMode As Global.System.Data.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
+    
+    Public Sub New()
+        MyBase.New
+        Me.BeginInit
+        Me.InitClass
+        Dim schemaChangedHandler As Global.System.ComponentModel.CollectionChangeEventHandler = AddressOf Me.SchemaChanged
+        AddHandler MyBase.Tables.CollectionChanged, schemaChangedHandler
+        AddHandler MyBase.Relations.CollectionChanged, schemaChangedHandler
+        Me.EndInit
+    End Sub
+    
+    Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
+        MyBase.New(info, context, false)
+        If (Me.IsBinarySerialized(info, context) = true) Then
+            Me.InitVars(false)
+            Dim schemaChangedHandler1 As Global.System.ComponentModel.CollectionChangeEventHandler = AddressOf Me.SchemaChanged
+            AddHandler Me.Tables.CollectionChanged, schemaChangedHandler1
+            AddHandler Me.Relations.CollectionChanged, schemaChangedHandler1
+            Return
+        End If
+        Dim strSchema As String = CType(info.GetValue("XmlSchema", GetType(String)),String)
+        If (Me.DetermineSchemaSerializationMode(info, context) = Global.System.Data.SchemaSerializationMode.IncludeSchema) Then
+            Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet()
+            ds.ReadXmlSchema(New Global.System.Xml.XmlTextReader(New Global.System.IO.StringReader(strSchema)))
+            If (Not (ds.Tables("CommonCatalogSource")) Is Nothing) Then
+                MyBase.Tables.Add(New CommonCatalogSourceDataTable(ds.Tables("CommonCatalogSource")))
+            End If
+            Me.DataSetName = ds.DataSetName
+            Me.Prefix = ds.Prefix
+            Me.Namespace = ds.Namespace
+            Me.Locale = ds.Locale
+            Me.CaseSensitive = ds.CaseSensitive
+            Me.EnforceConstraints = ds.EnforceConstraints
+            Me.Merge(ds, false, Global.System.Data.MissingSchemaAction.Add)
+            Me.InitVars
+        Else
+            Me.ReadXmlSchema(New Global.System.Xml.XmlTextReader(New Global.System.IO.StringReader(strSchema)))
+        End If
+        Me.GetSerializationData(info, context)
+        Dim schemaChangedHandler As Global.System.ComponentModel.CollectionChangeEventHandler = AddressOf Me.SchemaChanged
+        AddHandler MyBase.Tables.CollectionChanged, schemaChangedHandler
+        AddHandler Me.Relations.CollectionChanged, schemaChangedHandler
+    End Sub
+    
+    <Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property CommonCatalogSource() As CommonCatalogSourceDataTable
+        Get
+            Return Me.tableCommonCatalogSource
+        End Get
+    End Property
+    
+    <Global.System.ComponentModel.BrowsableAttribute(true),  _
+     Global.System.ComponentModel.DesignerSerializationVisibilityAttribute(Global.System.ComponentModel.DesignerSerializationVisibility.Visible)>  _
+    Public Overrides Property SchemaSerializationMode() As Global.System.Data.SchemaSerializationMode
+        Get
+            Return Me._schemaSerializationMode
+        End Get
+        Set
+            Me._schemaSerializationMode = value
+        End Set
+    End Property
+    
+    <Global.System.ComponentModel.DesignerSerializationVisibilityAttribute(Global.System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
+    Public Shadows ReadOnly Property Tables() As Global.System.Data.DataTableCollection
+        Get
+            Return MyBase.Tables
+        End Get
+    End Property
+    
+    <Global.System.ComponentModel.DesignerSerializationVisibilityAttribute(Global.System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
+    Public Shadows ReadOnly Property Relations() As Global.System.Data.DataRelationCollection
+        Get
+            Return MyBase.Relations
+        End Get
+    End Property
+    
+    Protected Overrides Sub InitializeDerivedDataSet()
+        Me.BeginInit
+        Me.InitClass
+        Me.EndInit
+    End Sub
+    
+    Public Overrides Function Clone() As Global.System.Data.DataSet
+        Dim cln As dsCommonCatalogBase = CType(MyBase.Clone,dsCommonCatalogBase)
+        cln.InitVars
+        cln.SchemaSerializationMode = Me.SchemaSerializationMode
+        Return cln
+    End Function
+    
+    Protected Overrides Function ShouldSerializeTables() As Boolean
+        Return false
+    End Function
+    
+    Protected Overrides Function ShouldSerializeRelations() As Boolean
+        Return false
+    End Function
+    
+    Protected Overrides Sub ReadXmlSerializable(ByVal reader As Global.System.Xml.XmlReader)
+        If (Me.DetermineSchemaSerializationMode(reader) = Global.System.Data.SchemaSerializationMode.IncludeSchema) Then
+            Me.Reset
+            Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet()
+            ds.ReadXml(reader)
+            If (Not (ds.Tables("CommonCatalogSource")) Is Nothing) Then
+                MyBase.Tables.Add(New CommonCatalogSourceDataTable(ds.Tables("CommonCatalogSource")))
+            End If
+            Me.DataSetName = ds.DataSetName
+            Me.Prefix = ds.Prefix
+            Me.Namespace = ds.Namespace
+            Me.Locale = ds.Locale
+            Me.CaseSensitive = ds.CaseSensitive
+            Me.EnforceConstraints = ds.EnforceConstraints
+            Me.Merge(ds, false, Global.System.Data.MissingSchemaAction.Add)
+            Me.InitVars
+        Else
+            Me.ReadXml(reader)
+            Me.InitVars
+        End If
+    End Sub
+    
+    Protected Overrides Function GetSchemaSerializable() As Global.System.Xml.Schema.XmlSchema
+        Dim stream As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+        Me.WriteXmlSchema(New Global.System.Xml.XmlTextWriter(stream, Nothing))
+        stream.Position = 0
+        Return Global.System.Xml.Schema.XmlSchema.Read(New Global.System.Xml.XmlTextReader(stream), Nothing)
+    End Function
+    
+    Friend Overloads Sub InitVars()
+        Me.InitVars(true)
+    End Sub
+    
+    Friend Overloads Sub InitVars(ByVal initTable As Boolean)
+        Me.tableCommonCatalogSource = CType(MyBase.Tables("CommonCatalogSource"),CommonCatalogSourceDataTable)
+        If (initTable = true) Then
+            If (Not (Me.tableCommonCatalogSource) Is Nothing) Then
+                Me.tableCommonCatalogSource.InitVars
+            End If
+        End If
+    End Sub
+    
+    Private Sub InitClass()
+        Me.DataSetName = "dsCommonCatalogBase"
+        Me.Prefix = ""
+        Me.Namespace = "http://tempuri.org/dsCommonCatalogBase.xsd"
+        Me.EnforceConstraints = true
+        Me.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
+        Me.tableCommonCatalogSource = New CommonCatalogSourceDataTable()
+        MyBase.Tables.Add(Me.tableCommonCatalogSource)
+    End Sub
+    
+    Private Function ShouldSerializeCommonCatalogSource() As Boolean
+        Return false
+    End Function
+    
+    Private Sub SchemaChanged(ByVal sender As Object, ByVal e As Global.System.ComponentModel.CollectionChangeEventArgs)
+        If (e.Action = Global.System.ComponentModel.CollectionChangeAction.Remove) Then
+            Me.InitVars
+        End If
+    End Sub
+    
+    Public Shared Function GetTypedDataSetSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
+        Dim ds As dsCommonCatalogBase = New dsCommonCatalogBase()
+        Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType()
+        Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
+        Dim any As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
+        any.Namespace = ds.Namespace
+        sequence.Items.Add(any)
+        type.Particle = sequence
+        Dim dsSchema As Global.System.Xml.Schema.XmlSchema = ds.GetSchemaSerializable
+        If xs.Contains(dsSchema.TargetNamespace) Then
+            Dim s1 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+            Dim s2 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+            Try 
+                Dim schema As Global.System.Xml.Schema.XmlSchema = Nothing
+                dsSchema.Write(s1)
+                Dim schemas As Global.System.Collections.IEnumerator = xs.Schemas(dsSchema.TargetNamespace).GetEnumerator
+                Do While schemas.MoveNext
+                    schema = CType(schemas.Current,Global.System.Xml.Schema.XmlSchema)
+                    s2.SetLength(0)
+                    schema.Write(s2)
+                    If (s1.Length = s2.Length) Then
+                        s1.Position = 0
+                        s2.Position = 0
+                        
+                        Do While ((s1.Position <> s1.Length)  _
+                                    AndAlso (s1.ReadByte = s2.ReadByte))
+                            
+                            
+                        Loop
+                        If (s1.Position = s1.Length) Then
+                            Return type
+                        End If
+                    End If
+                    
+                Loop
+            Finally
+                If (Not (s1) Is Nothing) Then
+                    s1.Close
+                End If
+                If (Not (s2) Is Nothing) Then
+                    s2.Close
+                End If
+            End Try
+        End If
+        xs.Add(dsSchema)
+        Return type
+    End Function
+    
+    Public Delegate Sub CommonCatalogSourceRowChangeEventHandler(ByVal sender As Object, ByVal e As CommonCatalogSourceRowChangeEvent)
+    
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    <Global.System.Serializable(),  _
+     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
+    Partial Public Class CommonCatalogSourceDataTable
+        Inherits Global.System.Data.TypedTableBase(Of CommonCatalogSourceRow)
+        
+        Private columntblDocumentID As Global.System.Data.DataColumn
+        
+        Private columnQuantity As Global.System.Data.DataColumn
+        
+        Public Sub New()
+            MyBase.New
+            Me.TableName = "CommonCatalogSource"
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
+        
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+        End Sub
+        
+        Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+            Me.InitVars
+        End Sub
+        
+        Public ReadOnly Property tblDocumentIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columntblDocumentID
+            End Get
+        End Property
+        
+        Public ReadOnly Property QuantityColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnQuantity
+            End Get
+        End Property
+        
+        <Global.System.ComponentModel.Browsable(false)>  _
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+        
+        Public Default ReadOnly Property Item(ByVal index As Integer) As CommonCatalogSourceRow
+            Get
+                Return CType(Me.Rows(index),CommonCatalogSourceRow)
+            End Get
+        End Property
+        
+        Public Event CommonCatalogSourceRowChanging As CommonCatalogSourceRowChangeEventHandler
+        
+        Public Event CommonCatalogSourceRowChanged As CommonCatalogSourceRowChangeEventHandler
+        
+        Public Event CommonCatalogSourceRowDeleting As CommonCatalogSourceRowChangeEventHandler
+        
+        Public Event CommonCatalogSourceRowDeleted As CommonCatalogSourceRowChangeEventHandler
+        
+        Public Overloads Sub AddCommonCatalogSourceRow(ByVal row As CommonCatalogSourceRow)
+            Me.Rows.Add(row)
+        End Sub
+        
+        Public Overloads Function AddCommonCatalogSourceRow(ByVal tblDocumentID As Integer, ByVal Quantity As String) As CommonCatalogSourceRow
+            Dim rowCommonCatalogSourceRow As CommonCatalogSourceRow = CType(Me.NewRow,CommonCatalogSourceRow)
+            Dim columnValuesArray() As Object = New Object() {tblDocumentID, Quantity}
+            rowCommonCatalogSourceRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowCommonCatalogSourceRow)
+            Return rowCommonCatalogSourceRow
+        End Function
+        
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As CommonCatalogSourceDataTable = CType(MyBase.Clone,CommonCatalogSourceDataTable)
+            cln.InitVars
+            Return cln
+        End Function
+        
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New CommonCatalogSourceDataTable()
+        End Function
+        
+        Friend Sub InitVars()
+            Me.columntblDocumentID = MyBase.Columns("tblDocumentID")
+            Me.columnQuantity = MyBase.Columns("Quantity")
+        End Sub
+        
+        Private Sub InitClass()
+            Me.columntblDocumentID = New Global.System.Data.DataColumn("tblDocumentID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columntblDocumentID)
+            Me.columnQuantity = New Global.System.Data.DataColumn("Quantity", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnQuantity)
+        End Sub
+        
+        Public Function NewCommonCatalogSourceRow() As CommonCatalogSourceRow
+            Return CType(Me.NewRow,CommonCatalogSourceRow)
+        End Function
+        
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New CommonCatalogSourceRow(builder)
+        End Function
+        
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(CommonCatalogSourceRow)
+        End Function
+        
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            If (Not (Me.CommonCatalogSourceRowChangedEvent) Is Nothing) Then
+                RaiseEvent CommonCatalogSourceRowChanged(Me, New CommonCatalogSourceRowChangeEvent(CType(e.Row,CommonCatalogSourceRow), e.Action))
+            End If
+        End Sub
+        
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            If (Not (Me.CommonCatalogSourceRowChangingEvent) Is Nothing) Then
+                RaiseEvent CommonCatalogSourceRowChanging(Me, New CommonCatalogSourceRowChangeEvent(CType(e.Row,CommonCatalogSourceRow), e.Action))
+            End If
+        End Sub
+        
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            If (Not (Me.CommonCatalogSourceRowDeletedEvent) Is Nothing) Then
+                RaiseEvent CommonCatalogSourceRowDeleted(Me, New CommonCatalogSourceRowChangeEvent(CType(e.Row,CommonCatalogSourceRow), e.Action))
+            End If
+        End Sub
+        
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            If (Not (Me.CommonCatalogSourceRowDeletingEvent) Is Nothing) Then
+                RaiseEvent CommonCatalogSourceRowDeleting(Me, New CommonCatalogSourceRowChangeEvent(CType(e.Row,CommonCatalogSourceRow), e.Action))
+            End If
+        End Sub
+        
+        Public Sub RemoveCommonCatalogSourceRow(ByVal row As CommonCatalogSourceRow)
+            Me.Rows.Remove(row)
+        End Sub
+        
+        Public Shared Function GetTypedTableSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
+            Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType()
+            Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
+            Dim ds As dsCommonCatalogBase = New dsCommonCatalogBase()
+            Dim any1 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
+            any1.Namespace = "http://www.w3.org/2001/XMLSchema"
+            any1.MinOccurs = New Decimal(0)
+            any1.MaxOccurs = Decimal.MaxValue
+            any1.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
+            sequence.Items.Add(any1)
+            Dim any2 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
+            any2.Namespace = "urn:schemas-microsoft-com:xml-diffgram-v1"
+            any2.MinOccurs = New Decimal(1)
+            any2.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
+            sequence.Items.Add(any2)
+            Dim attribute1 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
+            attribute1.Name = "namespace"
+            attribute1.FixedValue = ds.Namespace
+            type.Attributes.Add(attribute1)
+            Dim attribute2 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
+            attribute2.Name = "tableTypeName"
+            attribute2.FixedValue = "CommonCatalogSourceDataTable"
+            type.Attributes.Add(attribute2)
+            type.Particle = sequence
+            Dim dsSchema As Global.System.Xml.Schema.XmlSchema = ds.GetSchemaSerializable
+            If xs.Contains(dsSchema.TargetNamespace) Then
+                Dim s1 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+                Dim s2 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+                Try 
+                    Dim schema As Global.System.Xml.Schema.XmlSchema = Nothing
+                    dsSchema.Write(s1)
+                    Dim schemas As Global.System.Collections.IEnumerator = xs.Schemas(dsSchema.TargetNamespace).GetEnumerator
+                    Do While schemas.MoveNext
+                        schema = CType(schemas.Current,Global.System.Xml.Schema.XmlSchema)
+                        s2.SetLength(0)
+                        schema.Write(s2)
+                        If (s1.Length = s2.Length) Then
+                            s1.Position = 0
+                            s2.Position = 0
+                            
+                            Do While ((s1.Position <> s1.Length)  _
+                                        AndAlso (s1.ReadByte = s2.ReadByte))
+                                
+                                
+                            Loop
+                            If (s1.Position = s1.Length) Then
+                                Return type
+                            End If
+                        End If
+                        
+                    Loop
+                Finally
+                    If (Not (s1) Is Nothing) Then
+                        s1.Close
+                    End If
+                    If (Not (s2) Is Nothing) Then
+                        s2.Close
+                    End If
+                End Try
+            End If
+            xs.Add(dsSchema)
+            Return type
+        End Function
+        
+    End Class
+    
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Partial Public Class CommonCatalogSourceRow
+        Inherits Global.System.Data.DataRow
+        
+        Private tableCommonCatalogSource As CommonCatalogSourceDataTable
+        
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableCommonCatalogSource = CType(Me.Table,CommonCatalogSourceDataTable)
+        End Sub
+        
+        Public Property tblDocumentID() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableCommonCatalogSource.tblDocumentIDColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'tblDocumentID' in table 'CommonCatalogSource' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCommonCatalogSource.tblDocumentIDColumn) = value
+            End Set
+        End Property
+        
+        Public Property Quantity() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableCommonCatalogSource.QuantityColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Quantity' in table 'CommonCatalogSource' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableCommonCatalogSource.QuantityColumn) = value
+            End Set
+        End Property
+        
+        Public Function IstblDocumentIDNull() As Boolean
+            Return Me.IsNull(Me.tableCommonCatalogSource.tblDocumentIDColumn)
+        End Function
+        
+        Public Sub SettblDocumentIDNull()
+            Me(Me.tableCommonCatalogSource.tblDocumentIDColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        Public Function IsQuantityNull() As Boolean
+            Return Me.IsNull(Me.tableCommonCatalogSource.QuantityColumn)
+        End Function
+        
+        Public Sub SetQuantityNull()
+            Me(Me.tableCommonCatalogSource.QuantityColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+    End Class
+    
+    '''<summary>
+    '''Row event argument class
+    '''</summary>
+    Public Class CommonCatalogSourceRowChangeEvent
+        Inherits Global.System.EventArgs
+        
+        Private eventRow As CommonCatalogSourceRow
+        
+        Private eventAction As Global.System.Data.DataRowAction
+        
+        Public Sub New(ByVal row As CommonCatalogSourceRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+        
+        Public ReadOnly Property Row() As CommonCatalogSourceRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+        
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+        
+    End Class
+    
+End Class
