@@ -12,40 +12,23 @@ using SolvoVo;
 
 using OBREREN.Global;
 using OBREREN.Global.ToolBox;
-using OBREREN.Global.ToolBox.Controls;
-using OBREREN.Global.ToolBox.Dialogs;
 using OBREREN.Global.ToolBox.Settings;
-using OBREREN.Global.ToolBox.System.IO;
-using OBREREN.Global.ToolBox.LookUp.Accessor;
-using OBREREN.Global.ToolBox.LookUp.Access;
-using OBREREN.Global.ToolBox.LookUp.Factory;
-using OBREREN.Global.ToolBox.LookUp.Schema;
-using OBREREN.Global.ToolBox.Messages;
-using OBREREN.Global.ToolBox.Windows;
 
 using OBREREN.MediaManagement;
 
 using OBREREN.MediaManagement.MMShared;
-using OBREREN.MediaManagement.MMShared.data.magazine;
-using OBREREN.MediaManagement.MMShared.data.document;
-using OBREREN.MediaManagement.MMShared.editor;
-using OBREREN.MediaManagement.MMShared.editor.metadata;
-using OBREREN.MediaManagement.MMShared.factories;
-using OBREREN.MediaManagement.MMShared.persistence.lookup;
 using OBREREN.MediaManagement.MMShared.tool.@params;
-using OBREREN.MediaManagement.MMShared.tool.update;
-using OBREREN.MediaManagement.MMShared.windows.magazine;
 
 namespace SolvoVo
 {
     /// <summary>
-    /// Shared settings objects and the params instance used across the add-in; both settings
-    /// wrappers use the section name "ShellPart_Params".
+    /// Shared settings objects and the params instance used across the add-in. Each settings
+    /// wrapper has its own section name: a settings file holds one settings object.
     /// </summary>
     public class clsOBREREN
     {
         public static OBREREN.MediaManagement.MMShared.clsMyAppSettings obrerenSettings = new OBREREN.MediaManagement.MMShared.clsMyAppSettings();
-        public static OBREREN.MediaManagement.MMShared.clsAppSettingsWrapper obrerenSettingsWrapper = new OBREREN.MediaManagement.MMShared.clsAppSettingsWrapper("ShellPart_Params", (ISettingsContainer)obrerenSettings, false);
+        public static OBREREN.MediaManagement.MMShared.clsAppSettingsWrapper obrerenSettingsWrapper = new OBREREN.MediaManagement.MMShared.clsAppSettingsWrapper("ShellPart_Params_MMShared", (ISettingsContainer)obrerenSettings, false);
 
         public static OBREREN.MediaManagement.MMShared.tool.@params.clsParams cSolvoVo = null;
 
@@ -83,6 +66,56 @@ namespace SolvoVo
 
         public SolvoVo_AddInServer()
         {
+        }
+        // This function is called by Inventor when the AddIn is loaded.
+        // The FirstTime flag is true the first time the AddIn is loaded,
+        // then the ribbon panel for its button is created.
+        public void Activate(ApplicationAddInSite addInSiteObject, bool firstTime)
+        {
+            _oApp = addInSiteObject.Application;
+            sAppPath = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location);
+            sAddInGUID = "{" + GetType().GUID.ToString().ToUpper() + "}";
+
+            // The stored settings of the library parts, which reach their databases through modObjects.AppSettings.
+            clsOBREREN.obrerenSettingsWrapper.Load();
+            OBREREN.MediaManagement.MMShared.modObjects.AppSettings = clsOBREREN.obrerenSettingsWrapper;
+            clsOBREREN.obrerenSettingsWrapperParams.Load();
+            OBREREN.MediaManagement.Params.ParamsShared.modObjects.AppSettings = clsOBREREN.obrerenSettingsWrapperParams;
+
+            oAppEvents = _oApp.ApplicationEvents;
+            OnActivateDocumentEvent = new ApplicationEventsSink_OnActivateDocumentEventHandler(OnActivateDocumentEventHandler);
+            oAppEvents.OnActivateDocument += OnActivateDocumentEvent;
+            OnTerminateDocumentEvent = new ApplicationEventsSink_OnTerminateDocumentEventHandler(OnTerminateDocumentEventHandler);
+            oAppEvents.OnTerminateDocument += OnTerminateDocumentEvent;
+
+            oUIevents = _oApp.UserInterfaceManager.UserInterfaceEvents;
+            UserInterfaceEventsSink_OnResetEnvironmentsEventDelegate = new UserInterfaceEventsSink_OnResetEnvironmentsEventHandler(UserInterfaceEvents_OnResetEnvironments);
+            oUIevents.OnResetEnvironments += UserInterfaceEventsSink_OnResetEnvironmentsEventDelegate;
+            UserInterfaceEventsSink_OnResetRibbonInterfaceEventDelegate = new UserInterfaceEventsSink_OnResetRibbonInterfaceEventHandler(UserInterfaceEvents_OnResetRibbonInterface);
+            oUIevents.OnResetRibbonInterface += UserInterfaceEventsSink_OnResetRibbonInterfaceEventDelegate;
+
+            imgBtn1_S = new Bitmap(SystemIcons.Application.ToBitmap(), 16, 16);
+            imgBtn1_L = new Bitmap(SystemIcons.Application.ToBitmap(), 32, 32);
+            IPictureDisp picBtn1_S = null;
+            IPictureDisp picBtn1_L = null;
+            try
+            {
+                picBtn1_S = ImageToPictureConverter.Convert(imgBtn1_S);
+                picBtn1_L = ImageToPictureConverter.Convert(imgBtn1_L);
+            }
+            catch (NotImplementedException)
+            {
+                // No COM (Mono): the button gets no icons.
+            }
+
+            cmdBtn1 = _oApp.CommandManager.ControlDefinitions.AddButtonDefinition("OBREREN Params", "SolvoVo_cmdBtn1", CommandTypesEnum.kNonShapeEditCmdType, sAddInGUID, "Öffnet das Parameterfenster", "OBREREN Params", picBtn1_S, picBtn1_L);
+            cmdBtn1.OnExecute += cmdBtn1_OnExecute;
+
+            if (firstTime)
+            {
+                oListPanel = _oApp.UserInterfaceManager.Ribbons["Part"].RibbonTabs["id_AddInsTab"].RibbonPanels.Add("OBREREN Params", "SolvoVo_ParamsPanel", sAddInGUID);
+                oListPanel.CommandControls.AddButton(cmdBtn1, true);
+            }
         }
         // This function is called by Inventor when the AddIn is unloaded. 
         // The AddIn will be unloaded either manually by the user or

@@ -13,9 +13,10 @@ namespace InventorHost
         private static readonly string[] AddInTypes =
         {
             "OBREREN.Cad.iLogicAddIn.StandardAddInServer, OBREREN.Cad.iLogicAddIn",
+            "SolvoVo.SolvoVo_AddInServer, SolvoVo",
         };
 
-        private const string Usage = "usage: InventorHost.exe [new Part|Assembly|Drawing|Presentation] [open <file>] [activate <name>] [save] [close] [prop <name>=<value>] [click <ButtonInternalName>] ...";
+        private const string Usage = "usage: InventorHost.exe [new Part|Assembly|Drawing|Presentation] [open <file>] [activate <name>] [save] [close] [prop <name>=<value>] [click <ButtonInternalName>] [sql <user>:<password>@<server>] ...";
 
         private static int Main(string[] args)
         {
@@ -40,6 +41,7 @@ namespace InventorHost
                     case "close": app.Close(); break;
                     case "prop": app.SetUserProperty(arg.Split('=')[0], arg.Substring(arg.IndexOf('=') + 1)); break;
                     case "click": app.CommandManager.ControlDefinitions[arg].Execute(); break;
+                    case "sql": StoreSqlSettings(arg); break;
                     default:
                         Console.WriteLine(Usage);
                         return 1;
@@ -57,6 +59,30 @@ namespace InventorHost
             Console.WriteLine("rules run: " + string.Join(", ", app.RulesRun));
             Console.WriteLine("commands executed: " + string.Join(", ", app.CommandsExecuted));
             return 0;
+        }
+
+        // Stores the Params add-in's (004) database settings, as its settings dialog would: the catalogue and the ERP
+        // article copy on <server> with the SQL login <user>:<password>. The add-in has loaded them at Activate.
+        private static void StoreSqlSettings(string arg)
+        {
+            string login = arg.Substring(0, arg.LastIndexOf('@'));
+            string server = arg.Substring(arg.LastIndexOf('@') + 1);
+            string user = login.Substring(0, login.IndexOf(':'));
+            string password = login.Substring(login.IndexOf(':') + 1);
+
+            var mm = SolvoVo.clsOBREREN.obrerenSettingsWrapper.NativSettingsObject;
+            mm.Server = mm.ServerDorveren = server;
+            mm.User = mm.UserDorveren = user;
+            mm.Password = mm.PasswordDorveren = password;
+            SolvoVo.clsOBREREN.obrerenSettingsWrapper.Save();
+
+            var katalog = SolvoVo.clsOBREREN.obrerenSettingsWrapperParams.NativSettingsObject.KatalogSQLSettings;
+            katalog.AuthTyp = OBREREN.Global.ToolBox.Settings.SettingsDefinition.SqlAuthType.SQL;
+            katalog.Server = server;
+            katalog.User = user;
+            katalog.Password = password;
+            SolvoVo.clsOBREREN.obrerenSettingsWrapperParams.Save();
+            Console.WriteLine("settings stored: " + SolvoVo.clsOBREREN.obrerenSettingsWrapper.SettingsDB + ", " + SolvoVo.clsOBREREN.obrerenSettingsWrapperParams.SettingsDB);
         }
     }
 }

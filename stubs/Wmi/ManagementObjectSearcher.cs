@@ -41,7 +41,7 @@ namespace System.Management
             return new ManagementObjectCollection(found.ToList());
         }
 
-        // WQL LIKE: % any run, _ one character, [..] a set; compared without case.
+        // WQL LIKE: % any run, _ one character; compared without case.
         private static Regex LikeToRegex(string pattern)
         {
             var sb = new StringBuilder("^");
@@ -50,13 +50,6 @@ namespace System.Management
                 char c = pattern[i];
                 if (c == '%') sb.Append(".*");
                 else if (c == '_') sb.Append('.');
-                else if (c == '[' && pattern.IndexOf(']', i + 1) > i)
-                {
-                    int end = pattern.IndexOf(']', i + 1);
-                    var set = pattern.Substring(i + 1, end - i - 1);
-                    sb.Append('[').Append(set.StartsWith("^") ? "^" + set.Substring(1).Replace("\\", "\\\\") : set.Replace("\\", "\\\\")).Append(']');
-                    i = end;
-                }
                 else sb.Append(Regex.Escape(c.ToString()));
             }
             return new Regex(sb.Append('$').ToString(), RegexOptions.IgnoreCase | RegexOptions.Singleline);
@@ -81,7 +74,6 @@ namespace System.Management
                 var props = new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase)
                 {
                     { "Name", description + " (" + port + ")" },
-                    { "Caption", description + " (" + port + ")" },
                     { "HardwareID", HardwareIds(ancestors) }
                 };
                 yield return new ManagementObject(props);

@@ -394,10 +394,10 @@ Public Class InformationReader
       ' Selects the file row whose InternalName equals the assembly name plus ".exe".
       Dim myData = From row In _dtFile Where row.InternalName = My.Application.Info.AssemblyName & ".exe"
 
-      ' CopyToDataTable throws an InvalidOperationException when the query is empty. The outer
-      ' Catch then makes BuildString return False. With two or more matches, this section is left
-      ' out.
-      If myData.CopyToDataTable.Rows.Count = 1 Then
+      ' CopyToDataTable throws an InvalidOperationException when the query is empty (no such file,
+      ' e.g. when hosted by another program), so that case is checked first and leaves this section
+      ' out, as two or more matches do.
+      If myData.Any() AndAlso myData.CopyToDataTable.Rows.Count = 1 Then
         For Each row As DataRow In myData.CopyToDataTable.Rows
           _Log.AppendLine("\fs26 Anwendungs Kultur NativeName:  \fs20  " & _strApplicationCultureNativeName & "\par")
           _Log.AppendLine("\fs26 Anwendungs Kultur Name:  \fs20  " & _strApplicationCultureName & "\par\par")
