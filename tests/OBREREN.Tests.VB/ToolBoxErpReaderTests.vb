@@ -3,7 +3,9 @@ Imports OBREREN.Global.ToolBox.Dorveren
 Imports OBREREN.Global.ToolBox.Settings
 
 ' T14: the ERP readers of part 002 over ODBC, against the ERP stand-in (stubs/ErpOdbc/setup.sh: DSN
-' DEVELOPMENT_PEWS on SQLite, schema db/ERP.sql). Each test writes its rows into the ERP first.
+' DEVELOPMENT_PEWS on SQLite, schema db/ERP.sql). Each test empties the ERP and writes its rows first; other
+' test classes that write into the ERP join the collection "ERP" so that they do not run alongside.
+<Collection("ERP")>
 Public Class ToolBoxErpReaderTests
 
     ' The connection string as the program builds it from its ODBC settings (003 sets this DSN and user).
