@@ -1,6 +1,7 @@
 Namespace Settings
     ''' <summary>
-    ''' Settings dialog of AppSettingsWrapperBase.ShowSetupDialog: the settings container in a property grid;
+    ''' Settings dialog of AppSettingsWrapperBase.ShowSetupDialog: the wrapper in a property grid (its read-only
+    ''' folders and the container a derived wrapper shows, e.g. NativSettingsObject, to expand);
     ''' OK saves it through the wrapper, Abbrechen closes without saving.
     ''' </summary>
     Public Class frmSetup
@@ -11,7 +12,7 @@ Namespace Settings
             InitializeComponent()
 
             _Wrapper = Wrapper
-            pgSettings.SelectedObject = _Wrapper.SettingsObject
+            pgSettings.SelectedObject = _Wrapper
         End Sub
 
         Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
