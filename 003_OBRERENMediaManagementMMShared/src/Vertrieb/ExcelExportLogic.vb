@@ -12,7 +12,8 @@ Namespace Vertrieb
         ''' An existing file of that name is overwritten.
         ''' </summary>
         Public Shared Function ExportPositionListAsExcelSheet(ByVal ODBCConnectionString As String, ByVal FileName As String, ByVal Angebotsnummer As String) As Boolean
-            Dim oAngebot As New OBREREN.Global.ToolBox.Dorveren.Angebot.AngebotBase(ODBCConnectionString)
+            ' Angebot (not AngebotBase) drops the ERP's header row (the customer), so only positions are listed.
+            Dim oAngebot As New OBREREN.Global.ToolBox.Dorveren.Angebot.Angebot(ODBCConnectionString)
             If Not oAngebot.Load(Angebotsnummer) Then
                 Return False
             End If
