@@ -35,6 +35,8 @@ Friend Module MMSharedCatalog
     Friend Sub Connect()
         Dim settings As New clsMyAppSettings
         settings.OverrideKatalogConnectionString = "Data Source=" & SqlStandIn.Server & ";Initial Catalog=MMKatalog;User ID=" & SqlStandIn.User & ";Password=" & SqlStandIn.Password
+        ' clsTool keeps the ERP connection of its first use for the whole process, so every test points it at the stand-in.
+        settings.OverrideDORVERENConnectionString = "Data Source=" & SqlStandIn.Server & ";Initial Catalog=DORVEREN;User ID=" & SqlStandIn.User & ";Password=" & SqlStandIn.Password
         OBREREN.MediaManagement.MMShared.modObjects.AppSettings = New clsAppSettingsWrapper("OBREREN.Tests.MMShared", settings)
     End Sub
 End Module

@@ -7,9 +7,9 @@ Namespace ToolCatalogS3
 
 		''' <summary>
 		''' Serialized as CategoryItem elements, each holding a CategoryName key and a Value, with
-		''' no contract name or namespace.
+		''' no namespace (an empty contract name is refused by the serializer, so the default name is kept).
 		''' </summary>
-		<CollectionDataContract(ItemName:="CategoryItem", KeyName:="CategoryName", Name:="", Namespace:="", ValueName:="Value")>
+		<CollectionDataContract(ItemName:="CategoryItem", KeyName:="CategoryName", Namespace:="", ValueName:="Value")>
 		Public Class CategoryList(Of TKey, TValue)
 			Inherits SortedList(Of TKey, TValue)
 

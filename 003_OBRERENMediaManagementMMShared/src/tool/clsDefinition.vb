@@ -10,7 +10,7 @@ Namespace tool
         ''' <summary>
         ''' The machines a tool is allocated to, in the order they were added.
         ''' </summary>
-        <CollectionDataContract(ItemName:="Machine", Name:="", Namespace:="")>
+        <CollectionDataContract(ItemName:="Machine", Namespace:="")>
         Public Class MachineCompatibilityList(Of T)
             Inherits List(Of T)
         End Class
@@ -18,7 +18,7 @@ Namespace tool
         ''' <summary>
         ''' Filter values of a tool (dimension name and value), in key order.
         ''' </summary>
-        <CollectionDataContract(ItemName:="FilterItem", KeyName:="Name", Name:="", Namespace:="", ValueName:="Value")>
+        <CollectionDataContract(ItemName:="FilterItem", KeyName:="Name", Namespace:="", ValueName:="Value")>
         Public Class FilterData(Of TKey, TValue)
             Inherits SortedList(Of TKey, TValue)
         End Class
@@ -26,7 +26,7 @@ Namespace tool
         ''' <summary>
         ''' Tools keyed by MNR or KTXT, in key order.
         ''' </summary>
-        <CollectionDataContract(ItemName:="Tool", KeyName:="Key", Name:="", Namespace:="", ValueName:="Value")>
+        <CollectionDataContract(ItemName:="Tool", KeyName:="Key", Namespace:="", ValueName:="Value")>
         Public Class ToolList(Of TKey, TValue)
             Inherits SortedList(Of TKey, TValue)
         End Class

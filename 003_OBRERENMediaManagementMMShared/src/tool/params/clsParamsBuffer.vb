@@ -378,6 +378,7 @@ Namespace tool.params
 
         Public Function LoadList() As Boolean
             _tblParamsBuffer.Rows.Clear()
+            _ParamsBufferWithChk.Rows.Clear()
             ' Chk is 1 when the MNR already exists in tblDocument, and those rows sort first.
             ' Datenuebernahme only transfers rows whose Chk is true.
             Dim SelectStatment As String = "select	 CASE
@@ -412,6 +413,7 @@ Namespace tool.params
 
         Public Function LoadList(MNR As String) As Boolean
             _tblParamsBuffer.Rows.Clear()
+            _ParamsBufferWithChk.Rows.Clear()
             Dim SelectStatment As String = "select	 CASE
 														WHEN p.MNR in (SELECT MNR from tblDocument )  THEN 1
 														ELSE 0
