@@ -314,8 +314,9 @@ Public Class clsDBTranslationBase
                                     column = Reader.GetName(i)
                                     If column.StartsWith(_strTblName) Then Continue For
                                     ' Every copied column is sent as NVarChar, with ToReplace
-                                    ' replaced by ReplaceWith in each value.
-                                    .Add(column, SqlDbType.NVarChar).Value = Reader.GetString(i).Replace(ToReplace, ReplaceWith)
+                                    ' replaced by ReplaceWith in each value; an untranslated
+                                    ' (NULL) language is copied as "", as Load reads it.
+                                    .Add(column, SqlDbType.NVarChar).Value = If(Reader.IsDBNull(i), "", Reader.GetString(i)).Replace(ToReplace, ReplaceWith)
                                 Next
                             End With
                             ' The parameters are filled from the reader first. The reader is
