@@ -139,9 +139,12 @@ Partial Public Class clsTool
     Public Function ExtractTmp(ByVal SrcBMPzip As IO.MemoryStream) As IO.MemoryStream
         Try
             Dim TarMs As New IO.MemoryStream
-            Dim sec As New ZipEntry
-            sec.InputStream = New ZipInputStream(SrcBMPzip)
-            sec.Extract(TarMs)
+            ' A ZipEntry made with New has no archive to extract from; the first entry is read
+            ' through the ZipInputStream and the result rewound for Image.FromStream.
+            Dim zis As New ZipInputStream(SrcBMPzip)
+            Dim sec As ZipEntry = zis.GetNextEntry()
+            zis.CopyTo(TarMs)
+            TarMs.Position = 0
             Return TarMs
         Catch ex As Exception
             ' On any failure the input stream comes back unchanged, so the result alone does

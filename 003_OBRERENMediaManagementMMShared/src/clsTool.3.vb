@@ -272,7 +272,8 @@ Partial Public Class clsTool
     End Sub
 
     ''' <summary>
-    ''' The template images must exist in the application folder. Any failure raises the shared
+    ''' The template images must exist in the application folder (joined with Path.Combine, as native
+    ''' GDI+ opens no backslash paths off Windows). Any failure raises the shared
     ''' ErrorOccurred event and returns Nothing. The returned stream's position is at its end after
     ''' Save, so readers must rewind it.
     ''' </summary>
@@ -294,9 +295,9 @@ Partial Public Class clsTool
             Height = SrcImage.Height
             Width = SrcImage.Width
 
-            Bmp = CType(Image.FromFile(My.Application.Info.DirectoryPath & "\" & "master_small.png"), Bitmap)
+            Bmp = CType(Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "master_small.png")), Bitmap)
 
-            Dim Lupe As Bitmap = CType(Image.FromFile(My.Application.Info.DirectoryPath & "\" & "obreren_lupe.png"), Bitmap)
+            Dim Lupe As Bitmap = CType(Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "obreren_lupe.png")), Bitmap)
 
             Grap = Graphics.FromImage(Bmp)
             ' The magnifier icon is drawn in the top-right corner in both orientations.
@@ -353,7 +354,7 @@ Partial Public Class clsTool
             Height = SrcImage.Height
             Width = SrcImage.Width
 
-            Bmp = CType(Image.FromFile(My.Application.Info.DirectoryPath & "\" & "master_small.png"), Bitmap)
+            Bmp = CType(Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "master_small.png")), Bitmap)
 
             Grap = Graphics.FromImage(Bmp)
             ' 1260 / 891 ≈ 1.414, so both orientations keep the same page ratio. Only the template
@@ -361,7 +362,7 @@ Partial Public Class clsTool
             If Height > Width Then
                 'Bei Portraitausrichtung
                 rect = New Rectangle(0, 0, 891, 1260)
-                Bmp = CType(Bitmap.FromFile(My.Application.Info.DirectoryPath & "\" & "master_prev_portrait.png"), Bitmap)
+                Bmp = CType(Bitmap.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "master_prev_portrait.png")), Bitmap)
                 Grap = Graphics.FromImage(Bmp)
                 With Grap
                     .DrawImage(SrcImage.GetThumbnailImage(891, 1260, IMCallBack, cbPointer), rect)
@@ -373,7 +374,7 @@ Partial Public Class clsTool
             Else
                 'Bei Landscapeformat
                 rect = New Rectangle(0, 0, 1260, 891)
-                Bmp = CType(Bitmap.FromFile(My.Application.Info.DirectoryPath & "\" & "master_prev_landscape.png"), Bitmap)
+                Bmp = CType(Bitmap.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "master_prev_landscape.png")), Bitmap)
                 Grap = Graphics.FromImage(Bmp)
                 With Grap
                     .DrawImage(SrcImage.GetThumbnailImage(1260, 891, IMCallBack, cbPointer), rect)
@@ -457,7 +458,7 @@ Partial Public Class clsTool
             SrcImage = Image.FromStream(ExtractTmp(Src))
 
             rect = New Rectangle(0, 0, 250, 183)
-            Bmp = CType(Image.FromFile(My.Application.Info.DirectoryPath & "\" & "master_3d.png"), Bitmap)
+            Bmp = CType(Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "master_3d.png")), Bitmap)
             Grap = Graphics.FromImage(Bmp)
 
             Grap.CompositingQuality = Drawing2D.CompositingQuality.HighQuality
@@ -507,7 +508,7 @@ Partial Public Class clsTool
             ' The source is stretched to fill the whole 189 × 148 area of the template.
             rect = New Rectangle(0, 0, 189, 148)
 
-            Bmp = CType(Image.FromFile(My.Application.Info.DirectoryPath & "\" & "master_pod.png"), Bitmap)
+            Bmp = CType(Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "master_pod.png")), Bitmap)
             Grap = Graphics.FromImage(Bmp)
 
             Grap.CompositingQuality = Drawing2D.CompositingQuality.HighQuality

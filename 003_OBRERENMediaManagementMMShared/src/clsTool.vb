@@ -626,10 +626,12 @@ Partial Public Class clsTool
                         Continue For
                     End If
 
+                    ' FileClass and SubFileClass are Short enums, whose GetHashCode is not their value (13
+                    ' hashes to &HD000D), so the buffer row's classes are compared with the members themselves.
                     ' delete existing drawing
                     If _Files.DocTyp = EnumDocumentType.Massblatt.GetHashCode Then
-                        If BufferRow.FileClass = tool.files.clsDefinition.FileClass.Graphic.GetHashCode _
-                        AndAlso BufferRow.FileSubClass = tool.files.clsDefinition.SubFileClass.CADDrawing.GetHashCode Then
+                        If BufferRow.FileClass = tool.files.clsDefinition.FileClass.Graphic _
+                        AndAlso BufferRow.FileSubClass = tool.files.clsDefinition.SubFileClass.CADDrawing Then
                             BaseObj.Delete(BufferRow.tblToolFileBufferID)
                         End If
                     End If
@@ -651,25 +653,25 @@ Partial Public Class clsTool
                             UpdateFromFileBuffer += 1
 
                             ' Prüfung der Dateierstellung eines konsistenten Startvorgabesatz
-                            If BufferRow.DocTyp = EnumDocumentType.TM_3DStartvorgabe.GetHashCode AndAlso BufferRow.FileClass = tool.files.clsDefinition.FileClass.CADPresentation.GetHashCode AndAlso BufferRow.FileSubClass = tool.files.clsDefinition.SubFileClass.Autodesk_Inventor.GetHashCode Then
+                            If BufferRow.DocTyp = EnumDocumentType.TM_3DStartvorgabe.GetHashCode AndAlso BufferRow.FileClass = tool.files.clsDefinition.FileClass.CADPresentation AndAlso BufferRow.FileSubClass = tool.files.clsDefinition.SubFileClass.Autodesk_Inventor Then
                                 _b3DStartvorgabeInventorExist = True
                             End If
 
-                            If BufferRow.DocTyp = EnumDocumentType.TM_3DStartvorgabe.GetHashCode AndAlso BufferRow.FileClass = tool.files.clsDefinition.FileClass.CADPresentation.GetHashCode AndAlso BufferRow.FileSubClass = tool.files.clsDefinition.SubFileClass.Dassault_Solid_Edge.GetHashCode Then
+                            If BufferRow.DocTyp = EnumDocumentType.TM_3DStartvorgabe.GetHashCode AndAlso BufferRow.FileClass = tool.files.clsDefinition.FileClass.CADPresentation AndAlso BufferRow.FileSubClass = tool.files.clsDefinition.SubFileClass.Dassault_Solid_Edge Then
                                 _b3DStartvorgabeSolidEdgeExist = True
                             End If
 
-                            If BufferRow.DocTyp = EnumDocumentType.TM_3DStartvorgabe.GetHashCode AndAlso BufferRow.FileClass = tool.files.clsDefinition.FileClass.CADPresentation.GetHashCode AndAlso BufferRow.FileSubClass = tool.files.clsDefinition.SubFileClass.Dassault_Solidworks.GetHashCode Then
+                            If BufferRow.DocTyp = EnumDocumentType.TM_3DStartvorgabe.GetHashCode AndAlso BufferRow.FileClass = tool.files.clsDefinition.FileClass.CADPresentation AndAlso BufferRow.FileSubClass = tool.files.clsDefinition.SubFileClass.Dassault_Solidworks Then
                                 _b3DStartvorgabeSolidworksExist = True
                             End If
 
                             ' Prüfung der Dateierstellung eines konsistenten 3D-Presentation-Satz
-                            If BufferRow.DocTyp = EnumDocumentType.TM_3DStartvorgabe.GetHashCode AndAlso BufferRow.FileClass = tool.files.clsDefinition.FileClass.CADPresentation.GetHashCode AndAlso BufferRow.FileSubClass = tool.files.clsDefinition.SubFileClass.Step_File.GetHashCode Then
+                            If BufferRow.DocTyp = EnumDocumentType.TM_3DStartvorgabe.GetHashCode AndAlso BufferRow.FileClass = tool.files.clsDefinition.FileClass.CADPresentation AndAlso BufferRow.FileSubClass = tool.files.clsDefinition.SubFileClass.Step_File Then
                                 _b3DPresentationExist = True
                             End If
 
                             ' Prüfung der Dateierstellung eines konsistenten CADDrawing-Satz
-                            If BufferRow.DocTyp = EnumDocumentType.TM_Werkzeugstamm.GetHashCode AndAlso BufferRow.FileClass = tool.files.clsDefinition.FileClass.Graphic.GetHashCode AndAlso BufferRow.FileSubClass = tool.files.clsDefinition.SubFileClass.CADDrawing.GetHashCode Then
+                            If BufferRow.DocTyp = EnumDocumentType.TM_Werkzeugstamm.GetHashCode AndAlso BufferRow.FileClass = tool.files.clsDefinition.FileClass.Graphic AndAlso BufferRow.FileSubClass = tool.files.clsDefinition.SubFileClass.CADDrawing Then
                                 _bCADDrawingExist = True
                             End If
 

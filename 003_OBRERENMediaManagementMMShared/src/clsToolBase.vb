@@ -669,7 +669,7 @@ Public Class clsToolBase
     ''' Returns False without querying when _iID is 0, which is what GetIdForMNR returns for a
     ''' missing or duplicate-free failed lookup. The inner joins on tblSTSAllocation and
     ''' tblDocumentTranslation mean a document lacking either link yields no row, so the load
-    ''' fails.
+    ''' fails, unless withoutRelatedTables is set.
     ''' </summary>
     Protected Function LoadFromDatabase(Optional ByVal withoutRelatedTables As Boolean = False) As Boolean
         Dim strSQL As String = "Select * from tblDocument where tblDocumentID=@ToolID"
@@ -710,6 +710,8 @@ Public Class clsToolBase
                 & "left join tblCommentTranslation as C1 on C1.tblCommentTranslationID=SAL.FK_tblCommentTranslationID " _
                 & "left join tblCommentTranslation as Desc3 on Desc3.tblCommentTranslationID=SAL.FK_tblDescription3TranslationID " _
                 & "where D.tblDocumentID=@ToolID"
+            ' Without related tables (STSUpdateForce) a tool whose allocation is missing still loads.
+            If withoutRelatedTables Then strSQL = strSQL.Replace("inner join", "left join")
 
             Using SQL_Command As New SqlClient.SqlCommand(strSQL, SQL_Connection)
 

@@ -188,6 +188,7 @@ Public Class clsToolList
                         ' result.
                         _tblResult.Rows.Clear()
                         sqlda.Fill(_tblResult)
+                        rv = True
                     End Using
                 End Using
                 sqlconn.Close()

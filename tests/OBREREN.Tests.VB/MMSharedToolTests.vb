@@ -2,6 +2,7 @@ Imports OBREREN.MediaManagement.MMShared
 
 ' M1: a catalogue tool (tblDocument with its STS allocation and document name) loaded by MNR and found
 ' by KTXT, on the MMKatalog database of the SQL Server stand-in.
+<Collection("MMShared settings")>
 Public Class MMSharedToolTests
 
     Public Sub New()

@@ -2,6 +2,7 @@ Imports OBREREN.MediaManagement.MMShared
 
 ' M13: a vendor, a type and a specification added, joined to a machine, and read back through the
 ' vendor's type list and the machine list, on the MMKatalog database of the SQL Server stand-in.
+<Collection("MMShared settings")>
 Public Class MMSharedVendorTests
 
     Public Sub New()

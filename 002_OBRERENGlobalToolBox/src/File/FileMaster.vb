@@ -139,7 +139,10 @@ Namespace File
                     con.Open()
                     Using cmd As New SqlCommand("DELETE FROM " & _strTableName & " WHERE " & _strTableName & "ID=@ID", con)
                         cmd.Parameters.Add("ID", SqlDbType.Int).Value = ID
-                        Return cmd.ExecuteNonQuery > 0
+                        ' True once the delete ran: clsTool.UpdateFromFileBuffer deletes a drawing's buffer row
+                        ' before taking it over and counts it by this second call.
+                        cmd.ExecuteNonQuery()
+                        Return True
                     End Using
                 End Using
             Catch ex As Exception
