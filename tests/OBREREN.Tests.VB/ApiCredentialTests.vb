@@ -6,9 +6,7 @@ Imports MM = OBREREN.MediaManagement.MMShared
 Public Class ApiCredentialTests
 
     Public Sub New()
-        Dim settings As New MM.clsMyAppSettings
-        settings.OverrideKatalogConnectionString = "Data Source=" & Server & ";Initial Catalog=MMKatalog;User ID=" & User & ";Password=" & Password
-        MM.modObjects.AppSettings = New MM.clsAppSettingsWrapper("OBREREN.Tests.MMShared", settings)
+        MMSharedCatalog.Connect()
     End Sub
 
     <Fact>

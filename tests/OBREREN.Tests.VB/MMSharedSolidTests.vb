@@ -12,10 +12,7 @@ Imports Solid = OBREREN.MediaManagement.MMShared.tool.solid
 Public Class MMSharedSolidTests
 
     Public Sub New()
-        Dim settings As New MM.clsMyAppSettings
-        settings.OverrideKatalogConnectionString = "Data Source=" & Server & ";Initial Catalog=MMKatalog;User ID=" & User & ";Password=" & Password
-        settings.OverrideDORVERENConnectionString = "Data Source=" & Server & ";Initial Catalog=DORVEREN;User ID=" & User & ";Password=" & Password
-        MM.modObjects.AppSettings = New MM.clsAppSettingsWrapper("OBREREN.Tests.MMShared", settings)
+        MMSharedCatalog.Connect()
     End Sub
 
     Private Shared Function Insert(sql As String, ParamArray values As Object()) As Integer

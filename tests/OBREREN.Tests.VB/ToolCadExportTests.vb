@@ -8,10 +8,7 @@ Imports MM = OBREREN.MediaManagement.MMShared
 Public Class ToolCadExportTests
 
     Public Sub New()
-        Dim settings As New MM.clsMyAppSettings
-        settings.OverrideKatalogConnectionString = "Data Source=" & Server & ";Initial Catalog=MMKatalog;User ID=" & User & ";Password=" & Password
-        settings.OverrideDORVERENConnectionString = "Data Source=" & Server & ";Initial Catalog=DORVEREN;User ID=" & User & ";Password=" & Password
-        MM.modObjects.AppSettings = New MM.clsAppSettingsWrapper("OBREREN.Tests.MMShared", settings)
+        MMSharedCatalog.Connect()
     End Sub
 
     <Fact>

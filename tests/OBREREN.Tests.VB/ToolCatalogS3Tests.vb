@@ -9,9 +9,7 @@ Imports S3 = OBREREN.MediaManagement.MMShared.ToolCatalogS3
 Public Class ToolCatalogS3Tests
 
     Public Sub New()
-        Dim settings As New MM.clsMyAppSettings
-        settings.OverrideKatalogConnectionString = "Data Source=" & Server & ";Initial Catalog=MMKatalog;User ID=" & User & ";Password=" & Password
-        MM.modObjects.AppSettings = New MM.clsAppSettingsWrapper("OBREREN.Tests.MMShared", settings)
+        MMSharedCatalog.Connect()
     End Sub
 
     Private Shared Function Insert(sql As String, ParamArray values As Object()) As Integer

@@ -7,9 +7,7 @@ Imports MM = OBREREN.MediaManagement.MMShared
 Public Class ToolCatalogTests
 
     Public Sub New()
-        Dim settings As New MM.clsMyAppSettings
-        settings.OverrideKatalogConnectionString = "Data Source=" & Server & ";Initial Catalog=MMKatalog;User ID=" & User & ";Password=" & Password
-        MM.modObjects.AppSettings = New MM.clsAppSettingsWrapper("OBREREN.Tests.MMShared", settings)
+        MMSharedCatalog.Connect()
     End Sub
 
     Private Shared Function Insert(sql As String, ParamArray values As Object()) As Integer
