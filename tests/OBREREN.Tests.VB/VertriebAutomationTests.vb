@@ -42,6 +42,7 @@ Public Class VertriebAutomationTests
 
         Dim settings As New MM.clsMyAppSettings With {
             .OverrideKatalogConnectionString = "Data Source=" & Server & ";Initial Catalog=MMKatalog;User ID=" & User & ";Password=" & Password,
+            .OverrideDORVERENConnectionString = "Data Source=" & Server & ";Initial Catalog=DORVEREN;User ID=" & User & ";Password=" & Password,
             .ODBCSettings = Erp, .DynamicSignatures = True, .MinimumNumberOfPositions = 3,
             .ProfileLanguageCode = "de", .ProfileHostname = "127.0.0.1:" & StartServer("OBREREN.Cad.Profile.Logic", plm),
             .ProfileWebsite = "ProfileServiceAPI", .ProfileUsername = "procad", .ProfilePassword = "geheim",
