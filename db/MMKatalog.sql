@@ -1,10 +1,10 @@
 -- MMKatalog: the catalogue database (parts 003, 006, 007).
 -- SQLite DDL with SQL Server type names, run by stubs/SqlServer when it creates the database file.
--- Identity columns are written INTEGER PRIMARY KEY; text columns compare case-insensitively
+-- Identity columns are written INTEGER PRIMARY KEY AUTOINCREMENT (numbers are not reused, as in SQL Server); text columns compare case-insensitively
 -- (COLLATE NOCASE) as on SQL Server; (max) is SQL Server's maximum length.
 
 CREATE TABLE tblAdjustingSystemsTranslation (
-    tblAdjustingSystemsTranslationID INTEGER PRIMARY KEY,
+    tblAdjustingSystemsTranslationID INTEGER PRIMARY KEY AUTOINCREMENT,
     Name nvarchar(255) COLLATE NOCASE,
     Description nvarchar(255) COLLATE NOCASE,
     de nvarchar(255) COLLATE NOCASE,
@@ -37,7 +37,7 @@ CREATE TABLE tblAdjustingSystemsTranslation (
 );
 
 CREATE TABLE tblApi (
-    tblApiID INTEGER PRIMARY KEY,
+    tblApiID INTEGER PRIMARY KEY AUTOINCREMENT,
     UserName nvarchar(255) COLLATE NOCASE,
     Password nvarchar(255) COLLATE NOCASE,
     DirectAuthentication bit,
@@ -45,7 +45,7 @@ CREATE TABLE tblApi (
 );
 
 CREATE TABLE tblCatalogGUITranslation (
-    tblCatalogGUITranslationID INTEGER PRIMARY KEY,
+    tblCatalogGUITranslationID INTEGER PRIMARY KEY AUTOINCREMENT,
     Name nvarchar(255) COLLATE NOCASE,
     Description nvarchar(255) COLLATE NOCASE,
     de nvarchar(255) COLLATE NOCASE,
@@ -78,7 +78,7 @@ CREATE TABLE tblCatalogGUITranslation (
 );
 
 CREATE TABLE tblCatalogWhatsNew (
-    tblCatalogWhatsNewID INTEGER PRIMARY KEY,
+    tblCatalogWhatsNewID INTEGER PRIMARY KEY AUTOINCREMENT,
     fk_tblCatalogGUITranslation int,
     Value nvarchar(255) COLLATE NOCASE,
     TimeStamp datetime,
@@ -88,7 +88,7 @@ CREATE TABLE tblCatalogWhatsNew (
 );
 
 CREATE TABLE tblCommentTranslation (
-    tblCommentTranslationID INTEGER PRIMARY KEY,
+    tblCommentTranslationID INTEGER PRIMARY KEY AUTOINCREMENT,
     de nvarchar(max) COLLATE NOCASE,
     en nvarchar(max) COLLATE NOCASE,
     fr nvarchar(max) COLLATE NOCASE,
@@ -115,7 +115,7 @@ CREATE TABLE tblCommentTranslation (
 );
 
 CREATE TABLE tblDimensionAllocation (
-    tblDimensionAllocationID INTEGER PRIMARY KEY,
+    tblDimensionAllocationID INTEGER PRIMARY KEY AUTOINCREMENT,
     fk_tblDimensioningID int,
     STS1 nvarchar(255) COLLATE NOCASE,
     STS2 nvarchar(255) COLLATE NOCASE,
@@ -140,7 +140,7 @@ CREATE TABLE tblDimensionAllocation (
 );
 
 CREATE TABLE tblDimensioning (
-    tblDimensioningID INTEGER PRIMARY KEY,
+    tblDimensioningID INTEGER PRIMARY KEY AUTOINCREMENT,
     Comment nvarchar(255) COLLATE NOCASE,
     Dimensioning nvarchar(max) COLLATE NOCASE,
     Picture nvarchar(255) COLLATE NOCASE,
@@ -162,7 +162,7 @@ CREATE TABLE tblDimensioning (
 CREATE UNIQUE INDEX IX_tblDimensioning_Comment ON tblDimensioning (Comment);
 
 CREATE TABLE tblDocument (
-    tblDocumentID INTEGER PRIMARY KEY,
+    tblDocumentID INTEGER PRIMARY KEY AUTOINCREMENT,
     Document nvarchar(255) COLLATE NOCASE,
     Path nvarchar(255) COLLATE NOCASE,
     Comment nvarchar(255) COLLATE NOCASE,
@@ -265,7 +265,7 @@ CREATE TABLE tblDocument (
 );
 
 CREATE TABLE tblDocumentTranslation (
-    tblDocumentTranslationID INTEGER PRIMARY KEY,
+    tblDocumentTranslationID INTEGER PRIMARY KEY AUTOINCREMENT,
     de nvarchar(max) COLLATE NOCASE,
     en nvarchar(max) COLLATE NOCASE,
     fr nvarchar(max) COLLATE NOCASE,
@@ -292,7 +292,7 @@ CREATE TABLE tblDocumentTranslation (
 );
 
 CREATE TABLE tblDrawingToDo (
-    tblDrawingToDoID INTEGER PRIMARY KEY,
+    tblDrawingToDoID INTEGER PRIMARY KEY AUTOINCREMENT,
     MNR nvarchar(255) COLLATE NOCASE,
     Date datetime,
     Comment nvarchar(255) COLLATE NOCASE,
@@ -302,13 +302,13 @@ CREATE TABLE tblDrawingToDo (
 );
 
 CREATE TABLE tblDrawingToDoSuggestion (
-    tblDrawingToDoSuggestionID INTEGER PRIMARY KEY,
+    tblDrawingToDoSuggestionID INTEGER PRIMARY KEY AUTOINCREMENT,
     FK_tblSuggestionDefinitionID int,
     FK_tblDrawingToDoID int
 );
 
 CREATE TABLE tblGroup (
-    tblGroupID INTEGER PRIMARY KEY,
+    tblGroupID INTEGER PRIMARY KEY AUTOINCREMENT,
     Name nvarchar(255) COLLATE NOCASE,
     Beschreibung nvarchar(255) COLLATE NOCASE,
     RevolverTyp int,
@@ -322,13 +322,13 @@ CREATE TABLE tblGroup (
 );
 
 CREATE TABLE tblGroupMachines (
-    tblGroupMachinesID INTEGER PRIMARY KEY,
+    tblGroupMachinesID INTEGER PRIMARY KEY AUTOINCREMENT,
     SpezifikationTypHersteller int,
     GroupID int
 );
 
 CREATE TABLE tblGroupSTSAllocation (
-    tblGroupSTSAllocationID INTEGER PRIMARY KEY,
+    tblGroupSTSAllocationID INTEGER PRIMARY KEY AUTOINCREMENT,
     fk_tblGroupID int,
     Description nvarchar(255) COLLATE NOCASE,
     STS1 nvarchar(255) COLLATE NOCASE,
@@ -355,37 +355,37 @@ CREATE TABLE tblGroupSTSAllocation (
 );
 
 CREATE TABLE tblGroupSTSAllocationBlackList (
-    tblGroupSTSAllocationBlackListID INTEGER PRIMARY KEY,
+    tblGroupSTSAllocationBlackListID INTEGER PRIMARY KEY AUTOINCREMENT,
     fk_tblGroupID int,
     fk_tblDocumentID int
 );
 
 CREATE TABLE tblHersteller (
-    tblHerstellerID INTEGER PRIMARY KEY,
+    tblHerstellerID INTEGER PRIMARY KEY AUTOINCREMENT,
     Hersteller nvarchar(255) COLLATE NOCASE
 );
 
 CREATE TABLE tblHerstellerTyp (
-    tblHerstellerTypID INTEGER PRIMARY KEY,
+    tblHerstellerTypID INTEGER PRIMARY KEY AUTOINCREMENT,
     Hersteller int,
     Typ int
 );
 
 CREATE TABLE tblKategorie (
-    tblKategorieID INTEGER PRIMARY KEY,
+    tblKategorieID INTEGER PRIMARY KEY AUTOINCREMENT,
     Typ int,
     Kategorie nvarchar(255) COLLATE NOCASE,
     Fk_tblKategorieTranslationID int
 );
 
 CREATE TABLE tblKategorieSetDocument (
-    tblKategorieSetDocumentID INTEGER PRIMARY KEY,
+    tblKategorieSetDocumentID INTEGER PRIMARY KEY AUTOINCREMENT,
     KategorieSet int,
     Document int
 );
 
 CREATE TABLE tblKategorieTranslation (
-    tblKategorieTranslationID INTEGER PRIMARY KEY,
+    tblKategorieTranslationID INTEGER PRIMARY KEY AUTOINCREMENT,
     de nvarchar(max) COLLATE NOCASE,
     en nvarchar(max) COLLATE NOCASE,
     fr nvarchar(max) COLLATE NOCASE,
@@ -412,12 +412,12 @@ CREATE TABLE tblKategorieTranslation (
 );
 
 CREATE TABLE tblKategorieTyp (
-    tblKategorieTypID INTEGER PRIMARY KEY,
+    tblKategorieTypID INTEGER PRIMARY KEY AUTOINCREMENT,
     Name nvarchar(255) COLLATE NOCASE
 );
 
 CREATE TABLE tblLormeniaPartners (
-    tblLormeniaPartnersID INTEGER PRIMARY KEY,
+    tblLormeniaPartnersID INTEGER PRIMARY KEY AUTOINCREMENT,
     EMail nvarchar(255) COLLATE NOCASE,
     EMail2 nvarchar(255) COLLATE NOCASE,
     Adresse nvarchar(255) COLLATE NOCASE,
@@ -427,7 +427,7 @@ CREATE TABLE tblLormeniaPartners (
 );
 
 CREATE TABLE tblLormeniaPLZ (
-    tblLormeniaPLZID INTEGER PRIMARY KEY,
+    tblLormeniaPLZID INTEGER PRIMARY KEY AUTOINCREMENT,
     fk_tblLormeniaPartnersID int,
     Land nvarchar(255) COLLATE NOCASE,
     PLZA nvarchar(255) COLLATE NOCASE,
@@ -435,13 +435,13 @@ CREATE TABLE tblLormeniaPLZ (
 );
 
 CREATE TABLE tblMachineSTSAllocationBlackList (
-    tblMachineSTSAllocationBlackListID INTEGER PRIMARY KEY,
+    tblMachineSTSAllocationBlackListID INTEGER PRIMARY KEY AUTOINCREMENT,
     fk_tblSpezifikationTypHerstellerID int,
     fk_tblDocumentID int
 );
 
 CREATE TABLE tblParamsBuffer (
-    tblParamsBufferID INTEGER PRIMARY KEY,
+    tblParamsBufferID INTEGER PRIMARY KEY AUTOINCREMENT,
     MNR nvarchar(255) COLLATE NOCASE,
     ParamsValueString nvarchar(max) COLLATE NOCASE,
     Created datetime,
@@ -454,7 +454,7 @@ CREATE TABLE tblParamsBuffer (
 );
 
 CREATE TABLE tblPCMainCategory (
-    tblPCMainCategoryID INTEGER PRIMARY KEY,
+    tblPCMainCategoryID INTEGER PRIMARY KEY AUTOINCREMENT,
     fk_tblKategorieTranslationID int,
     Name nvarchar(255) COLLATE NOCASE,
     Picture varbinary(max),
@@ -468,7 +468,7 @@ CREATE TABLE tblPCMainCategory (
 );
 
 CREATE TABLE tblPCS3Step1 (
-    tblPCS3Step1ID INTEGER PRIMARY KEY,
+    tblPCS3Step1ID INTEGER PRIMARY KEY AUTOINCREMENT,
     fk_tblKategorieTranslationID int,
     Name nvarchar(255) COLLATE NOCASE,
     Picture varbinary(max),
@@ -478,7 +478,7 @@ CREATE TABLE tblPCS3Step1 (
 );
 
 CREATE TABLE tblPCS3Step2 (
-    tblPCS3Step2ID INTEGER PRIMARY KEY,
+    tblPCS3Step2ID INTEGER PRIMARY KEY AUTOINCREMENT,
     fk_tblKategorieTranslationID int,
     fk_tblDimensioningID int,
     fk_tblPCS3Step1ID int,
@@ -489,7 +489,7 @@ CREATE TABLE tblPCS3Step2 (
 );
 
 CREATE TABLE tblPCS3Step3 (
-    tblPCS3Step3ID INTEGER PRIMARY KEY,
+    tblPCS3Step3ID INTEGER PRIMARY KEY AUTOINCREMENT,
     Name nvarchar(255) COLLATE NOCASE,
     Picture varbinary(max),
     Created datetime,
@@ -542,7 +542,7 @@ CREATE TABLE tblPCS3Step3 (
 );
 
 CREATE TABLE tblPCStep4STS (
-    tblPCStep4STSID INTEGER PRIMARY KEY,
+    tblPCStep4STSID INTEGER PRIMARY KEY AUTOINCREMENT,
     Name nvarchar(255) COLLATE NOCASE,
     Picture varbinary(max),
     Created datetime,
@@ -599,7 +599,7 @@ CREATE TABLE tblPCStep4STS (
 );
 
 CREATE TABLE tblPCToolCategory (
-    tblPCToolCategoryID INTEGER PRIMARY KEY,
+    tblPCToolCategoryID INTEGER PRIMARY KEY AUTOINCREMENT,
     fk_tblKategorieTranslationID int,
     fk_tblPCMainCategoryID int,
     Name nvarchar(255) COLLATE NOCASE,
@@ -613,7 +613,7 @@ CREATE TABLE tblPCToolCategory (
 );
 
 CREATE TABLE tblPCToolSubCategory (
-    tblPCToolSubCategoryID INTEGER PRIMARY KEY,
+    tblPCToolSubCategoryID INTEGER PRIMARY KEY AUTOINCREMENT,
     fk_tblKategorieTranslationID int,
     fk_tblDimensioningID int,
     fk_tblPCToolCategoryID int,
@@ -628,7 +628,7 @@ CREATE TABLE tblPCToolSubCategory (
 );
 
 CREATE TABLE tblSolidHelpPicture (
-    tblSolidHelpPictureID INTEGER PRIMARY KEY,
+    tblSolidHelpPictureID INTEGER PRIMARY KEY AUTOINCREMENT,
     Description nvarchar(255) COLLATE NOCASE,
     Step int,
     Picture varbinary(max),
@@ -661,7 +661,7 @@ CREATE TABLE tblSolidHelpPicture (
 );
 
 CREATE TABLE tblSolidToDo (
-    tblSolidToDoID INTEGER PRIMARY KEY,
+    tblSolidToDoID INTEGER PRIMARY KEY AUTOINCREMENT,
     MNR nvarchar(255) COLLATE NOCASE,
     Comment nvarchar(255) COLLATE NOCASE,
     Date datetime,
@@ -672,26 +672,26 @@ CREATE TABLE tblSolidToDo (
 );
 
 CREATE TABLE tblSolidToDoSuggestion (
-    tblSolidToDoSuggestionID INTEGER PRIMARY KEY,
+    tblSolidToDoSuggestionID INTEGER PRIMARY KEY AUTOINCREMENT,
     FK_tblSuggestionDefinitionID int,
     FK_tblSolidToDoID int
 );
 
 CREATE TABLE tblSpezifikation (
-    tblSpezifikationID INTEGER PRIMARY KEY,
+    tblSpezifikationID INTEGER PRIMARY KEY AUTOINCREMENT,
     Spezifikation nvarchar(255) COLLATE NOCASE,
     PictureCAD varbinary(max),
     FK_tblSpezifikationTranslationID int
 );
 
 CREATE TABLE tblSpezifikationSetKategorie (
-    tblSpezifikationSetKategorieID INTEGER PRIMARY KEY,
+    tblSpezifikationSetKategorieID INTEGER PRIMARY KEY AUTOINCREMENT,
     SpezifikationSet int,
     Kategorie int
 );
 
 CREATE TABLE tblSpezifikationTranslation (
-    tblSpezifikationTranslationID INTEGER PRIMARY KEY,
+    tblSpezifikationTranslationID INTEGER PRIMARY KEY AUTOINCREMENT,
     de nvarchar(255) COLLATE NOCASE,
     en nvarchar(255) COLLATE NOCASE,
     fr nvarchar(255) COLLATE NOCASE,
@@ -722,13 +722,13 @@ CREATE TABLE tblSpezifikationTranslation (
 );
 
 CREATE TABLE tblSpezifikationTypHersteller (
-    tblSpezifikationTypHerstellerID INTEGER PRIMARY KEY,
+    tblSpezifikationTypHerstellerID INTEGER PRIMARY KEY AUTOINCREMENT,
     HerstellerTyp int,
     Spezifikation int
 );
 
 CREATE TABLE tblSprache (
-    tblSpracheID INTEGER PRIMARY KEY,
+    tblSpracheID INTEGER PRIMARY KEY AUTOINCREMENT,
     Sprache nvarchar(255) COLLATE NOCASE,
     Beschreibung nvarchar(255) COLLATE NOCASE,
     Beschreibung_de nvarchar(255) COLLATE NOCASE,
@@ -737,7 +737,7 @@ CREATE TABLE tblSprache (
 );
 
 CREATE TABLE tblSTSAllocation (
-    tblSTSAllocationID INTEGER PRIMARY KEY,
+    tblSTSAllocationID INTEGER PRIMARY KEY AUTOINCREMENT,
     FK_tblCommentTranslationID int,
     FK_tblDocumentTranslationID int,
     Description nvarchar(255) COLLATE NOCASE,
@@ -766,13 +766,13 @@ CREATE TABLE tblSTSAllocation (
 );
 
 CREATE TABLE tblSuggestionAllocation (
-    tblSuggestionAllocationID INTEGER PRIMARY KEY,
+    tblSuggestionAllocationID INTEGER PRIMARY KEY AUTOINCREMENT,
     FK_tblSpezifikationTypHerstellerID int,
     FK_tblSuggestionDefinitionID int
 );
 
 CREATE TABLE tblSuggestionDefinition (
-    tblSuggestionDefinitionID INTEGER PRIMARY KEY,
+    tblSuggestionDefinitionID INTEGER PRIMARY KEY AUTOINCREMENT,
     Name nvarchar(255) COLLATE NOCASE,
     Quote bit DEFAULT 0,
     Actual bit DEFAULT 0,
@@ -783,7 +783,7 @@ CREATE TABLE tblSuggestionDefinition (
 );
 
 CREATE TABLE tblSuggestionStatistic (
-    tblSuggestionStatisticID INTEGER PRIMARY KEY,
+    tblSuggestionStatisticID INTEGER PRIMARY KEY AUTOINCREMENT,
     Machine nvarchar(255) COLLATE NOCASE,
     Typ nvarchar(255) COLLATE NOCASE,
     Spezification nvarchar(255) COLLATE NOCASE,
@@ -793,7 +793,7 @@ CREATE TABLE tblSuggestionStatistic (
 );
 
 CREATE TABLE tblSuggestionTools (
-    tblSuggestionToolsID INTEGER PRIMARY KEY,
+    tblSuggestionToolsID INTEGER PRIMARY KEY AUTOINCREMENT,
     Quantity int,
     FK_tblSuggestionDefinitionID int,
     Sort int,
@@ -801,26 +801,26 @@ CREATE TABLE tblSuggestionTools (
 );
 
 CREATE TABLE tblTheme (
-    tblThemeID INTEGER PRIMARY KEY,
+    tblThemeID INTEGER PRIMARY KEY AUTOINCREMENT,
     Name nvarchar(255) COLLATE NOCASE,
     OverwriteThemeForFile int
 );
 
 CREATE TABLE tblThemeCartTitleGfx (
-    tblThemeCartTitleGfxID INTEGER PRIMARY KEY,
+    tblThemeCartTitleGfxID INTEGER PRIMARY KEY AUTOINCREMENT,
     fk_tblThemeID int,
     Picture varbinary(max)
 );
 
 CREATE TABLE tblThemeTitleGfx (
-    tblThemeTitleGfxID INTEGER PRIMARY KEY,
+    tblThemeTitleGfxID INTEGER PRIMARY KEY AUTOINCREMENT,
     fk_tblThemeID int,
     fk_tblSpezifikationID int,
     Picture varbinary(max)
 );
 
 CREATE TABLE tblToolFile (
-    tblToolFileID INTEGER PRIMARY KEY,
+    tblToolFileID INTEGER PRIMARY KEY AUTOINCREMENT,
     fk_tblDocumentID int,
     Description nvarchar(255) COLLATE NOCASE,
     DocTyp smallint,
@@ -840,7 +840,7 @@ CREATE TABLE tblToolFile (
 );
 
 CREATE TABLE tblToolFileBuffer (
-    tblToolFileBufferID INTEGER PRIMARY KEY,
+    tblToolFileBufferID INTEGER PRIMARY KEY AUTOINCREMENT,
     tblDocumentID nvarchar(255) COLLATE NOCASE,
     File varbinary(max),
     Name nvarchar(255) COLLATE NOCASE,
@@ -866,7 +866,7 @@ CREATE TABLE tblToolFileBuffer (
 );
 
 CREATE TABLE tblTyp (
-    tblTypID INTEGER PRIMARY KEY,
+    tblTypID INTEGER PRIMARY KEY AUTOINCREMENT,
     Typ nvarchar(255) COLLATE NOCASE,
     PictureCAD varbinary(max)
 );

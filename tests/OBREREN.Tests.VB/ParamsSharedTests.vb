@@ -64,10 +64,12 @@ Public Class ParamsSharedTests
         Assert.Contains(def.DimensioningWithoutAllocation, Function(r) r.tblDimensioningID = id)
 
         ' Usage: documents that point at the definition, moved to another one by ReplaceDimID.
+        ' Other tests' tools may name the same definition ID, so only the added document is counted.
+        Dim usedBefore = def.CheckForDeleteIntblDocument(id)
         SqlStandIn.Execute("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT, FK_tblDimensioningID) VALUES (@p0, @p1, @p2)", _name, "Bohrer D1", id)
-        Assert.Equal(1, def.CheckForDeleteIntblDocument(id))
+        Assert.Equal(usedBefore + 1, def.CheckForDeleteIntblDocument(id))
         Assert.True(def.LadeZuordnung(id))
-        Assert.Equal({_name & "|Bohrer D1"}, def.TableForGrid.Select(Function(r) r.MNR & "|" & r.KTXT).ToArray())
+        Assert.Contains(_name & "|Bohrer D1", def.TableForGrid.Select(Function(r) r.MNR & "|" & r.KTXT))
         Dim other As New clsParamsDefinitionBase
         Dim otherID = other.AddNew(_name & " neu")
         Assert.True(def.ReplaceDimID(id, otherID))
