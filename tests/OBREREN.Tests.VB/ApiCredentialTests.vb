@@ -6,7 +6,7 @@ Imports MM = OBREREN.MediaManagement.MMShared
 Public Class ApiCredentialTests
 
     Public Sub New()
-        MMSharedCatalog.Connect()
+        MMSharedStandIns.Connect()
     End Sub
 
     <Fact>

@@ -8,7 +8,7 @@ Imports MM = OBREREN.MediaManagement.MMShared
 Public Class MMSharedCatalogDataTests
 
     Public Sub New()
-        MMSharedCatalog.Connect()
+        MMSharedStandIns.Connect()
     End Sub
 
     Private Shared Function NewKey() As String

@@ -35,8 +35,8 @@ Public Class MMSharedMachineTests
         Dim key = MMSharedStandIns.NewKey()
         Dim first = MMSharedStandIns.AddMachine(key)
         Dim vendorTyp = Count("SELECT HerstellerTyp FROM tblSpezifikationTypHersteller WHERE tblSpezifikationTypHerstellerID=@p0", first)
-        Dim spec2 = MMSharedStandIns.Insert("MMKatalog", "INSERT INTO tblSpezifikation (Spezifikation) VALUES (@p0)", "Zweite " & key)
-        Dim second = MMSharedStandIns.Insert("MMKatalog", "INSERT INTO tblSpezifikationTypHersteller (HerstellerTyp, Spezifikation) VALUES (@p0, @p1)", vendorTyp, spec2)
+        Dim spec2 = Insert("MMKatalog", "INSERT INTO tblSpezifikation (Spezifikation) VALUES (@p0)", "Zweite " & key)
+        Dim second = Insert("MMKatalog", "INSERT INTO tblSpezifikationTypHersteller (HerstellerTyp, Spezifikation) VALUES (@p0, @p1)", vendorTyp, spec2)
 
         Dim machine As New MM.clsMachine
         Assert.True(machine.Load(vendorTyp))
@@ -67,18 +67,18 @@ Public Class MMSharedMachineTests
     <Fact>
     Public Sub M10_MachineSpec_ToolsSuggestionsGroupsAndDelete()
         Dim key = MMSharedStandIns.NewKey()
-        Dim vendor = MMSharedStandIns.Insert("MMKatalog", "INSERT INTO tblHersteller (Hersteller) VALUES (@p0)", "Hersteller " & key)
-        Dim typ = MMSharedStandIns.Insert("MMKatalog", "INSERT INTO tblTyp (Typ) VALUES (@p0)", "Typ " & key)
-        Dim specification = MMSharedStandIns.Insert("MMKatalog", "INSERT INTO tblSpezifikation (Spezifikation) VALUES (@p0)", "Spezifikation " & key)
-        Dim kategorieTyp = MMSharedStandIns.Insert("MMKatalog", "INSERT INTO tblKategorieTyp (Name) VALUES (@p0)", "Typ " & key)
-        Dim category = MMSharedStandIns.Insert("MMKatalog", "INSERT INTO tblKategorie (Typ, Kategorie) VALUES (@p0, @p1)", kategorieTyp, "Kategorie " & key)
-        Dim tool = MMSharedStandIns.Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT) VALUES (@p0, @p1)", "M10A-" & key, "Halter " & key)
-        Dim blacklisted = MMSharedStandIns.Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT) VALUES (@p0, @p1)", "M10B-" & key, "Bohrer " & key)
+        Dim vendor = Insert("MMKatalog", "INSERT INTO tblHersteller (Hersteller) VALUES (@p0)", "Hersteller " & key)
+        Dim typ = Insert("MMKatalog", "INSERT INTO tblTyp (Typ) VALUES (@p0)", "Typ " & key)
+        Dim specification = Insert("MMKatalog", "INSERT INTO tblSpezifikation (Spezifikation) VALUES (@p0)", "Spezifikation " & key)
+        Dim kategorieTyp = Insert("MMKatalog", "INSERT INTO tblKategorieTyp (Name) VALUES (@p0)", "Typ " & key)
+        Dim category = Insert("MMKatalog", "INSERT INTO tblKategorie (Typ, Kategorie) VALUES (@p0, @p1)", kategorieTyp, "Kategorie " & key)
+        Dim tool = Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT) VALUES (@p0, @p1)", "M10A-" & key, "Halter " & key)
+        Dim blacklisted = Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT) VALUES (@p0, @p1)", "M10B-" & key, "Bohrer " & key)
 
         ' A new machine is logged as new in the catalogue.
         Dim machine = MM.clsMachineSpec.Add(vendor, typ, specification)
         Assert.Equal(253, Count("SELECT fk_tblCatalogGUITranslation FROM tblCatalogWhatsNew WHERE fk_tblSpezifikationTypHerstellerID=@p0", machine))
-        Dim isp = MMSharedStandIns.Insert("MMKatalog", "INSERT INTO tblSuggestionDefinition (Name, Typ) VALUES (@p0, 0)", "Vorschlag " & key)
+        Dim isp = Insert("MMKatalog", "INSERT INTO tblSuggestionDefinition (Name, Typ) VALUES (@p0, 0)", "Vorschlag " & key)
         SqlStandIn.Execute("MMKatalog", "INSERT INTO tblSuggestionAllocation (FK_tblSpezifikationTypHerstellerID, FK_tblSuggestionDefinitionID) VALUES (@p0, @p1)", machine, isp)
         Dim groups = {NewGroup("Gruppe A " & key), NewGroup("Gruppe B " & key)}
         For Each group In groups
@@ -128,7 +128,7 @@ Public Class MMSharedMachineTests
         Dim key = MMSharedStandIns.NewKey()
         Dim machine = MMSharedStandIns.AddMachine(key)
         Dim ssk = MMSharedStandIns.AddCategory(machine, "Kategorie " & key)
-        Dim tool = MMSharedStandIns.Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT) VALUES (@p0, @p1)", "M12-" & key, "Halter " & key)
+        Dim tool = Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT) VALUES (@p0, @p1)", "M12-" & key, "Halter " & key)
         SqlStandIn.Execute("MMKatalog", "INSERT INTO tblKategorieSetDocument (KategorieSet, Document) VALUES (@p0, @p1)", ssk, tool)
         Dim groupID = NewGroup("Gruppe " & key)
         SqlStandIn.Execute("MMKatalog", "INSERT INTO tblGroupMachines (SpezifikationTypHersteller, GroupID) VALUES (@p0, @p1)", machine, groupID)
@@ -174,11 +174,11 @@ Public Class MMSharedMachineTests
         Dim tools As New List(Of Integer)
         For Each sts2 In {"A", "B"}
             MMSharedStandIns.AddArticle("M11" & sts2 & "-" & key, "Werkzeug " & sts2 & " " & key, sts1, sts2, "", "", "")
-            tools.Add(MMSharedStandIns.Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT, Enabled, Created) VALUES (@p0, @p1, 1, @p2)", "M11" & sts2 & "-" & key, "Werkzeug " & sts2 & " " & key, New Date(2004, 6, 1)))
+            tools.Add(Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT, Enabled, Created) VALUES (@p0, @p1, 1, @p2)", "M11" & sts2 & "-" & key, "Werkzeug " & sts2 & " " & key, New Date(2004, 6, 1)))
         Next
-        Dim kategorieTyp = MMSharedStandIns.Insert("MMKatalog", "INSERT INTO tblKategorieTyp (Name) VALUES (@p0)", "Typ " & key)
-        categories = {MMSharedStandIns.Insert("MMKatalog", "INSERT INTO tblKategorie (Typ, Kategorie) VALUES (@p0, @p1)", kategorieTyp, "Bohren " & key),
-                      MMSharedStandIns.Insert("MMKatalog", "INSERT INTO tblKategorie (Typ, Kategorie) VALUES (@p0, @p1)", kategorieTyp, "Fraesen " & key)}
+        Dim kategorieTyp = Insert("MMKatalog", "INSERT INTO tblKategorieTyp (Name) VALUES (@p0)", "Typ " & key)
+        categories = {Insert("MMKatalog", "INSERT INTO tblKategorie (Typ, Kategorie) VALUES (@p0, @p1)", kategorieTyp, "Bohren " & key),
+                      Insert("MMKatalog", "INSERT INTO tblKategorie (Typ, Kategorie) VALUES (@p0, @p1)", kategorieTyp, "Fraesen " & key)}
         groupID = NewGroup("Gruppe " & key)
         SqlStandIn.Execute("MMKatalog", "UPDATE tblGroup SET BlacklistDate=@p0 WHERE tblGroupID=@p1", New Date(2004, 12, 31), groupID)
         For i = 0 To 1
@@ -220,7 +220,7 @@ Public Class MMSharedMachineTests
         ' A copy of it with another specification, chosen in the add dialog, gets them too.
         Dim vendor = CInt(Execute("MMKatalog", "SELECT tblHerstellerID FROM tblHersteller WHERE Hersteller=@p0", "Hersteller " & key))
         Dim typ = CInt(Execute("MMKatalog", "SELECT tblTypID FROM tblTyp WHERE Typ=@p0", "Typ " & key))
-        Dim otherSpec = MMSharedStandIns.Insert("MMKatalog", "INSERT INTO tblSpezifikation (Spezifikation) VALUES (@p0)", "Kopie " & key)
+        Dim otherSpec = Insert("MMKatalog", "INSERT INTO tblSpezifikation (Spezifikation) VALUES (@p0)", "Kopie " & key)
         Using OpenWindow.WhenShown(Of MM.dlgMachineAdd)(
             Sub(dialog)
                 Dim boxes = dialog.Controls.OfType(Of Windows.Forms.ComboBox)().ToArray()
@@ -236,7 +236,7 @@ Public Class MMSharedMachineTests
         Assert.Equal(expected, ToolsOf(copy))
 
         ' A new machine joins without taking tools when no actualisation is asked for.
-        Dim newSpec = MMSharedStandIns.Insert("MMKatalog", "INSERT INTO tblSpezifikation (Spezifikation) VALUES (@p0)", "Neu " & key)
+        Dim newSpec = Insert("MMKatalog", "INSERT INTO tblSpezifikation (Spezifikation) VALUES (@p0)", "Neu " & key)
         Using OpenWindow.WhenShown(Of MM.dlgMachineAdd)(
             Sub(dialog)
                 Dim boxes = dialog.Controls.OfType(Of Windows.Forms.ComboBox)().ToArray()

@@ -32,16 +32,12 @@ Public Class MMSharedReportTests
         Return Guid.NewGuid().ToString("N").Substring(0, 10)
     End Function
 
-    Private Shared Function Insert(sql As String, ParamArray values As Object()) As Integer
-        Return CInt(Execute("MMKatalog", sql & "; SELECT SCOPE_IDENTITY()", values))
-    End Function
-
     ''' <summary>A catalogue tool as the program loads it: tblDocument with its STS allocation and document name.</summary>
     Private Shared Function NewTool(mnr As String, ktxt As String, document As String, Optional comment As String = Nothing, Optional sts1 As String = Nothing) As Integer
-        Dim nameID = Insert("INSERT INTO tblDocumentTranslation (de) VALUES (@p0)", document)
-        Dim commentID = If(comment Is Nothing, CObj(DBNull.Value), Insert("INSERT INTO tblCommentTranslation (de) VALUES (@p0)", comment))
-        Dim stsID = Insert("INSERT INTO tblSTSAllocation (FK_tblDocumentTranslationID, FK_tblCommentTranslationID) VALUES (@p0, @p1)", nameID, commentID)
-        Return Insert("INSERT INTO tblDocument (MNR, KTXT, Category, FK_tblSTSAllocationID, Enabled, STS1) VALUES (@p0, @p1, 'Massblatt', @p2, 1, @p3)", mnr, ktxt, stsID, If(sts1, CObj(DBNull.Value)))
+        Dim nameID = Insert("MMKatalog", "INSERT INTO tblDocumentTranslation (de) VALUES (@p0)", document)
+        Dim commentID = If(comment Is Nothing, CObj(DBNull.Value), Insert("MMKatalog", "INSERT INTO tblCommentTranslation (de) VALUES (@p0)", comment))
+        Dim stsID = Insert("MMKatalog", "INSERT INTO tblSTSAllocation (FK_tblDocumentTranslationID, FK_tblCommentTranslationID) VALUES (@p0, @p1)", nameID, commentID)
+        Return Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT, Category, FK_tblSTSAllocationID, Enabled, STS1) VALUES (@p0, @p1, 'Massblatt', @p2, 1, @p3)", mnr, ktxt, stsID, If(sts1, CObj(DBNull.Value)))
     End Function
 
     ''' <summary>Stores a picture of a tool through the program's file store (theme OBREREN).</summary>
@@ -71,11 +67,11 @@ Public Class MMSharedReportTests
 
     ''' <summary>A machine (vendor, type, specification) as tblSpezifikationTypHersteller; returns its ID.</summary>
     Private Shared Function NewMachine(key As String) As Integer
-        Dim vendorID = Insert("INSERT INTO tblHersteller (Hersteller) VALUES (@p0)", "Hersteller" & key)
-        Dim typID = Insert("INSERT INTO tblTyp (Typ) VALUES (@p0)", "Typ" & key)
-        Dim vendorTypID = Insert("INSERT INTO tblHerstellerTyp (Hersteller, Typ) VALUES (@p0, @p1)", vendorID, typID)
-        Dim specID = Insert("INSERT INTO tblSpezifikation (Spezifikation) VALUES (@p0)", "Spec" & key)
-        Return Insert("INSERT INTO tblSpezifikationTypHersteller (HerstellerTyp, Spezifikation) VALUES (@p0, @p1)", vendorTypID, specID)
+        Dim vendorID = Insert("MMKatalog", "INSERT INTO tblHersteller (Hersteller) VALUES (@p0)", "Hersteller" & key)
+        Dim typID = Insert("MMKatalog", "INSERT INTO tblTyp (Typ) VALUES (@p0)", "Typ" & key)
+        Dim vendorTypID = Insert("MMKatalog", "INSERT INTO tblHerstellerTyp (Hersteller, Typ) VALUES (@p0, @p1)", vendorID, typID)
+        Dim specID = Insert("MMKatalog", "INSERT INTO tblSpezifikation (Spezifikation) VALUES (@p0)", "Spec" & key)
+        Return Insert("MMKatalog", "INSERT INTO tblSpezifikationTypHersteller (HerstellerTyp, Spezifikation) VALUES (@p0, @p1)", vendorTypID, specID)
     End Function
 
     ''' <summary>Runs show (which opens a modal print preview), reads the texts of the previewed pages and closes the preview.</summary>
@@ -251,12 +247,12 @@ Public Class MMSharedReportTests
     Public Sub M17_MachineCatalogue_PrintOnDemandPdfWithDimensions()
         Dim key = NewKey()
         Dim machineID = NewMachine(key)
-        Dim dimID = Insert("INSERT INTO tblDimensioning (Comment, Dimensioning, PrintOnDemandTyp) VALUES (@p0, @p1, 1)", "Bohrstange" & key, "D;L;")
+        Dim dimID = Insert("MMKatalog", "INSERT INTO tblDimensioning (Comment, Dimensioning, PrintOnDemandTyp) VALUES (@p0, @p1, 1)", "Bohrstange" & key, "D;L;")
         Dim tool = NewTool("G" & key, "Bohrstange G" & key, "Bohrstange")
         Execute("MMKatalog", "UPDATE tblDocument SET FK_tblDimensioningID=@p0, Dimension=@p1 WHERE tblDocumentID=@p2", dimID, "D=16;L=120;", tool)
         AddPicture(tool, Function(f, file) f.Add3DWEBColor(file, "OBREREN"), Drawing.Color.Gray)
-        Dim setID = Insert("INSERT INTO tblSpezifikationSetKategorie (SpezifikationSet) VALUES (@p0)", machineID)
-        Insert("INSERT INTO tblKategorieSetDocument (KategorieSet, Document) VALUES (@p0, @p1)", setID, tool)
+        Dim setID = Insert("MMKatalog", "INSERT INTO tblSpezifikationSetKategorie (SpezifikationSet) VALUES (@p0)", machineID)
+        Insert("MMKatalog", "INSERT INTO tblKategorieSetDocument (KategorieSet, Document) VALUES (@p0, @p1)", setID, tool)
 
         Dim spec As New MM.clsMachineSpecBase(machineID, "de")
         Dim catalogue As New MM.clsCatalogBase(False, spec, "de")
@@ -277,7 +273,7 @@ Public Class MMSharedReportTests
     Public Sub M20_DrawingToDo_RecordedLinkedAndReported()
         Dim key = NewKey()
         Dim mnr = "D" & key
-        Dim suggestionID = Insert("INSERT INTO tblSuggestionDefinition (Name, Typ) VALUES (@p0, 0)", "ISP " & key)
+        Dim suggestionID = Insert("MMKatalog", "INSERT INTO tblSuggestionDefinition (Name, Typ) VALUES (@p0, 0)", "ISP " & key)
         Assert.False(MM.clsDrawingToDoDataRecord.CeckExists(mnr))
         Assert.True(MM.clsDrawingToDoDataRecord.AddNew("Bohrhalter " & key, mnr, "DOC-" & key))
         Assert.True(MM.clsDrawingToDoDataRecord.CeckExists(mnr))
@@ -325,7 +321,7 @@ Public Class MMSharedReportTests
     Public Sub M21_SolidToDo_RecordedLinkedAndReported()
         Dim key = NewKey()
         Dim mnr = "S" & key
-        Dim suggestionID = Insert("INSERT INTO tblSuggestionDefinition (Name, Typ) VALUES (@p0, 0)", "ISP " & key)
+        Dim suggestionID = Insert("MMKatalog", "INSERT INTO tblSuggestionDefinition (Name, Typ) VALUES (@p0, 0)", "ISP " & key)
         Assert.True(MM.clsSolidToDoDataRecord.AddNew("Winkelkopf " & key, mnr, "DOC-" & key, 4711))
         Assert.True(MM.clsSolidToDoDataRecord.CeckExists(mnr))
         Assert.Equal(4711, CInt(Execute("MMKatalog", "SELECT PlmIdentity FROM tblSolidToDo WHERE MNR=@p0", mnr)))

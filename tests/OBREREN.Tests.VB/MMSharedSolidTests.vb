@@ -12,12 +12,8 @@ Imports Solid = OBREREN.MediaManagement.MMShared.tool.solid
 Public Class MMSharedSolidTests
 
     Public Sub New()
-        MMSharedCatalog.Connect()
+        MMSharedStandIns.Connect()
     End Sub
-
-    Private Shared Function Insert(sql As String, ParamArray values As Object()) As Integer
-        Return CInt(Execute("MMKatalog", sql & "; SELECT SCOPE_IDENTITY()", values))
-    End Function
 
     Private Shared Function Png(color As Color) As Byte()
         Using bmp As New Bitmap(4, 3), stream As New MemoryStream
@@ -56,8 +52,8 @@ Public Class MMSharedSolidTests
             Execute("MMKatalog", "INSERT INTO tblTheme (Name) VALUES (@p0)", "notThemeable")
         End If
         Execute("DORVEREN", "INSERT INTO tblArtikel (MNR, KTXT, STS1, STS2) VALUES (@p0, @p1, @p2, @p3)", "M" & key, "Schaftfraeser " & key, "sf", "vhm")
-        Dim sal = Insert("INSERT INTO tblSTSAllocation (FK_tblDocumentTranslationID) VALUES (@p0)", Insert("INSERT INTO tblDocumentTranslation (de) VALUES (@p0)", "Schaftfraeser"))
-        Dim toolID = Insert("INSERT INTO tblDocument (MNR, KTXT, FK_tblSTSAllocationID, Enabled) VALUES (@p0, @p1, @p2, 1)", "M" & key, "Schaftfraeser " & key, sal)
+        Dim sal = Insert("MMKatalog", "INSERT INTO tblSTSAllocation (FK_tblDocumentTranslationID) VALUES (@p0)", Insert("MMKatalog", "INSERT INTO tblDocumentTranslation (de) VALUES (@p0)", "Schaftfraeser"))
+        Dim toolID = Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT, FK_tblSTSAllocationID, Enabled) VALUES (@p0, @p1, @p2, 1)", "M" & key, "Schaftfraeser " & key, sal)
 
         Dim errors As New List(Of String)
         Dim pictures As New Solid.clsSolidHelpPicture

@@ -87,7 +87,7 @@ Public Class MMSharedToolJobTests
         Dim allocID = MMSharedStandIns.AddAllocation("17.", key, "Stechhalter " & key, "")
         MMSharedStandIns.AddArticle(mnr, "Stechhalter " & key, "17.", key, "L", "", "40 Nm")
         SqlStandIn.Execute("DORVEREN", "UPDATE tblArtikel SET STS14='3000 1/min', STS16_TEXT='80 bar' WHERE MNR=@p0", mnr)
-        Dim id = MMSharedStandIns.Insert("MMKatalog", "INSERT INTO tblDocument (MNR, Category, Enabled) VALUES (@p0, 'Massblatt', 1)", mnr)
+        Dim id = Insert("MMKatalog", "INSERT INTO tblDocument (MNR, Category, Enabled) VALUES (@p0, 'Massblatt', 1)", mnr)
 
         ' A tool without allocation is repaired from the ERP's STS fields.
         Dim tool As New MM.clsTool("", "de")
@@ -135,11 +135,11 @@ Public Class MMSharedToolJobTests
     Public Sub M7_ToolParamsAndAllocations_DisabledThenDeleted()
         Dim key = MMSharedStandIns.NewKey()
         Dim allocID = MMSharedStandIns.AddAllocation("2.", key, "Halter " & key, "")
-        Dim id = MMSharedStandIns.Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT, Category, Enabled, FK_tblSTSAllocationID) VALUES (@p0, @p1, 'Massblatt', 1, @p2)", "M7-" & key, "Halter " & key, allocID)
+        Dim id = Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT, Category, Enabled, FK_tblSTSAllocationID) VALUES (@p0, @p1, 'Massblatt', 1, @p2)", "M7-" & key, "Halter " & key, allocID)
         Dim machine = MMSharedStandIns.AddMachine(key)
         Dim sskID = MMSharedStandIns.AddCategory(machine, "Kategorie " & key)
         SqlStandIn.Execute("MMKatalog", "INSERT INTO tblKategorieSetDocument (KategorieSet, Document) VALUES (@p0, @p1)", sskID, id)
-        Dim ispID = MMSharedStandIns.Insert("MMKatalog", "INSERT INTO tblSuggestionDefinition (Name, Typ) VALUES (@p0, 0)", "Vorschlag " & key)
+        Dim ispID = Insert("MMKatalog", "INSERT INTO tblSuggestionDefinition (Name, Typ) VALUES (@p0, 0)", "Vorschlag " & key)
         SqlStandIn.Execute("MMKatalog", "INSERT INTO tblSuggestionTools (Quantity, FK_tblSuggestionDefinitionID, Sort, FK_tblDocumentID) VALUES (1, @p0, 1, @p1)", ispID, id)
 
         Dim tool As New MM.clsTool(id, "", "de")
@@ -171,9 +171,9 @@ Public Class MMSharedToolJobTests
     Public Sub M8_ToolListsAndViews_CatalogueAgainstErp()
         Dim key = MMSharedStandIns.NewKey()
         Dim allocID = MMSharedStandIns.AddAllocation("3.", key, "Drehhalter " & key, "Kommentar " & key)
-        Dim enabled = MMSharedStandIns.Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT, STS1, STS2, Enabled, FK_tblSTSAllocationID, Dimension, Created) VALUES (@p0, @p1, '3.', @p2, 1, @p3, 'D=20;X=35', @p4)",
+        Dim enabled = Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT, STS1, STS2, Enabled, FK_tblSTSAllocationID, Dimension, Created) VALUES (@p0, @p1, '3.', @p2, 1, @p3, 'D=20;X=35', @p4)",
                                               "M8A-" & key, "Drehhalter " & key, key, allocID, New Date(2004, 6, 1))
-        Dim disabled = MMSharedStandIns.Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT, Enabled, Created) VALUES (@p0, @p1, 0, @p2)", "M8B-" & key, "Alt " & key, New Date(2004, 6, 1))
+        Dim disabled = Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT, Enabled, Created) VALUES (@p0, @p1, 0, @p2)", "M8B-" & key, "Alt " & key, New Date(2004, 6, 1))
         MMSharedStandIns.AddArticle("M8A-" & key, "Drehhalter neu " & key, "3.", key, "", "", "")
         Dim machine = MMSharedStandIns.AddMachine(key)
         Dim ssk = MMSharedStandIns.AddCategory(machine, "Kategorie " & key)
@@ -249,10 +249,10 @@ Public Class MMSharedToolJobTests
         Dim key = MMSharedStandIns.NewKey()
         Dim mnr = "M5-" & key
         Dim allocID = MMSharedStandIns.AddAllocation("1.", key, "Halter " & key, "")
-        Dim id = MMSharedStandIns.Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT, Category, Enabled, FK_tblSTSAllocationID, ToolDirection) VALUES (@p0, @p1, 'Massblatt', 1, @p2, @p3)",
+        Dim id = Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT, Category, Enabled, FK_tblSTSAllocationID, ToolDirection) VALUES (@p0, @p1, 'Massblatt', 1, @p2, @p3)",
                                          mnr, "Halter " & key, allocID, CInt(MM.enumToolDirection.Right))
         MMSharedStandIns.AddNotThemeable()
-        Dim theme = MMSharedStandIns.Insert("MMKatalog", "INSERT INTO tblTheme (Name, OverwriteThemeForFile) VALUES (@p0, 0)", "Theme " & key)
+        Dim theme = Insert("MMKatalog", "INSERT INTO tblTheme (Name, OverwriteThemeForFile) VALUES (@p0, 0)", "Theme " & key)
         Dim tool As New MM.clsTool(id, "", "de")
 
         ' The 3D export's pictures, zipped as the export leaves them, wait in the file buffer.
@@ -305,9 +305,9 @@ Public Class MMSharedToolJobTests
         Dim key = MMSharedStandIns.NewKey()
         Dim mnr = "M6-" & key
         Dim allocID = MMSharedStandIns.AddAllocation("1.", key, "Halter " & key, "")
-        Dim id = MMSharedStandIns.Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT, Category, Enabled, FK_tblSTSAllocationID) VALUES (@p0, @p1, 'Massblatt', 1, @p2)", mnr, "Halter " & key, allocID)
+        Dim id = Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT, Category, Enabled, FK_tblSTSAllocationID) VALUES (@p0, @p1, 'Massblatt', 1, @p2)", mnr, "Halter " & key, allocID)
         MMSharedStandIns.AddNotThemeable()
-        Dim theme = MMSharedStandIns.Insert("MMKatalog", "INSERT INTO tblTheme (Name, OverwriteThemeForFile) VALUES (@p0, 0)", "Theme " & key)
+        Dim theme = Insert("MMKatalog", "INSERT INTO tblTheme (Name, OverwriteThemeForFile) VALUES (@p0, 0)", "Theme " & key)
 
         ' The drawing as the CAD export puts it into the file buffer: the original PDF (landscape A4)
         ' and the same file marked as the tool's CAD drawing.
@@ -382,10 +382,6 @@ Friend Module MMSharedStandIns
 
     Friend Function NewKey() As String
         Return Guid.NewGuid().ToString("N").Substring(0, 10)
-    End Function
-
-    Friend Function Insert(database As String, sql As String, ParamArray values As Object()) As Integer
-        Return CInt(SqlStandIn.Execute(database, sql & "; SELECT SCOPE_IDENTITY()", values))
     End Function
 
     ''' <summary>An STS allocation rule for class sts1 whose STS2 rule is sts2, with its name and comment.</summary>

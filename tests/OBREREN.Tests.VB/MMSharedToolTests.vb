@@ -6,7 +6,7 @@ Imports OBREREN.MediaManagement.MMShared
 Public Class MMSharedToolTests
 
     Public Sub New()
-        MMSharedCatalog.Connect()
+        MMSharedStandIns.Connect()
     End Sub
 
     <Fact>
@@ -28,16 +28,3 @@ Public Class MMSharedToolTests
     End Sub
 
 End Class
-
-''' <summary>
-''' Points part 003's settings (modObjects.AppSettings) at the MMKatalog database of the SQL Server stand-in.
-''' </summary>
-Friend Module MMSharedCatalog
-    Friend Sub Connect()
-        Dim settings As New clsMyAppSettings
-        settings.OverrideKatalogConnectionString = "Data Source=" & SqlStandIn.Server & ";Initial Catalog=MMKatalog;User ID=" & SqlStandIn.User & ";Password=" & SqlStandIn.Password
-        ' clsTool keeps the ERP connection of its first use for the whole process, so every test points it at the stand-in.
-        settings.OverrideDORVERENConnectionString = "Data Source=" & SqlStandIn.Server & ";Initial Catalog=DORVEREN;User ID=" & SqlStandIn.User & ";Password=" & SqlStandIn.Password
-        OBREREN.MediaManagement.MMShared.modObjects.AppSettings = New clsAppSettingsWrapper("OBREREN.Tests.MMShared", settings)
-    End Sub
-End Module

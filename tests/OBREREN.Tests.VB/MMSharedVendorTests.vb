@@ -6,7 +6,7 @@ Imports OBREREN.MediaManagement.MMShared
 Public Class MMSharedVendorTests
 
     Public Sub New()
-        MMSharedCatalog.Connect()
+        MMSharedStandIns.Connect()
     End Sub
 
     <Fact>

@@ -7,18 +7,14 @@ Imports MM = OBREREN.MediaManagement.MMShared
 Public Class ParamsBufferTests
 
     Public Sub New()
-        MMSharedCatalog.Connect()
+        MMSharedStandIns.Connect()
     End Sub
-
-    Private Shared Function Insert(sql As String, ParamArray values As Object()) As Integer
-        Return CInt(Execute("MMKatalog", sql & "; SELECT SCOPE_IDENTITY()", values))
-    End Function
 
     <Fact>
     Public Sub M30_BufferedParams_TransferredToTheirTool()
         Dim key = Guid.NewGuid().ToString("N").Substring(0, 10)
-        Dim dimID = Insert("INSERT INTO tblDimensioning (Comment, Dimensioning) VALUES (@p0, @p1)", "Fraeser " & key, "D1;L1")
-        Dim toolID = Insert("INSERT INTO tblDocument (MNR, KTXT, Dimension) VALUES (@p0, @p1, @p2)", "M" & key, "Fraeser " & key, "D1=6")
+        Dim dimID = Insert("MMKatalog", "INSERT INTO tblDimensioning (Comment, Dimensioning) VALUES (@p0, @p1)", "Fraeser " & key, "D1;L1")
+        Dim toolID = Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT, Dimension) VALUES (@p0, @p1, @p2)", "M" & key, "Fraeser " & key, "D1=6")
 
         Dim errors As New List(Of String)
         Dim buffer As New MM.tool.params.clsParamsBuffer
@@ -69,7 +65,7 @@ Public Class ParamsBufferTests
     <Fact>
     Public Sub M30_ToolGoneBeforeTransfer_ListedInFailureWindow()
         Dim key = Guid.NewGuid().ToString("N").Substring(0, 10)
-        Dim toolID = Insert("INSERT INTO tblDocument (MNR, KTXT) VALUES (@p0, @p1)", "M" & key, "Fraeser " & key)
+        Dim toolID = Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT) VALUES (@p0, @p1)", "M" & key, "Fraeser " & key)
         Dim buffer As New MM.tool.params.clsParamsBuffer
         Dim id = buffer.AddNew("M" & key, "D1=8", 1)
         Assert.True(buffer.LoadList("M" & key))

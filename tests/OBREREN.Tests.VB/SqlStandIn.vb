@@ -25,4 +25,9 @@ Friend Module SqlStandIn
         End Using
     End Function
 
+    ''' <summary>Runs an INSERT on database as Execute does; returns the new row's identity.</summary>
+    Friend Function Insert(database As String, sql As String, ParamArray values As Object()) As Integer
+        Return CInt(Execute(database, sql & "; SELECT SCOPE_IDENTITY()", values))
+    End Function
+
 End Module

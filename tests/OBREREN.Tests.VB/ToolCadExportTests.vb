@@ -8,7 +8,7 @@ Imports MM = OBREREN.MediaManagement.MMShared
 Public Class ToolCadExportTests
 
     Public Sub New()
-        MMSharedCatalog.Connect()
+        MMSharedStandIns.Connect()
     End Sub
 
     <Fact>

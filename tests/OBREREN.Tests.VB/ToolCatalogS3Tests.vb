@@ -9,23 +9,19 @@ Imports S3 = OBREREN.MediaManagement.MMShared.ToolCatalogS3
 Public Class ToolCatalogS3Tests
 
     Public Sub New()
-        MMSharedCatalog.Connect()
+        MMSharedStandIns.Connect()
     End Sub
-
-    Private Shared Function Insert(sql As String, ParamArray values As Object()) As Integer
-        Return CInt(Execute("MMKatalog", sql & "; SELECT SCOPE_IDENTITY()", values))
-    End Function
 
     <Fact>
     Public Sub M26_Schema3Catalog_BuiltJoinedFilteredAndExported()
         Dim key = Guid.NewGuid().ToString("N").Substring(0, 10)
-        Dim dimID = Insert("INSERT INTO tblDimensioning (Comment, Dimensioning) VALUES (@p0, @p1)", "Bohrer " & key, "D1;L1")
-        Dim kt1 = Insert("INSERT INTO tblKategorieTranslation (de, en) VALUES (@p0, @p1)", "Bohren " & key, "Drilling " & key)
-        Dim kt2 = Insert("INSERT INTO tblKategorieTranslation (de, en) VALUES (@p0, @p1)", "Spiralbohrer " & key, "Twist drill " & key)
-        Dim dt = Insert("INSERT INTO tblDocumentTranslation (de, en) VALUES (@p0, @p1)", "Bohrer " & key, "Drill " & key)
-        Dim sal = Insert("INSERT INTO tblSTSAllocation (FK_tblDocumentTranslationID) VALUES (@p0)", dt)
+        Dim dimID = Insert("MMKatalog", "INSERT INTO tblDimensioning (Comment, Dimensioning) VALUES (@p0, @p1)", "Bohrer " & key, "D1;L1")
+        Dim kt1 = Insert("MMKatalog", "INSERT INTO tblKategorieTranslation (de, en) VALUES (@p0, @p1)", "Bohren " & key, "Drilling " & key)
+        Dim kt2 = Insert("MMKatalog", "INSERT INTO tblKategorieTranslation (de, en) VALUES (@p0, @p1)", "Spiralbohrer " & key, "Twist drill " & key)
+        Dim dt = Insert("MMKatalog", "INSERT INTO tblDocumentTranslation (de, en) VALUES (@p0, @p1)", "Bohrer " & key, "Drill " & key)
+        Dim sal = Insert("MMKatalog", "INSERT INTO tblSTSAllocation (FK_tblDocumentTranslationID) VALUES (@p0)", dt)
         For Each tool In {({"M", "VHM"}), ({"H", "HSS"})}
-            Insert("INSERT INTO tblDocument (MNR, KTXT, STS3, FK_tblDimensioningID, FK_tblSTSAllocationID, Dimension, Category, Enabled, Created) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, 'Massblatt', 1, @p6)",
+            Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT, STS3, FK_tblDimensioningID, FK_tblSTSAllocationID, Dimension, Category, Enabled, Created) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, 'Massblatt', 1, @p6)",
                    tool(0) & key, "Bohrer " & tool(1) & " " & key, tool(1) & key, dimID, sal, "D1=8;L1=79", Date.Now)
         Next
 
@@ -70,9 +66,9 @@ Public Class ToolCatalogS3Tests
     <Fact>
     Public Sub M26_Step3ByLanguage_KeepsOnlyEntriesWithAMatchingTool()
         Dim key = Guid.NewGuid().ToString("N").Substring(0, 10)
-        Dim dimID = Insert("INSERT INTO tblDimensioning (Comment, Dimensioning) VALUES (@p0, @p1)", "Fraeser " & key, "D1;L1")
-        Dim sal = Insert("INSERT INTO tblSTSAllocation (FK_tblDocumentTranslationID) VALUES (@p0)", Insert("INSERT INTO tblDocumentTranslation (de) VALUES (@p0)", "Fraeser"))
-        Insert("INSERT INTO tblDocument (MNR, KTXT, STS3, FK_tblDimensioningID, FK_tblSTSAllocationID, Dimension, Category, Enabled, Created) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, 'Massblatt', 1, @p6)",
+        Dim dimID = Insert("MMKatalog", "INSERT INTO tblDimensioning (Comment, Dimensioning) VALUES (@p0, @p1)", "Fraeser " & key, "D1;L1")
+        Dim sal = Insert("MMKatalog", "INSERT INTO tblSTSAllocation (FK_tblDocumentTranslationID) VALUES (@p0)", Insert("MMKatalog", "INSERT INTO tblDocumentTranslation (de) VALUES (@p0)", "Fraeser"))
+        Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT, STS3, FK_tblDimensioningID, FK_tblSTSAllocationID, Dimension, Category, Enabled, Created) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, 'Massblatt', 1, @p6)",
                "M" & key, "Fraeser " & key, "VHM" & key, dimID, sal, "D1=8;L1=63", Date.Now)
 
         Dim errors As New List(Of String)

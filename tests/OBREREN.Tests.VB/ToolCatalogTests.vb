@@ -7,23 +7,19 @@ Imports MM = OBREREN.MediaManagement.MMShared
 Public Class ToolCatalogTests
 
     Public Sub New()
-        MMSharedCatalog.Connect()
+        MMSharedStandIns.Connect()
     End Sub
-
-    Private Shared Function Insert(sql As String, ParamArray values As Object()) As Integer
-        Return CInt(Execute("MMKatalog", sql & "; SELECT SCOPE_IDENTITY()", values))
-    End Function
 
     <Fact>
     Public Sub M25_FiveLevels_JoinedAndToolsFilteredBySTS()
         Dim key = Guid.NewGuid().ToString("N").Substring(0, 10)
-        Dim dimID = Insert("INSERT INTO tblDimensioning (Comment, Dimensioning) VALUES (@p0, @p1)", "Fraeser " & key, "D1;L1")
-        Dim mainID = Insert("INSERT INTO tblPCMainCategory (Name, SchemaType) VALUES (@p0, 0)", "Main " & key)
-        Dim toolCatID = Insert("INSERT INTO tblPCToolCategory (Name, fk_tblPCMainCategoryID) VALUES (@p0, @p1)", "Tools " & key, mainID)
-        Dim subID = Insert("INSERT INTO tblPCToolSubCategory (Name, fk_tblPCToolCategoryID, fk_tblDimensioningID) VALUES (@p0, @p1, @p2)", "Sub " & key, toolCatID, dimID)
-        Dim step4ID = Insert("INSERT INTO tblPCStep4STS (Name, fk_tblPCToolSubCategoryID, STS2) VALUES (@p0, @p1, @p2)", "STS " & key, subID, "FR" & key)
-        Insert("INSERT INTO tblDocument (MNR, KTXT, STS2, FK_tblDimensioningID, Enabled, Created) VALUES (@p0, @p1, @p2, @p3, 1, @p4)", "M" & key, "Fraeser " & key, "FR" & key, dimID, Date.Now)
-        Insert("INSERT INTO tblDocument (MNR, KTXT, STS2, FK_tblDimensioningID, Enabled, Created) VALUES (@p0, @p1, @p2, @p3, 1, @p4)", "B" & key, "Bohrer " & key, "BO" & key, dimID, Date.Now)
+        Dim dimID = Insert("MMKatalog", "INSERT INTO tblDimensioning (Comment, Dimensioning) VALUES (@p0, @p1)", "Fraeser " & key, "D1;L1")
+        Dim mainID = Insert("MMKatalog", "INSERT INTO tblPCMainCategory (Name, SchemaType) VALUES (@p0, 0)", "Main " & key)
+        Dim toolCatID = Insert("MMKatalog", "INSERT INTO tblPCToolCategory (Name, fk_tblPCMainCategoryID) VALUES (@p0, @p1)", "Tools " & key, mainID)
+        Dim subID = Insert("MMKatalog", "INSERT INTO tblPCToolSubCategory (Name, fk_tblPCToolCategoryID, fk_tblDimensioningID) VALUES (@p0, @p1, @p2)", "Sub " & key, toolCatID, dimID)
+        Dim step4ID = Insert("MMKatalog", "INSERT INTO tblPCStep4STS (Name, fk_tblPCToolSubCategoryID, STS2) VALUES (@p0, @p1, @p2)", "STS " & key, subID, "FR" & key)
+        Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT, STS2, FK_tblDimensioningID, Enabled, Created) VALUES (@p0, @p1, @p2, @p3, 1, @p4)", "M" & key, "Fraeser " & key, "FR" & key, dimID, Date.Now)
+        Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT, STS2, FK_tblDimensioningID, Enabled, Created) VALUES (@p0, @p1, @p2, @p3, 1, @p4)", "B" & key, "Bohrer " & key, "BO" & key, dimID, Date.Now)
 
         Dim errors As New List(Of String)
         Dim catalog As New MM.ToolCatalog.clsToolCatalog(MM.ToolCatalog.clsDefinition.CatalogSchema.MachinigCloud, "de", "")

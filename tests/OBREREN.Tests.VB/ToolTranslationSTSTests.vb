@@ -8,12 +8,8 @@ Imports MM = OBREREN.MediaManagement.MMShared
 Public Class ToolTranslationSTSTests
 
     Public Sub New()
-        MMSharedCatalog.Connect()
+        MMSharedStandIns.Connect()
     End Sub
-
-    Private Shared Function Insert(sql As String, ParamArray values As Object()) As Integer
-        Return CInt(Execute("MMKatalog", sql & "; SELECT SCOPE_IDENTITY()", values))
-    End Function
 
     Private Shared Function Listed(sts As MM.tool.translations.clsToolTranslationSTS, description As String) As DataRow
         Return sts.tblSTSAllocation.AsEnumerable().SingleOrDefault(Function(r) r("Description").ToString() = description)
@@ -22,8 +18,8 @@ Public Class ToolTranslationSTSTests
     <Fact>
     Public Sub M31_Allocation_LinkedChangedCopiedAndDeleted()
         Dim key = Guid.NewGuid().ToString("N").Substring(0, 10)
-        Dim docID = Insert("INSERT INTO tblDocumentTranslation (de, en) VALUES (@p0, @p1)", "Schaftfräser " & key, "End mill " & key)
-        Dim comID = Insert("INSERT INTO tblCommentTranslation (de, en) VALUES (@p0, @p1)", "mit Radius " & key, "with radius " & key)
+        Dim docID = Insert("MMKatalog", "INSERT INTO tblDocumentTranslation (de, en) VALUES (@p0, @p1)", "Schaftfräser " & key, "End mill " & key)
+        Dim comID = Insert("MMKatalog", "INSERT INTO tblCommentTranslation (de, en) VALUES (@p0, @p1)", "mit Radius " & key, "with radius " & key)
 
         Dim errors As New List(Of String)
         Dim sts As New MM.tool.translations.clsToolTranslationSTS
