@@ -296,7 +296,7 @@ CREATE TABLE tblDrawingToDo (
     MNR nvarchar(255) COLLATE NOCASE,
     Date datetime,
     Comment nvarchar(255) COLLATE NOCASE,
-    Status int,
+    Status int DEFAULT 0,
     KTXT nvarchar(255) COLLATE NOCASE,
     DocNumber nvarchar(255) COLLATE NOCASE
 );
@@ -665,7 +665,7 @@ CREATE TABLE tblSolidToDo (
     MNR nvarchar(255) COLLATE NOCASE,
     Comment nvarchar(255) COLLATE NOCASE,
     Date datetime,
-    Status int,
+    Status int DEFAULT 0,
     KTXT nvarchar(255) COLLATE NOCASE,
     DocNumber nvarchar(255) COLLATE NOCASE,
     PlmIdentity int
@@ -803,7 +803,7 @@ CREATE TABLE tblSuggestionTools (
 CREATE TABLE tblTheme (
     tblThemeID INTEGER PRIMARY KEY AUTOINCREMENT,
     Name nvarchar(255) COLLATE NOCASE,
-    OverwriteThemeForFile int
+    OverwriteThemeForFile int DEFAULT 0
 );
 
 CREATE TABLE tblThemeCartTitleGfx (
@@ -870,3 +870,6 @@ CREATE TABLE tblTyp (
     Typ nvarchar(255) COLLATE NOCASE,
     PictureCAD varbinary(max)
 );
+
+-- The theme of files that take no theme; clsTool, clsToolFile and clsSolid look it up by name.
+INSERT INTO tblTheme (Name) VALUES ('notThemeable');

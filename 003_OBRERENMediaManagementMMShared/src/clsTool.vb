@@ -420,14 +420,14 @@ Partial Public Class clsTool
             'existiert ein PDF - wird angenommen, dass auch ein PNG vorhanden ist. So ist der Prozess vorgesehen: Inventor-Standard-Export
             'liefert immer ein PNG aus Inventor sowie Inventor exportiert aus der IDW die 2D Datei.
             ' Prepare PDF - PNG - add to _clsToolFiles
-            _Files.AddPDFOrig(FileInfo.FullName, tool.files.clsDefinition.NotThemeabelString)
+            _Files.AddPDFOrig(FileInfo.FullName, clsDocument.enumThemeTypes.notThemeable.ToString)
 
             If PNGFile.Exists Then
 
                 With _Files
 
                     ' PNG add to base object
-                    .AddPNGOrig(PNGFile.FullName, tool.files.clsDefinition.NotThemeabelString)
+                    .AddPNGOrig(PNGFile.FullName, clsDocument.enumThemeTypes.notThemeable.ToString)
 
                     ' All three PNG variants are built from FilePNGOrig, so AddPNGOrig must
                     ' run first. Names are taken from the original by replacing "_orig", so
@@ -435,19 +435,19 @@ Partial Public Class clsTool
                     .AddPNG_PDF(PrepPNG_PDF(.FilePNGOrig.FileStream) _
                                , .FilePNGOrig.Name.Replace("_orig", "_PDF") _
                                , .FilePNGOrig.Extension _
-                               , tool.files.clsDefinition.NotThemeabelString)
+                               , clsDocument.enumThemeTypes.notThemeable.ToString)
 
                     ' Preview PNG add to base object
                     .AddPreview(PrepPNGPreview(.FilePNGOrig.FileStream) _
                                , .FilePNGOrig.Name.Replace("_orig", "_Preview") _
                                , .FilePNGOrig.Extension _
-                               , tool.files.clsDefinition.NotThemeabelString)
+                               , clsDocument.enumThemeTypes.notThemeable.ToString)
 
                     ' Preview Thumb PNG add to base object
                     .AddPreview_Thumb(PrepPNGThumb(.FilePNGOrig.FileStream) _
                                , .FilePNGOrig.Name.Replace("_orig", "_PreviewThumb") _
                                , .FilePNGOrig.Extension _
-                               , tool.files.clsDefinition.NotThemeabelString)
+                               , clsDocument.enumThemeTypes.notThemeable.ToString)
 
                     ' load file list
                     .LoadList(_iID)
@@ -456,7 +456,7 @@ Partial Public Class clsTool
                     .AddPDF(PrepPDF(.FilePNG_PDF.FileStream) _
                                   , .FilePNG_PDF.Name.Replace("_PDF", "") _
                                   , ".PDF" _
-                                  , tool.files.clsDefinition.NotThemeabelString)
+                                  , clsDocument.enumThemeTypes.notThemeable.ToString)
 
                     ' remove ToDo Entry
                     If clsDrawingToDoDataRecord.CeckExists(strMNR) Then
@@ -474,7 +474,7 @@ Partial Public Class clsTool
 
             ' Extract DXF to gzip to add to base object
             If DXFFile.Exists Then
-                _Files.AddDxf(ZipFileTmp(DXFFile.FullName, strKTXT), tool.files.clsDefinition.NotThemeabelString)
+                _Files.AddDxf(ZipFileTmp(DXFFile.FullName, strKTXT), clsDocument.enumThemeTypes.notThemeable.ToString)
             Else
                 MsgBox("Keine DXF zu Werkzeug " & strMNR & " vorhanden.")
             End If
@@ -525,7 +525,7 @@ Partial Public Class clsTool
             .AddPNGOrig(PDFtoPNG(New Xfinium.Pdf.PdfFixedDocument(.FilePDFOrig.FileStream)) _
                         , .FilePDFOrig.Name.Replace(".PDF", ".PNG") _
                         , ".PNG" _
-                        , tool.files.clsDefinition.NotThemeabelString)
+                        , clsDocument.enumThemeTypes.notThemeable.ToString)
 
             ' load file list
             .LoadList(_iID)
@@ -534,19 +534,19 @@ Partial Public Class clsTool
             .AddPNG_PDF(PrepPNG_PDF(.FilePNGOrig.FileStream) _
                        , .FilePNGOrig.Name.Replace("_orig", "_PDF") _
                        , .FilePNGOrig.Extension _
-                       , tool.files.clsDefinition.NotThemeabelString)
+                       , clsDocument.enumThemeTypes.notThemeable.ToString)
 
             ' Preview PNG add to base object
             .AddPreview(PrepPNGPreview(.FilePNGOrig.FileStream) _
                         , .FilePNGOrig.Name.Replace("_orig", "_Preview") _
                         , .FilePNGOrig.Extension _
-                        , tool.files.clsDefinition.NotThemeabelString)
+                        , clsDocument.enumThemeTypes.notThemeable.ToString)
 
             ' Preview Thumb PNG add to base object
             .AddPreview_Thumb(PrepPNGThumb(.FilePNGOrig.FileStream) _
                         , .FilePNGOrig.Name.Replace("_orig", "_PreviewThumb") _
                         , .FilePNGOrig.Extension _
-                        , tool.files.clsDefinition.NotThemeabelString)
+                        , clsDocument.enumThemeTypes.notThemeable.ToString)
 
             ' load file list
             .LoadList(_iID)
@@ -555,7 +555,7 @@ Partial Public Class clsTool
             .AddPDF(PrepPDF(.FilePNG_PDF.FileStream) _
                           , .FilePNG_PDF.Name.Replace("_PDF", "") _
                           , ".PDF" _
-                          , tool.files.clsDefinition.NotThemeabelString)
+                          , clsDocument.enumThemeTypes.notThemeable.ToString)
 
             ' remove ToDo Entry
             If clsDrawingToDoDataRecord.CeckExists(strMNR) Then

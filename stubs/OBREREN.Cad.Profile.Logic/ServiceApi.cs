@@ -1,5 +1,6 @@
 // Stand-in for the PROFILE PLM web API client (OBREREN.Cad.Profile.Logic: Web.ServiceApi.api and
-// Document.definition.DocumentType) as part 003's Vertrieb.VertriebAutomation calls it. It talks HTTP to
+// Document.definition.DocumentType) as part 003's Vertrieb.VertriebAutomation calls it, and for its
+// Document.Document.clsDocument.enumThemeTypes (the theme of files that take no theme, which clsTool names). It talks HTTP to
 // http://<hostname>/<website>/ (the settings ProfileHostname, e.g. "127.0.0.1:8091", and ProfileWebsite);
 // server.py in this folder is the stand-in server that answers from a folder of documents.
 using System;
@@ -12,6 +13,14 @@ namespace OBREREN.Cad.Profile.Logic.Document
     public static class definition
     {
         public enum DocumentType { Neutraldokument_pdf }
+    }
+}
+
+namespace OBREREN.Cad.Profile.Logic.Document.Document
+{
+    public class clsDocument
+    {
+        public enum enumThemeTypes { notThemeable }
     }
 }
 

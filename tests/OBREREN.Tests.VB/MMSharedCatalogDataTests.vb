@@ -47,6 +47,7 @@ Public Class MMSharedCatalogDataTests
         Assert.True(themes.AddNew("Theme " & key))
         Dim themeID = MM.clsThemeBase.SearchID("Theme " & key, MM.clsThemeBase.ThemeSearchTyp.Name)
         Assert.Contains(themes.ThemeList.AsEnumerable(), Function(r) r.tblThemeID = themeID AndAlso r.Name = "Theme " & key)
+        Assert.True(themes.Load(themeID))
         Dim specID = CInt(Execute("MMKatalog", "INSERT INTO tblSpezifikation (Spezifikation) VALUES (@p0); SELECT SCOPE_IDENTITY()", "Spec " & key))
 
         ' Title graphic per theme and specification: inserted empty, then loaded, given a picture and saved.

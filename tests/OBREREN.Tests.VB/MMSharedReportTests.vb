@@ -42,9 +42,7 @@ Public Class MMSharedReportTests
 
     ''' <summary>Stores a picture of a tool through the program's file store (theme OBREREN).</summary>
     Private Shared Sub AddPicture(docID As Integer, add As Func(Of MM.tool.files.clsToolFile, String, Boolean), color As Drawing.Color)
-        For Each theme In {"OBREREN", "notThemeable"}
-            If CInt(Execute("MMKatalog", "SELECT COUNT(*) FROM tblTheme WHERE Name=@p0", theme)) = 0 Then Execute("MMKatalog", "INSERT INTO tblTheme (Name) VALUES (@p0)", theme)
-        Next
+        If CInt(Execute("MMKatalog", "SELECT COUNT(*) FROM tblTheme WHERE Name=@p0", "OBREREN")) = 0 Then Execute("MMKatalog", "INSERT INTO tblTheme (Name) VALUES (@p0)", "OBREREN")
         Dim file = Path.Combine(Path.GetTempPath(), NewKey() & ".png")
         Using bmp As New Drawing.Bitmap(40, 30)
             Using g = Drawing.Graphics.FromImage(bmp)
@@ -277,6 +275,7 @@ Public Class MMSharedReportTests
         Assert.False(MM.clsDrawingToDoDataRecord.CeckExists(mnr))
         Assert.True(MM.clsDrawingToDoDataRecord.AddNew("Bohrhalter " & key, mnr, "DOC-" & key))
         Assert.True(MM.clsDrawingToDoDataRecord.CeckExists(mnr))
+        Assert.Contains(mnr, PreviewTexts(Sub() Call New MM.clsDrawingToDo().GenerateReport(MM.DrawingToDoStatusCode.Open)))
 
         Dim record As New MM.clsDrawingToDoDataRecord
         Assert.True(record.Load(mnr))
@@ -325,6 +324,7 @@ Public Class MMSharedReportTests
         Assert.True(MM.clsSolidToDoDataRecord.AddNew("Winkelkopf " & key, mnr, "DOC-" & key, 4711))
         Assert.True(MM.clsSolidToDoDataRecord.CeckExists(mnr))
         Assert.Equal(4711, CInt(Execute("MMKatalog", "SELECT PlmIdentity FROM tblSolidToDo WHERE MNR=@p0", mnr)))
+        Assert.Contains(mnr, PreviewTexts(Sub() Call New MM.clsSolidToDo().GenerateReport(MM.SolidToDoStatusCode.Open)))
 
         Dim record As New MM.clsSolidToDoDataRecord
         Assert.True(record.Load(mnr))

@@ -48,9 +48,6 @@ Public Class MMSharedSolidTests
         Dim key = Guid.NewGuid().ToString("N").Substring(0, 10)
         Dim theme = "Theme " & key
         Execute("MMKatalog", "INSERT INTO tblTheme (Name) VALUES (@p0)", theme)
-        If CInt(Execute("MMKatalog", "SELECT COUNT(*) FROM tblTheme WHERE Name=@p0", "notThemeable")) = 0 Then
-            Execute("MMKatalog", "INSERT INTO tblTheme (Name) VALUES (@p0)", "notThemeable")
-        End If
         Execute("DORVEREN", "INSERT INTO tblArtikel (MNR, KTXT, STS1, STS2) VALUES (@p0, @p1, @p2, @p3)", "M" & key, "Schaftfraeser " & key, "sf", "vhm")
         Dim sal = Insert("MMKatalog", "INSERT INTO tblSTSAllocation (FK_tblDocumentTranslationID) VALUES (@p0)", Insert("MMKatalog", "INSERT INTO tblDocumentTranslation (de) VALUES (@p0)", "Schaftfraeser"))
         Dim toolID = Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT, FK_tblSTSAllocationID, Enabled) VALUES (@p0, @p1, @p2, 1)", "M" & key, "Schaftfraeser " & key, sal)

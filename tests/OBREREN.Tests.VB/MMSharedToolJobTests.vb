@@ -251,7 +251,6 @@ Public Class MMSharedToolJobTests
         Dim allocID = MMSharedStandIns.AddAllocation("1.", key, "Halter " & key, "")
         Dim id = Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT, Category, Enabled, FK_tblSTSAllocationID, ToolDirection) VALUES (@p0, @p1, 'Massblatt', 1, @p2, @p3)",
                                          mnr, "Halter " & key, allocID, CInt(MM.enumToolDirection.Right))
-        MMSharedStandIns.AddNotThemeable()
         Dim theme = Insert("MMKatalog", "INSERT INTO tblTheme (Name, OverwriteThemeForFile) VALUES (@p0, 0)", "Theme " & key)
         Dim tool As New MM.clsTool(id, "", "de")
 
@@ -306,11 +305,10 @@ Public Class MMSharedToolJobTests
         Dim mnr = "M6-" & key
         Dim allocID = MMSharedStandIns.AddAllocation("1.", key, "Halter " & key, "")
         Dim id = Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT, Category, Enabled, FK_tblSTSAllocationID) VALUES (@p0, @p1, 'Massblatt', 1, @p2)", mnr, "Halter " & key, allocID)
-        MMSharedStandIns.AddNotThemeable()
-        Dim theme = Insert("MMKatalog", "INSERT INTO tblTheme (Name, OverwriteThemeForFile) VALUES (@p0, 0)", "Theme " & key)
+        Insert("MMKatalog", "INSERT INTO tblTheme (Name) VALUES (@p0)", "Theme " & key)
 
-        ' The drawing as the CAD export puts it into the file buffer: the original PDF (landscape A4)
-        ' and the same file marked as the tool's CAD drawing.
+        ' The drawing as the CAD export puts it into the file buffer (through the program's Add): the
+        ' original PDF (landscape A4) and the same file marked as the tool's CAD drawing.
         Dim builder As New UglyToad.PdfPig.Writer.PdfDocumentBuilder
         Dim font = builder.AddStandard14Font(UglyToad.PdfPig.Fonts.Standard14Fonts.Standard14Font.Helvetica)
         Dim page = builder.AddPage(842, 595)
@@ -319,8 +317,8 @@ Public Class MMSharedToolJobTests
         Dim pdf = builder.Build()
         For Each kind In {New Short() {CShort(OBREREN.Global.Enums.Definitions.Enums.DocTyp.PDF), CShort(MM.tool.files.clsDefinition.FileClass._2D), CShort(MM.tool.files.clsDefinition.SubFileClass.DXF)},
                           New Short() {CShort(MM.clsToolBase.EnumDocumentType.TM_Werkzeugstamm), CShort(MM.tool.files.clsDefinition.FileClass.Graphic), CShort(MM.tool.files.clsDefinition.SubFileClass.CADDrawing)}}
-            SqlStandIn.Execute("MMKatalog", "INSERT INTO tblToolFileBuffer (MNR, CAD_Revision, CAD_Version, [File], Name, Extension, DocTyp, FileClass, FileSubClass, fk_tblThemeID, RevPflicht, GZipCompressed) VALUES (@p0, '', '', @p1, @p2, '.PDF', @p3, @p4, @p5, @p6, 0, 0)",
-                               mnr, pdf, mnr & "_orig.PDF", kind(0), kind(1), kind(2), theme)
+            Assert.Equal(1, New MM.tool.files.clsToolFileBufferBase().Add(pdf, mnr & "_orig.PDF", ".PDF", CType(kind(0), OBREREN.Global.Enums.Definitions.Enums.DocTyp),
+                CType(kind(1), MM.tool.files.clsDefinition.FileClass), CType(kind(2), MM.tool.files.clsDefinition.SubFileClass), "Theme " & key, False, False, "", "", mnr))
         Next
 
         ' Taking the drawing over renders the PDF to the original PNG and builds the catalogue
@@ -395,13 +393,6 @@ Friend Module MMSharedStandIns
     Friend Sub AddArticle(mnr As String, ktxt As String, sts1 As String, sts2 As String, sts7 As String, sts8 As String, sts13 As String)
         SqlStandIn.Execute("DORVEREN", "INSERT INTO tblArtikel (MNR, KTXT, STSGroup, STS1, STS1_TEXT, STS2, STS2_TEXT, STS7, STS8, STS13) VALUES (@p0, @p1, 'Werkzeuge', @p2, 'Klasse', @p3, 'Typ', @p4, @p5, @p6)",
                            mnr, ktxt, sts1, sts2, sts7, sts8, sts13)
-    End Sub
-
-    ''' <summary>The theme of files that take no theme, which every stored picture names.</summary>
-    Friend Sub AddNotThemeable()
-        If CInt(SqlStandIn.Execute("MMKatalog", "SELECT COUNT(*) FROM tblTheme WHERE Name=@p0", "notThemeable")) = 0 Then
-            SqlStandIn.Execute("MMKatalog", "INSERT INTO tblTheme (Name, OverwriteThemeForFile) VALUES (@p0, 0)", "notThemeable")
-        End If
     End Sub
 
     ''' <summary>A machine (vendor, type and specification joined in tblSpezifikationTypHersteller); returns its ID.</summary>

@@ -16,9 +16,6 @@ Public Class ToolFileStoreTests
         Dim key = Guid.NewGuid().ToString("N").Substring(0, 10)
         Dim theme = "Theme " & key
         Execute("MMKatalog", "INSERT INTO tblTheme (Name) VALUES (@p0)", theme)
-        If CInt(Execute("MMKatalog", "SELECT COUNT(*) FROM tblTheme WHERE Name=@p0", "notThemeable")) = 0 Then
-            Execute("MMKatalog", "INSERT INTO tblTheme (Name) VALUES (@p0)", "notThemeable")
-        End If
         Dim docID = CInt(Execute("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT) VALUES (@p0, @p1); SELECT SCOPE_IDENTITY()", "M" & key, "Tool " & key))
         Dim stepFile = Path.Combine(Path.GetTempPath(), key & ".stp")
         Dim content = Text.Encoding.ASCII.GetBytes("ISO-10303-21; " & key)

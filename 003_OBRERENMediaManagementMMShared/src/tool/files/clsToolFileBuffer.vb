@@ -3,7 +3,8 @@ Imports OBREREN.Global.ToolBox.ErrorHandling
 Namespace tool.files
     ''' <summary>
     ''' The buffered files of one tool revision (rows of tblToolFileBuffer for an MNR, CAD revision
-    ''' and CAD version), waiting to be handed over to tblToolFile.
+    ''' and CAD version), waiting to be handed over to tblToolFile. clsToolFileBufferBase.Add leaves
+    ''' revision and version NULL, which an empty revision and version find.
     ''' </summary>
     Public Class clsToolFileBuffer
         Public Event ErrorOccurred(ErrorArgs As ErrorArgs)
@@ -14,7 +15,7 @@ Namespace tool.files
             _tblToolFileBuffer.Rows.Clear()
             Try
                 Using con As New SqlClient.SqlConnection(AppSettings.NativSettingsObject.GetSettingsBasedKatalogSQLConnection)
-                    Using cmd As New SqlClient.SqlCommand("SELECT * FROM tblToolFileBuffer WHERE MNR=@MNR AND CAD_Revision=@Revision AND CAD_Version=@Version", con)
+                    Using cmd As New SqlClient.SqlCommand("SELECT * FROM tblToolFileBuffer WHERE MNR=@MNR AND COALESCE(CAD_Revision,'')=@Revision AND COALESCE(CAD_Version,'')=@Version", con)
                         With cmd.Parameters
                             .Add("MNR", SqlDbType.NVarChar).Value = MNR
                             .Add("Revision", SqlDbType.NVarChar).Value = Revision
