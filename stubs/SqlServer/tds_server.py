@@ -487,7 +487,7 @@ class Session:
                     out.append(done(done_tok, 0x11, cmd, cur.rowcount) if cmd else done(done_tok, 0x01))
         except Exception as e:
             print('SqlServerStub error: %s\n  in: %s' % (e, sql), file=sys.stderr, flush=True)
-            return b''.join(out) + error_token(sql_error_number(str(e)), str(e)) + (b'' if rpc else done(0xFD, 0x02)), True
+            return b''.join(out) + error_token(sql_error_number(str(e), self.db), str(e)) + (b'' if rpc else done(0xFD, 0x02)), True
         if rpc:
             return b''.join(out), False
         if not out:
@@ -521,7 +521,13 @@ class Session:
         return b''.join(out) + done(done_tok, 0x11, 0xC1, len(rows))
 
 
-def sql_error_number(msg):
+def sql_error_number(msg, db):
+    m = re.match(r'UNIQUE constraint failed: (\w+)\.', msg)
+    if m:
+        # A duplicate key in an index made by CREATE UNIQUE INDEX is 2601; in a PRIMARY KEY or UNIQUE constraint, 2627.
+        cols = [c.split('.')[-1] for c in msg.split(': ', 1)[1].split(', ')]
+        made = [r[1] for r in db.execute('PRAGMA index_list("%s")' % m.group(1)) if r[2] and r[3] == 'c']
+        return 2601 if any([r[2] for r in db.execute('PRAGMA index_info("%s")' % i)] == cols for i in made) else 2627
     for key, num in (('UNIQUE constraint', 2627), ('no such table', 208), ('no such column', 207), ('syntax error', 102)):
         if key in msg:
             return num

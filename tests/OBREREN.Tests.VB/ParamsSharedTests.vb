@@ -133,11 +133,11 @@ Public Class ParamsSharedTests
     Public Sub D2_ParamsDefinitionBase_DuplicateName_RaisesErrorAndReturnsMinusOne()
         Dim record As New clsParamsDefinitionBase
         Dim errors As New List(Of String)
-        AddHandler record.ErrorOccurred, Sub(e) errors.Add(e.FunctionName)
+        AddHandler record.ErrorOccurred, Sub(e) errors.Add(e.FunctionName & ": " & e.FriendlyErrorText)
         Dim id = record.AddNew(_name)
 
         Assert.Equal(-1, record.AddNew(_name))
-        Assert.Equal({"AddNew"}, errors.ToArray())
+        Assert.Equal({"AddNew: Speichern fehlgeschlagen." & vbNewLine & "Ein Datensatz mit identischem Namen existiert bereits."}, errors.ToArray())
         Assert.True(record.Load(id) AndAlso record.Delete())
     End Sub
 
