@@ -3,7 +3,7 @@ Imports OBREREN.Global.ToolBox.Dorveren
 Imports OBREREN.Global.ToolBox.Settings
 
 ' T14: the ERP readers of part 002 over ODBC, against the ERP stand-in (stubs/ErpOdbc/setup.sh: DSN
-' DEVELOPMENT_PEWS on SQLite, schema db/ERP.sql). Each test empties the ERP and writes its rows first; other
+' DEVELOPMENT_PEWS on PostgreSQL, schema db/ERP.sql). Each test empties the ERP and writes its rows first; other
 ' test classes that write into the ERP join the collection "ERP" so that they do not run alongside.
 <Collection("ERP")>
 Public Class ToolBoxErpReaderTests
@@ -40,8 +40,9 @@ Public Class ToolBoxErpReaderTests
         Insert("RELQIS", "MNR,GRP,KTXT,ATTRIB01,ATTRIB02", "M-100", "BO", "Bohrer", "D10", "HSS")
         Insert("RELACD", "MNR,RESSPL_NFT_IDNR", "M-100", "4711")
         Insert("RELFA", "MNR,GP,EXTARTNR,EXTKTXT", "M-100", "K-1", "KA-9", "Kundenbohrer")
+        Insert("RELQISDESC", "GRP,ATTRIBNR,ATTRIB,SPRACHKNZ,TM01,TM02", "BO", 2, "HSS", "DE", "Schnellarbeitsstahl", "high-speed steel")
 
-        Dim art As New Artikel.Nativ.ArtikelBase(Cs)
+        Dim art As New Artikel.Nativ.ArtikelSTSBase(Cs)
         Assert.True(art.Load("M-100", "K-1"))
         Assert.Equal("Bohrer D10", art.KTXT)
         Assert.Equal("ST", art.MengenEinheit)
@@ -50,6 +51,10 @@ Public Class ToolBoxErpReaderTests
         Assert.Equal("HSS", art.STSMerkmale("2").STS)
         Assert.Equal("4711", art.PLMID)
         Assert.Equal("KA-9", art.KundenArtNo)
+        ' The feature texts of the article's STS group.
+        Assert.True(art.Load("M-100"))
+        Assert.Equal("Schnellarbeitsstahl", art.STSMerkmale("2").STSText)
+        Assert.Equal("high-speed steel", art.STSMerkmale("2").STSText_en)
         ' An article missing from relac is not found.
         Assert.False(art.Load("M-999"))
     End Sub
