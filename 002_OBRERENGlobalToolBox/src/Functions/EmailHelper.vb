@@ -43,6 +43,8 @@ Namespace Functions
                         End If
                         Client.Send(Message)
                     End Using
+                    ' Mono's MailMessage.Dispose leaves the attachment files open; the next report must write them again.
+                    Message.Attachments.Dispose()
                 End Using
                 Return True
             Catch ex As Exception
