@@ -82,7 +82,11 @@ namespace SolvoVo
         private void btnSave_Click(object sender, EventArgs e)
         {
             dgvDefinition.EndEdit();
+            // SaveDefinition empties and refills the table; under Mono a bound grid then moves onto its new-row line
+            // before it gets the rows back, adds a row there and shows only that, so it is unbound meanwhile.
+            dgvDefinition.DataSource = null;
             if (cDefinition.SaveDefinition()) lblStatus.Text = "Gespeichert.";
+            dgvDefinition.DataSource = cDefinition.Dimensioning;
         }
 
         // The parser finds the definition allocated to the tool's STS; the tool's stored parameters are shown beside it.

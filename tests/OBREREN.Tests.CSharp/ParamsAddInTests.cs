@@ -133,12 +133,15 @@ namespace OBREREN.Tests
 
             button.Execute();
             frmSolvoVo window = Windows().Single();
-            DataRow row = Find<DataGridView>(window, "dgvDefinition").Rows.Cast<DataGridViewRow>()
-                .Select(r => ((DataRowView)r.DataBoundItem)?.Row).Single(r => r != null && (int)r["tblDimensioningID"] == id);
-            row["Dimensioning"] = "D1;D2;L1";
+            DataGridView grid = Find<DataGridView>(window, "dgvDefinition");
+            Func<DataGridViewCell> cell = () => grid.Rows.Cast<DataGridViewRow>().Single(r => !r.IsNewRow && (int)r.Cells["tblDimensioningID"].Value == id).Cells["Dimensioning"];
+            grid.CurrentCell = cell();
+            grid.BeginEdit(true);
+            grid.EditingControl.Text = "D1;D2;L1";
             Find<Button>(window, "btnSave").PerformClick();
 
             Assert.Equal("D1;D2;L1", Execute("MMKatalog", "SELECT Dimensioning FROM tblDimensioning WHERE tblDimensioningID=@p0", id));
+            Assert.Equal("D1;D2;L1", cell().Value);
             Find<TextBox>(window, "txtMNR").Text = "M" + key;
             Find<Button>(window, "btnCheck").PerformClick();
             Assert.Equal("Fraeser " + key + " (" + id + "): D1;D2;L1" + Environment.NewLine + "Werkzeug: D1=10;L1=50", Find<Label>(window, "lblStatus").Text);
