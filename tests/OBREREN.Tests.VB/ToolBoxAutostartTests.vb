@@ -1,7 +1,8 @@
 Imports OBREREN.Global.ToolBox.Functions
 
 ' T7: AutostartShortCutHelper.CreateShortcut writes LinkName.lnk into the Startup folder through WSH
-' (stubs/IWshRuntimeLibrary writes the shortcut as a .desktop-style text file).
+' (stubs/IWshRuntimeLibrary writes the shortcut as a .desktop-style text file). Mono gives "" for the Startup folder,
+' so the link lands at the file-system root; the test removes it.
 Public Class ToolBoxAutostartTests
 
     <Fact>
