@@ -3,7 +3,8 @@
 // "Select * from Win32_PnPEntity [where <Property> like '<pattern>']" from Linux sysfs: every serial port under
 // /sys/class/tty that has a device behind it (and, for UARTs, a chip present) is one entity, named
 // "<USB product or driver> (/dev/<port>)", with the hardware ids Windows would give: USB\VID_x&PID_y&REV_z and
-// USB\VID_x&PID_y for USB devices, ACPI\<id> and *<id> for PnP devices, else the kernel's modalias.
+// USB\VID_x&PID_y for USB devices, ACPI\<id> and *<id> for PnP devices, else the kernel's modalias. WMI_SYSFS, where set,
+// names the sysfs folder to read instead of /sys.
 using System.Collections;
 using System.Collections.Generic;
 using System.IO;
@@ -57,7 +58,8 @@ namespace System.Management
 
         private static IEnumerable<ManagementObject> SerialPnPEntities()
         {
-            const string ttyClass = "/sys/class/tty";
+            var sys = Environment.GetEnvironmentVariable("WMI_SYSFS") ?? "/sys";
+            var ttyClass = sys + "/class/tty";
             if (!Directory.Exists(ttyClass)) yield break;
             foreach (var tty in Directory.GetDirectories(ttyClass).OrderBy(d => d, StringComparer.Ordinal))
             {
@@ -66,7 +68,7 @@ namespace System.Management
                 // A UART slot without a chip reports type 0 (PORT_UNKNOWN).
                 if (ReadFirstLine(Path.Combine(tty, "type")) == "0") continue;
                 var port = "/dev/" + Path.GetFileName(tty);
-                var ancestors = Ancestors(device).ToList();
+                var ancestors = Ancestors(device, RealPath(sys) + "/devices").ToList();
                 var description = ancestors.Select(a => ReadFirstLine(Path.Combine(a, "product"))).FirstOrDefault(p => p != null)
                                   ?? ancestors.Where(a => LinkName(Path.Combine(a, "subsystem")) != "serial-base")
                                               .Select(a => LinkName(Path.Combine(a, "driver"))).FirstOrDefault(d => d != null)
@@ -100,10 +102,10 @@ namespace System.Management
             return alias == null ? new string[0] : new[] { alias };
         }
 
-        // The device's own sysfs folder and its parents up to /sys/devices.
-        private static IEnumerable<string> Ancestors(string path)
+        // The device's own sysfs folder and its parents up to <sysfs>/devices.
+        private static IEnumerable<string> Ancestors(string path, string devices)
         {
-            for (var d = new DirectoryInfo(RealPath(path)); d != null && d.FullName != "/sys/devices" && d.FullName != "/"; d = d.Parent)
+            for (var d = new DirectoryInfo(RealPath(path)); d != null && d.FullName != devices && d.FullName != "/"; d = d.Parent)
                 yield return d.FullName;
         }
 
