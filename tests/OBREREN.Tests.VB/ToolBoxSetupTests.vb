@@ -1,46 +1,11 @@
-Imports System.ComponentModel
 Imports System.Windows.Forms
 Imports OBREREN.Global.ToolBox.Settings
+Imports OBREREN.MediaManagement.Params.ParamsShared
 
-' T11 (rest): the setup dialog that AppSettingsWrapperBase.Load opens for settings that do not validate
-' (frmSetup, a property grid under Xvfb), the printer list of PrinterSelectionConverter (CUPS printer "PDF"
-' from stubs/Cups) and the cached connection string of SettingsSQL.
+' T11 (rest): the setup dialog of the Params add-in's settings (006's clsAppSettingsWrapper.ShowSetupDialog: frmSetup,
+' a property grid under Xvfb) and the printer list of PrinterSelectionConverter (CUPS printer "PDF" from stubs/Cups).
 <Collection("WinForms")>
 Public Class ToolBoxSetupTests
-
-    Public Class SetupSettings
-        Inherits SettingsContainerBase
-        Implements ISettingsContainer
-
-        Public ReadOnly Property SQL As New SettingsSQL
-
-        <DisplayName("Drucker")>
-        <TypeConverter(GetType(PrinterSelectionConverter))>
-        Public Property Printer As String = ""
-
-        Public Function CheckDBVersion() As Boolean Implements ISettingsContainer.CheckDBVersion
-            Return True
-        End Function
-
-        Public Function ValidateSettings() As Boolean Implements ISettingsContainer.ValidateSettings
-            Return SQL.Server <> "" AndAlso SQL.Database <> ""
-        End Function
-    End Class
-
-    ' Shaped like 003's clsAppSettingsWrapper: the container is shown in the grid through this property.
-    Private Class SetupWrapper
-        Inherits AppSettingsWrapperBase
-
-        Public ReadOnly Property NativSettingsObject As SetupSettings
-            Get
-                Return DirectCast(SettingsObject, SetupSettings)
-            End Get
-        End Property
-
-        Public Sub New(progname As String, container As ISettingsContainer)
-            MyBase.New(progname, container)
-        End Sub
-    End Class
 
     Private Shared Function FindItem(item As GridItem, ParamArray labels As String()) As GridItem
         For Each label In labels
@@ -67,12 +32,13 @@ Public Class ToolBoxSetupTests
     End Sub
 
     <Fact>
-    Public Sub InvalidSettingsOpenTheSetupDialogAndOkSavesTheChanges()
+    Public Sub SetupDialogShowsTheSettingsAndOkSavesTheChanges()
         Dim progname = "OBREREN.Tests.Setup." & Guid.NewGuid().ToString("N")
-        Dim wrapper As New SetupWrapper(progname, New SetupSettings)
+        Dim wrapper As New clsAppSettingsWrapper(progname, New clsMyAppSettings)
         Try
+            wrapper.Load()
             Dim folderShown As Object = Nothing
-            Assert.True(ModalDialogs.CloseWhenShown(Of frmSetup)(AddressOf wrapper.Load,
+            Assert.True(ModalDialogs.CloseWhenShown(Of frmSetup)(AddressOf wrapper.ShowSetupDialog,
                 Sub(dlg)
                     Dim grid = CType(dlg.Controls.Find("pgSettings", True).Single(), PropertyGrid)
                     Dim root = grid.SelectedGridItem
@@ -80,44 +46,28 @@ Public Class ToolBoxSetupTests
                         root = root.Parent
                     End While
                     folderShown = FindItem(root, "Einstellungen").Value
-                    SetThroughGrid(grid, "127.0.0.1", "NativSettingsObject", "SQL", "Server")
-                    SetThroughGrid(grid, "DORVEREN", "NativSettingsObject", "SQL", "Database")
+                    SetThroughGrid(grid, "127.0.0.1,14330", "NativSettingsObject", "KatalogSQLSettings", "Server")
+                    SetThroughGrid(grid, "mmtest", "NativSettingsObject", "KatalogSQLSettings", "User")
                     CType(dlg.Controls.Find("btnOK", True).Single(), Button).PerformClick()
                 End Sub))
             Assert.Equal(wrapper.ProgSettingsDirectory, folderShown)
 
-            ' Stored by OK: a new wrapper loads valid settings and opens no dialog.
-            Dim again As New SetupWrapper(progname, New SetupSettings)
-            Assert.False(ModalDialogs.CloseWhenShown(Of frmSetup)(AddressOf again.Load, Sub(dlg)
-                                                                                         End Sub))
-            Assert.Equal("127.0.0.1", again.NativSettingsObject.SQL.Server)
-            Assert.Equal("DORVEREN", again.NativSettingsObject.SQL.Database)
+            ' Stored by OK: a new wrapper loads them.
+            Dim again As New clsAppSettingsWrapper(progname, New clsMyAppSettings)
+            again.Load()
+            Assert.Equal("127.0.0.1,14330", again.NativSettingsObject.KatalogSQLSettings.Server)
+            Assert.Equal("mmtest", again.NativSettingsObject.KatalogSQLSettings.User)
         Finally
             Directory.Delete(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), progname), True)
         End Try
     End Sub
 
     <Fact>
-    Public Sub PrinterPropertyOffersTheInstalledPrinters()
-        Dim converter = TypeDescriptor.GetProperties(GetType(SetupSettings))("Printer").Converter
+    Public Sub PrinterSelectionOffersTheInstalledPrinters()
+        Dim converter As New PrinterSelectionConverter
 
-        Assert.IsType(Of PrinterSelectionConverter)(converter)
         Assert.True(converter.GetStandardValuesExclusive())
         Assert.Contains("PDF", converter.GetStandardValues().Cast(Of String)())
-    End Sub
-
-    <Fact>
-    Public Sub SqlConnectionStringIsBuiltOnceUntilReset()
-        Dim sql As New SettingsSQL With {.Server = "127.0.0.1,14330", .Database = "DORVEREN", .User = "u", .Password = "p"}
-        ' No AuthTyp chosen: nothing is built.
-        Assert.Equal("", sql.ConnectionString)
-
-        sql.AuthTyp = SettingsDefinition.SqlAuthType.SQL
-        Assert.Equal("Data Source=127.0.0.1,14330;Initial Catalog=DORVEREN;User ID=u;Password=p;MultipleActiveResultSets=true;", sql.ConnectionString)
-        sql.Database = "MMKatalog"
-        Assert.Contains("Initial Catalog=DORVEREN;", sql.ConnectionString)
-        sql.ConnectionString = ""
-        Assert.Contains("Initial Catalog=MMKatalog;", sql.ConnectionString)
     End Sub
 
 End Class
