@@ -174,6 +174,7 @@ Public Class clsGroupBase
 					.Parameters.Add("LastMachineActualisation", SqlDbType.NVarChar).Value = _LastActualisationDate
 				End With
 				Dim i As Integer = m_tcmdSQLCommand.ExecuteNonQuery
+				bReturn = i > 0
 			End Using
 			' Schließen der Datenbank-Verbindung
 			Conn.Close()

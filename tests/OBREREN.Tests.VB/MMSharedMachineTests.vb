@@ -26,7 +26,7 @@ Public Class MMSharedMachineTests
 
     ''' <summary>A machine group made as the program makes it; returns its ID.</summary>
     Private Shared Function NewGroup(name As String) As Integer
-        Assert.False(New MM.clsGroupBase().Add(name))
+        Assert.True(New MM.clsGroupBase().Add(name))
         Return Count("SELECT tblGroupID FROM tblGroup WHERE Name=@p0", name)
     End Function
 
