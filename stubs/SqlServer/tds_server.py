@@ -403,7 +403,13 @@ def translate(stmt, lits, catalog):
             if depth < 0:
                 end = i
                 break
-        s = s[:m.start()] + 'select ' + (m.group(1) or '') + s[m.end():end] + ' LIMIT ' + m.group(3) + ' ' + s[end:]
+        body = s[m.end():end]
+        # ORDER BY NEWID() under TOP: the random key of a row is kept for the whole statement (NEWID(its select
+        # list)), so a correlated subquery picks the same row for each outer row with the same outer values, as
+        # SQL Server's spooled subquery plan does
+        cols = re.split(r'\bfrom\b', body, 1, flags=re.I)[0]
+        body = re.sub(r'(\border\s+by\s+)newid\s*\(\s*\)', lambda o: o.group(1) + 'NEWID(' + cols + ')', body, flags=re.I)
+        s = s[:m.start()] + 'select ' + (m.group(1) or '') + body + ' LIMIT ' + m.group(3) + ' ' + s[end:]
     # '+' between text operands is string concatenation
     operand = r"(\x00\d+\x00|[\w\]\[.]+)"
 
@@ -431,7 +437,8 @@ class Session:
         for other, opath in CATALOGS.values():
             if other != name:
                 self.db.execute('ATTACH DATABASE ? AS "%s"' % other, (opath,))
-        self.db.create_function('NEWID', 0, lambda: str(uuid.uuid4()).upper())
+        self.salt = ''
+        self.db.create_function('NEWID', -1, lambda *key: str(uuid.uuid5(uuid.NAMESPACE_OID, self.salt + repr(key)) if key else uuid.uuid4()).upper())
         self.db.create_function('GETDATE', 0, lambda: fmt_dt(datetime.datetime.now()))
         self.types = {}
         self.prepared = {}
@@ -475,6 +482,7 @@ class Session:
         stmts, lits, opts = split_batch(sql)
         try:
             for st in stmts:
+                self.salt = uuid.uuid4().hex
                 s = translate(st, lits, self.catalog).strip()
                 verb = s.split(None, 1)[0].lower() if s else ''
                 if verb in ('select', 'with'):
