@@ -219,6 +219,7 @@ Inherits xrCorpSmallFooter
         ' DataSourceRowChanged.
         Dim drDimensions As dsPrintOnDemand.DimensionDefinitionRow = CType(DataSrc.Tables("NeededDimensions").Rows(Me.drParamsPage.CurrentRowIndex), dsPrintOnDemand.DimensionDefinitionRow)
 
+        DetailStatischParams.Controls.Clear()
         AddParamsTableStatisch(drDimensions.Dimensioning)
     End Sub
 End Class

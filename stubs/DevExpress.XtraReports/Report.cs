@@ -111,6 +111,7 @@ namespace DevExpress.XtraReports.UI
 
         float PageW => _r.Pt(_r.PageWidth);
         float PageH => _r.Pt(_r.PageHeight);
+        float Left => _r.Pt(_r.Margins.Left);
         T BandOf<T>(XtraReportBase owner) where T : Band => owner.Bands.OfType<T>().FirstOrDefault(b => b.Visible);
 
         public void Run()
@@ -178,7 +179,7 @@ namespace DevExpress.XtraReports.UI
                 if (_page != null && (_breakPending || _y > _top)) FinishPage();
             }
             EnsurePage();
-            float h = band.Pt(band.HeightF);
+            float h = band.Pt(band.HeightF) + Growth(band, ctx);
             if (band.KeepTogether && _y + h > _bottom && _y > _top && h <= _bottom - _top) NewPage();
             // A band that does not fit is split: controls that end above the page bottom stay, the rest move on.
             var items = band.Controls.Reverse().ToList();
@@ -188,14 +189,14 @@ namespace DevExpress.XtraReports.UI
                 float avail = _bottom - _y;
                 if (h - offset <= avail || avail <= 0)
                 {
-                    foreach (var c in items) Place(c, 0, _y - offset + Math.Max(0, offset - c.Pt(c.LocationFloat.Y)), ctx, rowIndex);
+                    foreach (var c in items) Place(c, Left, _y - offset + Math.Max(0, offset - c.Pt(c.LocationFloat.Y)), ctx, rowIndex);
                     _y += Math.Max(0, h - offset);
                     break;
                 }
                 float cut = offset + avail;
                 var fit = items.Where(c => c.Pt(c.LocationFloat.Y + c.HeightF) <= cut).ToList();
                 if (fit.Count == 0 && _y <= _top) fit = items.Where(c => c.Pt(c.LocationFloat.Y) < cut).ToList();
-                foreach (var c in fit) { Place(c, 0, _y - offset + Math.Max(0, offset - c.Pt(c.LocationFloat.Y)), ctx, rowIndex); items.Remove(c); }
+                foreach (var c in fit) { Place(c, Left, _y - offset + Math.Max(0, offset - c.Pt(c.LocationFloat.Y)), ctx, rowIndex); items.Remove(c); }
                 offset = cut;
                 NewPage();
             }
@@ -204,7 +205,7 @@ namespace DevExpress.XtraReports.UI
 
         void PlaceAll(Band band, float y, RowContext ctx, int rowIndex)
         {
-            foreach (var c in band.Controls.Reverse().ToList()) Place(c, 0, y, ctx, rowIndex);
+            foreach (var c in band.Controls.Reverse().ToList()) Place(c, Left, y, ctx, rowIndex);
         }
 
         /// <summary>Prints one control (and its children) with its top-left at origin + its location.</summary>
@@ -213,9 +214,10 @@ namespace DevExpress.XtraReports.UI
             if (!c.Visible) return;
             c.ApplyBindings(ctx);
             if (!c.RaiseBeforePrint() || !c.Visible) return;
-            if (c is XRPageBreak) { _breakPending = true; return; }
-            int pageIndex = _r.Pages.Count;
-            if (!c.RaisePrintOnPage(pageIndex) || !c.Visible) return;
+            // A page break at the top of a page starts no other (empty) page.
+            if (c is XRPageBreak) { _breakPending |= oy + c.Pt(c.LocationFloat.Y) > _top; return; }
+            // Only Cancel keeps a control off its page; Visible set in PrintOnPage is for later prints.
+            if (!c.RaisePrintOnPage(_r.Pages.Count)) return;
             var rect = new RectangleF(ox + c.Pt(c.LocationFloat.X), oy + c.Pt(c.LocationFloat.Y), c.Pt(c.WidthF), c.Pt(c.HeightF));
             PlaceAt(c, rect, ctx, rowIndex);
         }
@@ -241,8 +243,10 @@ namespace DevExpress.XtraReports.UI
                 case XRLine line:
                     brick.IsLine = true; brick.LineWidth = line.LineWidth * 0.75f; brick.ForeColor = c.ForeColor; break;
                 case XRTable table:
-                    PlaceTable(table, rect, ctx, rowIndex); return;
+                    brick.Rect = PlaceTable(table, rect, ctx, rowIndex); return;
                 case XRTableOfContents toc:
+                    // a table of contents spans the page between the margins and pads its levels, not itself
+                    brick.Rect = rect = new RectangleF(rect.X, rect.Y, PageW - _r.Pt(_r.Margins.Right) - rect.X, rect.Height);
                     SetText(brick, c, rect, LevelTitleAndEntries(toc)); break;
                 case XRPageInfo pi:
                     SetText(brick, c, rect, ""); brick.PageInfo = pi.PageInfo; break;
@@ -257,7 +261,7 @@ namespace DevExpress.XtraReports.UI
 
         void SetText(Brick brick, XRControl c, RectangleF rect, string text)
         {
-            var p = c.Padding;
+            var p = c is XRTableOfContents ? new PaddingInfo() : c.Padding;
             float k = 72f / (p.Dpi > 0 ? p.Dpi : 100f);
             brick.Text = text;
             brick.Font = c.Font;
@@ -266,29 +270,72 @@ namespace DevExpress.XtraReports.UI
             brick.TextRect = new RectangleF(rect.X + p.Left * k, rect.Y + p.Top * k, Math.Max(1, rect.Width - (p.Left + p.Right) * k), Math.Max(1, rect.Height - (p.Top + p.Bottom) * k));
         }
 
-        void PlaceTable(XRTable table, RectangleF rect, RowContext ctx, int rowIndex)
+        /// <summary>Prints a table's cells; returns the table's rectangle, grown with its rows.</summary>
+        RectangleF PlaceTable(XRTable table, RectangleF rect, RowContext ctx, int rowIndex)
+        {
+            float y = rect.Y;
+            foreach (var row in Layout(table, rect, ctx))
+            {
+                float x0 = rect.X;
+                foreach (var cell in row.Cells)
+                {
+                    if (cell.Item1.RaiseBeforePrint() && cell.Item1.Visible && cell.Item1.RaisePrintOnPage(_r.Pages.Count))
+                        PlaceAt(cell.Item1, new RectangleF(x0, y, cell.Item2, row.Height), ctx, rowIndex);
+                    x0 += cell.Item2;
+                }
+                y += row.Height;
+            }
+            return new RectangleF(rect.X, rect.Y, rect.Width, Math.Max(rect.Height, y - rect.Y));
+        }
+
+        class TableRowLayout { public float Height; public List<Tuple<XRTableCell, float>> Cells = new List<Tuple<XRTableCell, float>>(); }
+
+        /// <summary>The visible rows of a table with their cells' widths (by WidthF, else by Weight) and their heights
+        /// (by Weight), a row grown where a CanGrow cell's wrapped text needs more.</summary>
+        List<TableRowLayout> Layout(XRTable table, RectangleF rect, RowContext ctx)
         {
             var rows = table.Rows.Where(r => r.Visible).ToList();
             double rowWeights = rows.Sum(r => r.Weight);
-            float height = rect.Height > 0 ? rect.Height : 18f * rows.Count, y = rect.Y;
+            float height = rect.Height > 0 ? rect.Height : 18f * rows.Count;
+            var layout = new List<TableRowLayout>();
             foreach (var row in rows)
             {
-                float rh = rowWeights > 0 ? (float)(height * row.Weight / rowWeights) : height / rows.Count;
+                var rl = new TableRowLayout { Height = rowWeights > 0 ? (float)(height * row.Weight / rowWeights) : height / rows.Count };
                 row.ApplyBindings(ctx);
                 var cells = row.Cells.Where(x => x.Visible).ToList();
                 bool byWidth = cells.All(x => x.WidthF > 0);
                 double cellWeights = cells.Sum(x => byWidth ? x.WidthF : x.Weight);
-                float x0 = rect.X;
                 foreach (var cell in cells)
                 {
                     float cw = cellWeights > 0 ? (float)(rect.Width * (byWidth ? cell.WidthF : cell.Weight) / cellWeights) : rect.Width / cells.Count;
                     cell.ApplyBindings(ctx);
-                    if (cell.RaiseBeforePrint() && cell.RaisePrintOnPage(_r.Pages.Count) && cell.Visible)
-                        PlaceAt(cell, new RectangleF(x0, y, cw, rh), ctx, rowIndex);
-                    x0 += cw;
+                    rl.Cells.Add(Tuple.Create(cell, cw));
+                    if (cell.CanGrow) rl.Height = Math.Max(rl.Height, TextHeight(cell, cw));
                 }
-                y += rh;
+                layout.Add(rl);
+            }
+            return layout;
+        }
+
+        /// <summary>The height (points) of a control's text wrapped to the width, with its padding.</summary>
+        float TextHeight(XRControl c, float width)
+        {
+            if (string.IsNullOrEmpty(c.Text)) return 0;
+            var p = c.Padding;
+            float k = 72f / (p.Dpi > 0 ? p.Dpi : 100f), size = c.Font.SizeInPoints;
+            using (var f = new Font(c.Font.FontFamily, size, c.Font.Style, GraphicsUnit.Pixel))
+            {
+                var lines = TextLayout.Wrap(c.Text, Math.Max(1, width - (p.Left + p.Right) * k), s => _measure.MeasureString(s, f, PointF.Empty, StringFormat.GenericTypographic).Width);
+                return lines.Count * size * 1.15f + (p.Top + p.Bottom) * k;
             }
         }
+
+        /// <summary>How much a band grows so that the rows of its tables fit their text.</summary>
+        float Growth(Band band, RowContext ctx) =>
+            band.Controls.OfType<XRTable>().Where(t => t.Visible).Select(t =>
+            {
+                var rect = new RectangleF(0, 0, t.Pt(t.WidthF), t.Pt(t.HeightF));
+                return Layout(t, rect, ctx).Sum(r => r.Height) - (rect.Height > 0 ? rect.Height : 18f * t.Rows.Count(r => r.Visible));
+            }).DefaultIfEmpty(0).Max();
     }
 }

@@ -247,12 +247,17 @@ Public Class MMSharedReportTests
     Public Sub M17_MachineCatalogue_PrintOnDemandPdfWithDimensions()
         Dim key = NewKey()
         Dim machineID = NewMachine(key)
-        Dim dimID = Insert("MMKatalog", "INSERT INTO tblDimensioning (Comment, Dimensioning, PrintOnDemandTyp) VALUES (@p0, @p1, 1)", "Bohrstange" & key, "D;L;")
-        Dim tool = NewTool("G" & key, "Bohrstange G" & key, "Bohrstange")
-        Execute("MMKatalog", "UPDATE tblDocument SET FK_tblDimensioningID=@p0, Dimension=@p1 WHERE tblDocumentID=@p2", dimID, "D=16;L=120;", tool)
-        AddPicture(tool, Function(f, file) f.Add3DWEBColor(file, "OBREREN"), Drawing.Color.Gray)
         Dim setID = Insert("MMKatalog", "INSERT INTO tblSpezifikationSetKategorie (SpezifikationSet) VALUES (@p0)", machineID)
-        Insert("MMKatalog", "INSERT INTO tblKategorieSetDocument (KategorieSet, Document) VALUES (@p0, @p1)", setID, tool)
+        Dim otherSetID = Insert("MMKatalog", "INSERT INTO tblSpezifikationSetKategorie (SpezifikationSet) VALUES (@p0)", NewMachine("X" & key))
+        Dim boreID = Insert("MMKatalog", "INSERT INTO tblDimensioning (Comment, Dimensioning, PrintOnDemandTyp) VALUES (@p0, @p1, 1)", "Bohrstange" & key, "D;L;")
+        Dim millID = Insert("MMKatalog", "INSERT INTO tblDimensioning (Comment, Dimensioning, PrintOnDemandTyp) VALUES (@p0, @p1, 1)", "Fräser" & key, "D;B;")
+        ' Tools G1, G2 (D;L) and F1 (D;B) of the machine; O1 belongs to another machine.
+        For Each t In {("G1", boreID, "D=16;L=120;", setID), ("G2", boreID, "D=20;L=150;", setID), ("F1", millID, "D=8;B=30;", setID), ("O1", boreID, "D=99;L=999;", otherSetID)}
+            Dim tool = NewTool(t.Item1 & key, t.Item1 & key, "Werkzeug")
+            Execute("MMKatalog", "UPDATE tblDocument SET FK_tblDimensioningID=@p0, Dimension=@p1 WHERE tblDocumentID=@p2", t.Item2, t.Item3, tool)
+            AddPicture(tool, Function(f, file) f.Add3DWEBColor(file, "OBREREN"), Drawing.Color.Gray)
+            Insert("MMKatalog", "INSERT INTO tblKategorieSetDocument (KategorieSet, Document) VALUES (@p0, @p1)", t.Item4, tool)
+        Next
 
         Dim spec As New MM.clsMachineSpecBase(machineID, "de")
         Dim catalogue As New MM.clsCatalogBase(False, spec, "de")
@@ -263,9 +268,16 @@ Public Class MMSharedReportTests
         Assert.NotEmpty(previews)
         previews.ForEach(Sub(f) f.Close())
         Dim text = PdfText(pdf)
-        For Each expected In {"Hersteller" & key, "Typ" & key, "Spec" & key, "Bohrstange" & key, "Bohrstange G" & key, "16", "120"}
+        For Each expected In {"Hersteller" & key, "Typ" & key, "Spec" & key, "Bohrstange" & key, "Fräser" & key, "16", "120", "150", "30"}
             Assert.True(text.Contains(expected), expected & " not in: " & text)
         Next
+        ' Each tool row prints once; pages: title, one per dimension definition, contents (no empty page).
+        Dim words = text.Split(" "c)
+        Assert.Equal({1, 1, 1, 0}, {"G1", "G2", "F1", "O1"}.Select(Function(t) words.Count(Function(w) w = t & key)))
+        Using doc = UglyToad.PdfPig.PdfDocument.Open(pdf)
+            Assert.Equal(4, doc.NumberOfPages)
+            Assert.Contains("Inhaltsverzeichnis", doc.GetPage(4).Text)
+        End Using
         File.Delete(pdf)
     End Sub
 
