@@ -7,6 +7,7 @@ Namespace tool.files
   ''' numbered by its position.
   ''' </summary>
   Public Class clsDefinition
+    Public Const NotThemeabelString As String = "notThemeable"
 
     ''' <summary>
     ''' Huellenmodell = 0, Zeichnung = 1 and so on up to Din_4000_Format = 5. Inserting or
