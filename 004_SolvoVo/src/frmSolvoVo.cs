@@ -82,6 +82,8 @@ namespace SolvoVo
         private void btnSave_Click(object sender, EventArgs e)
         {
             dgvDefinition.EndEdit();
+            // The edited row stays in edit until the grid leaves it, which a click on Speichern does not do.
+            dgvDefinition.BindingContext[dgvDefinition.DataSource].EndCurrentEdit();
             // SaveDefinition empties and refills the table; under Mono a bound grid then moves onto its new-row line
             // before it gets the rows back, adds a row there and shows only that, so it is unbound meanwhile.
             dgvDefinition.DataSource = null;
