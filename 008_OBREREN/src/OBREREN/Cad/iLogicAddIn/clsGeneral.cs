@@ -24,11 +24,12 @@ namespace OBREREN.Cad.iLogicAddIn
             if (xListBefore == null || xListBefore.ChildNodes.Count == 0) return;
 
             Debug.Print("JOBS BEFORE");
-            // ChildNodes may include comments or whitespace nodes; those have no attributes, so
-            // reading DocumentType from them throws and aborts the remaining jobs.
+            // ChildNodes may include comments or whitespace nodes; nodes that are not elements or
+            // have no DocumentType attribute are skipped.
             for (int k = 0; k < xListBefore.ChildNodes.Count; k++)
             {
                 XmlNode aNode = xListBefore.ChildNodes[k];
+                if (aNode.NodeType != XmlNodeType.Element || aNode.Attributes.GetNamedItem("DocumentType") == null) continue;
                 bool bRunNode = true;
 
                 // If reading the document type fails, the type stays kNoDocument, so only a job
@@ -105,6 +106,7 @@ namespace OBREREN.Cad.iLogicAddIn
             for (int k = 0; k < xListAfter.ChildNodes.Count; k++)
             {
                 XmlNode aNode = xListAfter.ChildNodes[k];
+                if (aNode.NodeType != XmlNodeType.Element || aNode.Attributes.GetNamedItem("DocumentType") == null) continue;
                 bool bRunNode = true;
 
                 DocumentTypeEnum eDocType = Inventor.DocumentTypeEnum.kNoDocument;
@@ -213,23 +215,27 @@ namespace OBREREN.Cad.iLogicAddIn
 
                 //-------------BEFORE---------------
                 XmlNode xBeforeSection = XMLfile.SelectSingleNode("InventorJobs//TimingBefore");
-                // If the TimingBefore section is absent, xBeforeSection is null and this line
-                // throws out of readXML.
-                xBeforeOnNew = xBeforeSection.SelectSingleNode("OnNewDocument");
-                xBeforeOnOpen = xBeforeSection.SelectSingleNode("OnOpenDocument");
-                xBeforeOnActivate = xBeforeSection.SelectSingleNode("OnActivateDocument");
-                xBeforeOnSave = xBeforeSection.SelectSingleNode("OnSaveDocument");
-                xBeforeOnClose = xBeforeSection.SelectSingleNode("OnCloseDocument");
+                // If the TimingBefore section is absent, the before lists stay null.
+                if (xBeforeSection != null)
+                {
+                    xBeforeOnNew = xBeforeSection.SelectSingleNode("OnNewDocument");
+                    xBeforeOnOpen = xBeforeSection.SelectSingleNode("OnOpenDocument");
+                    xBeforeOnActivate = xBeforeSection.SelectSingleNode("OnActivateDocument");
+                    xBeforeOnSave = xBeforeSection.SelectSingleNode("OnSaveDocument");
+                    xBeforeOnClose = xBeforeSection.SelectSingleNode("OnCloseDocument");
+                }
 
                 //---------------AFTER-------------------
                 XmlNode xAfterSection = XMLfile.SelectSingleNode("InventorJobs//TimingAfter");
-                // A missing TimingAfter section throws here, after the before lists have already
-                // been assigned.
-                xAfterOnNew = xAfterSection.SelectSingleNode("OnNewDocument");
-                xAfterOnOpen = xAfterSection.SelectSingleNode("OnOpenDocument");
-                xAfterOnActivate = xAfterSection.SelectSingleNode("OnActivateDocument");
-                xAfterOnSave = xAfterSection.SelectSingleNode("OnSaveDocument");
-                xAfterOnClose = xAfterSection.SelectSingleNode("OnCloseDocument");
+                // If the TimingAfter section is absent, the after lists stay null.
+                if (xAfterSection != null)
+                {
+                    xAfterOnNew = xAfterSection.SelectSingleNode("OnNewDocument");
+                    xAfterOnOpen = xAfterSection.SelectSingleNode("OnOpenDocument");
+                    xAfterOnActivate = xAfterSection.SelectSingleNode("OnActivateDocument");
+                    xAfterOnSave = xAfterSection.SelectSingleNode("OnSaveDocument");
+                    xAfterOnClose = xAfterSection.SelectSingleNode("OnCloseDocument");
+                }
             }
         }
     }
