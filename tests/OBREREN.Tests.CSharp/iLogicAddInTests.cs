@@ -51,5 +51,34 @@ namespace OBREREN.Tests
                 File.Delete(xmlFile);
             }
         }
+
+        [Fact]
+        public void JobsFileWithOnlyAfterJobsAndACommentLoadsAndRunsItsJobs()
+        {
+            string xmlFile = Path.Combine(Path.GetDirectoryName(typeof(StandardAddInServer).Assembly.Location), "InventorJobs.xml");
+            File.WriteAllText(xmlFile, @"<InventorJobs>
+  <TimingAfter>
+    <OnNewDocument>
+      <!-- defaults of a new part -->
+      <iLogicJob Name='PartRule' DocumentType='Part'/>
+    </OnNewDocument>
+  </TimingAfter>
+</InventorJobs>");
+            try
+            {
+                var app = new StandInApplication();
+                var server = new StandardAddInServer();
+                server.Activate(app.AddAddIn(server), true);
+
+                app.New("Part");
+                app.Save();
+
+                Assert.Equal(new[] { "PartRule on Part1" }, app.RulesRun);
+            }
+            finally
+            {
+                File.Delete(xmlFile);
+            }
+        }
     }
 }
