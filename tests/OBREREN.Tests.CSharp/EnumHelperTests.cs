@@ -7,7 +7,7 @@ using Xunit;
 
 namespace OBREREN.Tests
 {
-    // E1: enum descriptions and picker lists.
+    // Enum descriptions and picker lists.
     public class EnumHelperTests
     {
         [Fact]

@@ -13,7 +13,7 @@ using Xunit;
 
 namespace OBREREN.Tests
 {
-    // A2-A4: the Params add-in (004), started as the host starts it, with its stored settings pointing at the SQL Server
+    // The Params add-in (004), started as the host starts it, with its stored settings pointing at the SQL Server
     // stand-in (SQLSTUB_HOST, SQLSTUB_PORT, SQLSTUB_USER, SQLSTUB_PASSWORD; defaults 127.0.0.1, 14330, mmtest, mmtest).
     // One class, so the tests share the add-in's settings and its AddIns.xml one after the other.
     public class ParamsAddInTests : IDisposable
@@ -93,7 +93,7 @@ namespace OBREREN.Tests
         }
 
         [Fact]
-        public void A2_ButtonOpensTheWindowOnceUntilADocumentIsActivated()
+        public void ButtonOpensTheWindowOnceUntilADocumentIsActivated()
         {
             button.Execute();
             button.Execute();
@@ -105,7 +105,7 @@ namespace OBREREN.Tests
         }
 
         [Fact]
-        public void A3_ListedAddInsAreOffWhileTheWindowIsOpen_NotItself()
+        public void ListedAddInsAreOffWhileTheWindowIsOpen_NotItself()
         {
             var profile = app.AddAddIn(new ProfileAddIn());
             foreach (StandInRibbonItem ribbon in app.RibbonList.Take(2))
@@ -123,7 +123,7 @@ namespace OBREREN.Tests
         }
 
         [Fact]
-        public void A4_WindowShowsAndSavesDefinitionsAndChecksAToolsMNR()
+        public void WindowShowsAndSavesDefinitionsAndChecksAToolsMNR()
         {
             string key = Guid.NewGuid().ToString("N").Substring(0, 10);
             int id = Convert.ToInt32(Execute("MMKatalog", "INSERT INTO tblDimensioning (Comment, Dimensioning) VALUES (@p0, @p1); SELECT SCOPE_IDENTITY()", "Fraeser " + key, "D1;L1"));

@@ -5,7 +5,7 @@ using Xunit;
 
 namespace OBREREN.Tests
 {
-    // A1: the iLogic add-in, started as the host starts it, runs the jobs of its XML file on document events.
+    // The iLogic add-in, started as the host starts it, runs the jobs of its XML file on document events.
     public class iLogicAddInTests
     {
         [Fact]

@@ -1,6 +1,6 @@
 Imports MM = OBREREN.MediaManagement.MMShared
 
-' M33: API credentials (API.clsAPIBase) written, read back, changed and deleted in tblApi on the
+' API credentials (API.clsAPIBase) written, read back, changed and deleted in tblApi on the
 ' MMKatalog database of the SQL Server stand-in.
 <Collection("MMShared settings")>
 Public Class ApiCredentialTests
@@ -10,7 +10,7 @@ Public Class ApiCredentialTests
     End Sub
 
     <Fact>
-    Public Sub M33_Credentials_AddedLoadedUpdatedDeleted()
+    Public Sub Credentials_AddedLoadedUpdatedDeleted()
         Dim key = Guid.NewGuid().ToString("N").Substring(0, 10)
         Dim errors As New List(Of String)
         Dim api As New MM.API.clsAPIBase
@@ -38,7 +38,7 @@ Public Class ApiCredentialTests
     End Sub
 
     <Fact>
-    Public Sub M33_IncompleteCredentials_AreNotStored()
+    Public Sub IncompleteCredentials_AreNotStored()
         Dim before = CInt(Execute("MMKatalog", "SELECT COUNT(*) FROM tblApi"))
         Dim api As New MM.API.clsAPIBase
         Assert.Equal(0, api.Add("user", "", False, "https://catalog.example/api"))

@@ -2,7 +2,7 @@ Imports System.Drawing
 Imports System.Windows.Forms
 Imports MM = OBREREN.MediaManagement.MMShared
 
-' M14 themes and title graphics, M18 partner lookup by postcode, M19 translations: rows written through
+' Themes and title graphics, partner lookup by postcode, translations: rows written through
 ' part 003's own classes on the MMKatalog database of the SQL Server stand-in, and read back.
 <Collection("MMShared settings")>
 Public Class MMSharedCatalogDataTests
@@ -41,7 +41,7 @@ Public Class MMSharedCatalogDataTests
     End Sub
 
     <Fact>
-    Public Sub M14_ThemeWithTitleAndCartGraphics_PickedInDialogs()
+    Public Sub ThemeWithTitleAndCartGraphics_PickedInDialogs()
         Dim key = NewKey()
         Dim themes As New MM.clsTheme
         Assert.True(themes.AddNew("Theme " & key))
@@ -86,13 +86,13 @@ Public Class MMSharedCatalogDataTests
     End Sub
 
     <Fact>
-    Public Sub M14_ThemeSearch_UnknownNameGivesMinusOne()
+    Public Sub ThemeSearch_UnknownNameGivesMinusOne()
         Assert.Equal(-1, MM.clsThemeBase.SearchID("no such theme " & NewKey(), MM.clsThemeBase.ThemeSearchTyp.Name))
         Assert.Equal(-1, MM.clsThemeBase.SearchID(Nothing, MM.clsThemeBase.ThemeSearchTyp.Name))
     End Sub
 
     <Fact>
-    Public Sub M18_PartnerFoundByCountryAndPostcodeRange()
+    Public Sub PartnerFoundByCountryAndPostcodeRange()
         Dim key = NewKey()
         Dim country = "L" & key
         Dim partners As New MM.clsDBLormenia
@@ -117,7 +117,7 @@ Public Class MMSharedCatalogDataTests
     End Sub
 
     <Fact>
-    Public Sub M18_PostcodeOutsideRangeOrNoCountry_FindsNoPartner()
+    Public Sub PostcodeOutsideRangeOrNoCountry_FindsNoPartner()
         Dim key = NewKey()
         Dim partners As New MM.clsDBLormenia
         partners.AddNewPartner("Partner " & key)
@@ -136,7 +136,7 @@ Public Class MMSharedCatalogDataTests
     End Sub
 
     <Fact>
-    Public Sub M19_CategoryTranslation_AddedTranslatedCopiedAndAnalysed()
+    Public Sub CategoryTranslation_AddedTranslatedCopiedAndAnalysed()
         Dim key = NewKey()
         Dim tr As New MM.clsDBTranslationBase("tblKategorieTranslation")
         Assert.True(tr.AddNew("Bohrer " & key))
@@ -167,7 +167,7 @@ Public Class MMSharedCatalogDataTests
     End Sub
 
     <Fact>
-    Public Sub M19_GuiTextsAndLanguages()
+    Public Sub GuiTextsAndLanguages()
         Dim key = NewKey()
         Dim gui As New MM.clsGUITranslationBase("tblCatalogGUITranslation")
         Assert.True(gui.AddNew("Label" & key))
@@ -184,7 +184,7 @@ Public Class MMSharedCatalogDataTests
     End Sub
 
     <Fact>
-    Public Sub M19_TranslationWithoutEntry_RefusesWrites()
+    Public Sub TranslationWithoutEntry_RefusesWrites()
         Dim tr As New MM.clsDBTranslationBase("tblKategorieTranslation")
         Assert.False(tr.AddNew(""))
         Assert.False(tr.Update("en", "x"))

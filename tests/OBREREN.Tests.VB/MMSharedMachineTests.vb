@@ -1,6 +1,6 @@
 Imports MM = OBREREN.MediaManagement.MMShared
 
-' M9-M12: machines (vendor and type with their specifications), machine specifications with their
+' Machines (vendor and type with their specifications), machine specifications with their
 ' categories, tools, suggestions and blacklist, machine groups with STS-based tool allocation, and the
 ' group and machine blacklists, on the MMKatalog database of the SQL Server stand-in. Each test writes
 ' its rows under a fresh key.
@@ -31,7 +31,7 @@ Public Class MMSharedMachineTests
     End Function
 
     <Fact>
-    Public Sub M9_Machine_LoadedWithSpecs_SpecRemovedAndDeleted()
+    Public Sub Machine_LoadedWithSpecs_SpecRemovedAndDeleted()
         Dim key = MMSharedStandIns.NewKey()
         Dim first = MMSharedStandIns.AddMachine(key)
         Dim vendorTyp = Count("SELECT HerstellerTyp FROM tblSpezifikationTypHersteller WHERE tblSpezifikationTypHerstellerID=@p0", first)
@@ -65,7 +65,7 @@ Public Class MMSharedMachineTests
     End Sub
 
     <Fact>
-    Public Sub M10_MachineSpec_ToolsSuggestionsGroupsAndDelete()
+    Public Sub MachineSpec_ToolsSuggestionsGroupsAndDelete()
         Dim key = MMSharedStandIns.NewKey()
         Dim vendor = Insert("MMKatalog", "INSERT INTO tblHersteller (Hersteller) VALUES (@p0)", "Hersteller " & key)
         Dim typ = Insert("MMKatalog", "INSERT INTO tblTyp (Typ) VALUES (@p0)", "Typ " & key)
@@ -124,7 +124,7 @@ Public Class MMSharedMachineTests
     End Sub
 
     <Fact>
-    Public Sub M12_GroupAndMachineBlacklists_AddedFoundRemoved()
+    Public Sub GroupAndMachineBlacklists_AddedFoundRemoved()
         Dim key = MMSharedStandIns.NewKey()
         Dim machine = MMSharedStandIns.AddMachine(key)
         Dim ssk = MMSharedStandIns.AddCategory(machine, "Kategorie " & key)
@@ -197,7 +197,7 @@ Public Class MMSharedMachineTests
     End Sub
 
     <Fact>
-    Public Sub M11_GroupMachines_AddedInDialogs_GetToolsByStsRules()
+    Public Sub GroupMachines_AddedInDialogs_GetToolsByStsRules()
         Dim key = MMSharedStandIns.NewKey()
         Dim groupID As Integer, categories As Integer() = Nothing
         AddGroupWithRules(key, groupID, categories)
@@ -253,7 +253,7 @@ Public Class MMSharedMachineTests
     End Sub
 
     <Fact>
-    Public Sub M11_GroupStsRules_EditedCopiedAndPreviewed()
+    Public Sub GroupStsRules_EditedCopiedAndPreviewed()
         Dim key = MMSharedStandIns.NewKey()
         Dim groupID As Integer, categories As Integer() = Nothing
         Dim tools = AddGroupWithRules(key, groupID, categories)

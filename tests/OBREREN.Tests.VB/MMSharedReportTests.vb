@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports DevExpress.XtraPrinting
 Imports MM = OBREREN.MediaManagement.MMShared
 
-' M15 suggestions, M16 common catalogue, M17 machine catalogue, M20 drawing to-do, M21 solid to-do and 3D
+' Suggestions, common catalogue, machine catalogue, drawing to-do, solid to-do and 3D
 ' inventory: rows written first on the stand-in databases (MMKatalog, DORVEREN, OBREREN_PSP2011), then
 ' part 003's own lists and reports; previews are read and closed by the test, PDFs read back with PdfPig.
 <Collection("MMShared settings")>
@@ -99,7 +99,7 @@ Public Class MMSharedReportTests
     End Function
 
     <Fact>
-    Public Sub M15_Suggestion_EditedAllocatedCheckedAndPrintedAsPdf()
+    Public Sub Suggestion_EditedAllocatedCheckedAndPrintedAsPdf()
         Dim key = NewKey()
         Dim machineID = NewMachine(key)
         Dim toolA = NewTool("A" & key, "Bohrhalter A" & key, "Bohrhalter", "Kommentar A" & key, "20")
@@ -164,7 +164,7 @@ Public Class MMSharedReportTests
     End Sub
 
     <Fact>
-    Public Sub M15_SuggestionForTheWeb_TitlePageIsAPicture()
+    Public Sub SuggestionForTheWeb_TitlePageIsAPicture()
         Dim key = NewKey()
         Dim machineID = NewMachine(key)
         Dim tool = NewTool("W" & key, "Spannfutter W" & key, "Spannfutter")
@@ -195,7 +195,7 @@ Public Class MMSharedReportTests
     End Sub
 
     <Fact>
-    Public Sub M15_SuggestionNotLoaded_RefusesToolsAndMachines()
+    Public Sub SuggestionNotLoaded_RefusesToolsAndMachines()
         ' Web mode: no message boxes, the refusal shows in the return values only.
         Dim suggestion As New MM.clsSuggestionBase(True)
         Try
@@ -208,7 +208,7 @@ Public Class MMSharedReportTests
     End Sub
 
     <Fact>
-    Public Sub M16_CommonCatalogue_PdfWithTitleAndTools()
+    Public Sub CommonCatalogue_PdfWithTitleAndTools()
         Dim key = NewKey()
         Dim toolA = NewTool("C" & key, "Spannzange C" & key, "Spannzange", "Kommentar C" & key)
         Dim toolB = NewTool("E" & key, "Reduzierung E" & key, "Reduzierung")
@@ -242,7 +242,7 @@ Public Class MMSharedReportTests
     End Sub
 
     <Fact>
-    Public Sub M17_MachineCatalogue_PrintOnDemandPdfWithDimensions()
+    Public Sub MachineCatalogue_PrintOnDemandPdfWithDimensions()
         Dim key = NewKey()
         Dim machineID = NewMachine(key)
         Dim setID = Insert("MMKatalog", "INSERT INTO tblSpezifikationSetKategorie (SpezifikationSet) VALUES (@p0)", machineID)
@@ -280,7 +280,7 @@ Public Class MMSharedReportTests
     End Sub
 
     <Fact>
-    Public Sub M20_DrawingToDo_RecordedLinkedAndReported()
+    Public Sub DrawingToDo_RecordedLinkedAndReported()
         Dim key = NewKey()
         Dim mnr = "D" & key
         Dim suggestionID = Insert("MMKatalog", "INSERT INTO tblSuggestionDefinition (Name, Typ) VALUES (@p0, 0)", "ISP " & key)
@@ -316,7 +316,7 @@ Public Class MMSharedReportTests
     End Sub
 
     <Fact>
-    Public Sub M20_DrawingFileState_FollowsExportedPngs()
+    Public Sub DrawingFileState_FollowsExportedPngs()
         Dim key = NewKey()
         Dim mnr = "P" & key
         Assert.Equal(MM.DrawingFileState.None, MM.clsDrawingToDo.CheckFileState(mnr))
@@ -329,7 +329,7 @@ Public Class MMSharedReportTests
     End Sub
 
     <Fact>
-    Public Sub M21_SolidToDo_RecordedLinkedAndReported()
+    Public Sub SolidToDo_RecordedLinkedAndReported()
         Dim key = NewKey()
         Dim mnr = "S" & key
         Dim suggestionID = Insert("MMKatalog", "INSERT INTO tblSuggestionDefinition (Name, Typ) VALUES (@p0, 0)", "ISP " & key)
@@ -359,7 +359,7 @@ Public Class MMSharedReportTests
     End Sub
 
     <Fact>
-    Public Sub M21_Solid3DInventory_ListsExportedFilesWithErpAndCatalogueState()
+    Public Sub Solid3DInventory_ListsExportedFilesWithErpAndCatalogueState()
         Dim key = NewKey()
         Dim known = "K" & key, unknown = "U" & key
         Execute("DORVEREN", "INSERT INTO tblArtikel (MNR, KTXT) VALUES (@p0, @p1)", known, "Schrumpffutter " & key)

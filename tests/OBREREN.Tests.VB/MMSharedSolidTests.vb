@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports MM = OBREREN.MediaManagement.MMShared
 Imports Solid = OBREREN.MediaManagement.MMShared.tool.solid
 
-' M29: the CAD solid workflow (tool.solid.clsSolid): help pictures entered through frmNeuanlage and
+' The CAD solid workflow (tool.solid.clsSolid): help pictures entered through frmNeuanlage and
 ' clsSolidHelpPicture, the one matching the ERP article's STS values picked per step, and the
 ' produced STEP file stored with the catalogue tool, or in the file buffer while the article has no
 ' catalogue tool yet. ERP = DORVEREN, catalogue = MMKatalog, both on the SQL Server stand-in; the
@@ -44,7 +44,7 @@ Public Class MMSharedSolidTests
     End Function
 
     <Fact>
-    Public Sub M29_HelpPictureChosenByArticleSTS_AndSolidStoredWithTool()
+    Public Sub HelpPictureChosenByArticleSTS_AndSolidStoredWithTool()
         Dim key = Guid.NewGuid().ToString("N").Substring(0, 10)
         Dim theme = "Theme " & key
         Execute("MMKatalog", "INSERT INTO tblTheme (Name) VALUES (@p0)", theme)
@@ -97,7 +97,7 @@ Public Class MMSharedSolidTests
     End Function
 
     <Fact>
-    Public Sub M29_ArticleNotInCatalogue_SolidGoesToFileBuffer()
+    Public Sub ArticleNotInCatalogue_SolidGoesToFileBuffer()
         Dim key = Guid.NewGuid().ToString("N").Substring(0, 10)
         Dim theme = "Theme " & key
         Execute("MMKatalog", "INSERT INTO tblTheme (Name) VALUES (@p0)", theme)
@@ -116,7 +116,7 @@ Public Class MMSharedSolidTests
     End Sub
 
     <Fact>
-    Public Sub M29_HelpPictureFilterChangedAndDeleted_ListFollows()
+    Public Sub HelpPictureFilterChangedAndDeleted_ListFollows()
         Dim key = Guid.NewGuid().ToString("N").Substring(0, 10)
         Dim errors As New List(Of String)
         Dim pictures As New Solid.clsSolidHelpPicture
@@ -138,7 +138,7 @@ Public Class MMSharedSolidTests
     End Sub
 
     <Fact>
-    Public Sub M29_NewEntryWithoutDescription_IsRefused()
+    Public Sub NewEntryWithoutDescription_IsRefused()
         Dim stillOpen = False
         Dim result As DialogResult
         Using frm As New Solid.frmNeuanlage

@@ -1,13 +1,13 @@
 Imports System.Windows.Forms
 Imports MM = OBREREN.MediaManagement.MMShared
 
-' M22 mail a file (Outlook stand-in: a shown mail lands as .eml in $OUTLOOK_OUTBOX), M23 lookup-key
-' normalisation, M24 log window: part 003's own helpers as the program calls them.
+' Mail a file (Outlook stand-in: a shown mail lands as .eml in $OUTLOOK_OUTBOX), lookup-key
+' normalisation, log window: part 003's own helpers as the program calls them.
 <Collection("MMShared settings")>
 Public Class MMSharedSupportTests
 
     <Fact>
-    Public Sub M22_SendMail_OpensOutlookDraftWithSubjectAndAttachment()
+    Public Sub SendMail_OpensOutlookDraftWithSubjectAndAttachment()
         Dim key = Guid.NewGuid().ToString("N").Substring(0, 10)
         Dim outbox = Environment.GetEnvironmentVariable("OUTLOOK_OUTBOX")
         If String.IsNullOrEmpty(outbox) Then outbox = Path.Combine(Path.GetTempPath(), "Outlook", "Outbox")
@@ -24,21 +24,21 @@ Public Class MMSharedSupportTests
     End Sub
 
     <Fact>
-    Public Sub M22_SendMail_MissingFileIsNotMailed()
+    Public Sub SendMail_MissingFileIsNotMailed()
         Dim missing = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".pdf")
         ' The file's length is read for the attachment, so a missing file fails before any mail is made.
         Assert.Throws(Of FileNotFoundException)(Sub() MM.clsSupportFunctions.SendMail("x", missing))
     End Sub
 
     <Fact>
-    Public Sub M23_PrepareKey_FoldsUmlautsDropsOthersAndLowers()
+    Public Sub PrepareKey_FoldsUmlautsDropsOthersAndLowers()
         Assert.Equal("muellerstrasse12aerger", MM.clsOptimizationLibHelper.PrepareKey("Müller-Straße 12 / Ärger!"))
         Assert.Equal("oefen", MM.clsOptimizationLibHelper.PrepareKey("Öfen"))
         Assert.Equal("", MM.clsOptimizationLibHelper.PrepareKey(" .-_ "))
     End Sub
 
     <Fact>
-    Public Sub M24_LogWindow_ShowsHeaderAndLogSetBeforeLoad()
+    Public Sub LogWindow_ShowsHeaderAndLogSetBeforeLoad()
         Using log As New MM.frmCommonLog
             log.Header = "Zuordnung Gruppe 7"
             log.LogText = "Werkzeug 4711 zugeordnet" & vbCrLf & "Werkzeug 4712 gesperrt"

@@ -1,6 +1,6 @@
 Imports MM = OBREREN.MediaManagement.MMShared
 
-' M2-M8: catalogue tools made from ERP articles, synchronised with the ERP's STS fields, their files,
+' Catalogue tools made from ERP articles, synchronised with the ERP's STS fields, their files,
 ' drawing pages, parameters and allocations, and the tool lists, on the MMKatalog, DORVEREN and
 ' OBREREN_PSP2011 databases of the SQL Server stand-in. Each test writes its rows under a fresh key.
 <Collection("MMShared settings")>
@@ -20,7 +20,7 @@ Public Class MMSharedToolJobTests
     End Sub
 
     <Fact>
-    Public Sub M2_NewToolFromErpArticle_TakesStsAndLogsWhatsNew()
+    Public Sub NewToolFromErpArticle_TakesStsAndLogsWhatsNew()
         Dim key = MMSharedStandIns.NewKey()
         Dim mnr = "M2-" & key
         MMSharedStandIns.AddAllocation("1.", key, "Bohrhalter " & key, "Innenkuehlung " & key)
@@ -43,7 +43,7 @@ Public Class MMSharedToolJobTests
     End Sub
 
     <Fact>
-    Public Sub M3_MnrCheckedInErpPdmAndCatalogue_KtxtPickedInToolSelection()
+    Public Sub MnrCheckedInErpPdmAndCatalogue_KtxtPickedInToolSelection()
         Dim key = MMSharedStandIns.NewKey()
         Dim both = "M3A-" & key, erpOnly = "M3B-" & key, unknown = "M3C-" & key
         MMSharedStandIns.AddArticle(both, "Fraeser " & key, "1.", key, "", "", "")
@@ -81,7 +81,7 @@ Public Class MMSharedToolJobTests
     End Sub
 
     <Fact>
-    Public Sub M4_StsSyncFromErp_CopiesStsAndRefreshesAllocation()
+    Public Sub StsSyncFromErp_CopiesStsAndRefreshesAllocation()
         Dim key = MMSharedStandIns.NewKey()
         Dim mnr = "M4-" & key, oldMnr = "M4ALT-" & key
         Dim allocID = MMSharedStandIns.AddAllocation("17.", key, "Stechhalter " & key, "")
@@ -132,7 +132,7 @@ Public Class MMSharedToolJobTests
     End Sub
 
     <Fact>
-    Public Sub M7_ToolParamsAndAllocations_DisabledThenDeleted()
+    Public Sub ToolParamsAndAllocations_DisabledThenDeleted()
         Dim key = MMSharedStandIns.NewKey()
         Dim allocID = MMSharedStandIns.AddAllocation("2.", key, "Halter " & key, "")
         Dim id = Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT, Category, Enabled, FK_tblSTSAllocationID) VALUES (@p0, @p1, 'Massblatt', 1, @p2)", "M7-" & key, "Halter " & key, allocID)
@@ -168,7 +168,7 @@ Public Class MMSharedToolJobTests
     End Sub
 
     <Fact>
-    Public Sub M8_ToolListsAndViews_CatalogueAgainstErp()
+    Public Sub ToolListsAndViews_CatalogueAgainstErp()
         Dim key = MMSharedStandIns.NewKey()
         Dim allocID = MMSharedStandIns.AddAllocation("3.", key, "Drehhalter " & key, "Kommentar " & key)
         Dim enabled = Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT, STS1, STS2, Enabled, FK_tblSTSAllocationID, Dimension, Created) VALUES (@p0, @p1, '3.', @p2, 1, @p3, 'D=20;X=35', @p4)",
@@ -245,7 +245,7 @@ Public Class MMSharedToolJobTests
     End Function
 
     <Fact>
-    Public Sub M5_ToolFilesFromBuffer_PicturesPreviewsAndZip()
+    Public Sub ToolFilesFromBuffer_PicturesPreviewsAndZip()
         Dim key = MMSharedStandIns.NewKey()
         Dim mnr = "M5-" & key
         Dim allocID = MMSharedStandIns.AddAllocation("1.", key, "Halter " & key, "")
@@ -300,7 +300,7 @@ Public Class MMSharedToolJobTests
     End Sub
 
     <Fact>
-    Public Sub M6_DrawingFromBuffer_PdfToPngAndDrawingPages()
+    Public Sub DrawingFromBuffer_PdfToPngAndDrawingPages()
         Dim key = MMSharedStandIns.NewKey()
         Dim mnr = "M6-" & key
         Dim allocID = MMSharedStandIns.AddAllocation("1.", key, "Halter " & key, "")

@@ -1,6 +1,6 @@
 Imports OBREREN.MediaManagement.MMShared
 
-' M1: a catalogue tool (tblDocument with its STS allocation and document name) loaded by MNR and found
+' A catalogue tool (tblDocument with its STS allocation and document name) loaded by MNR and found
 ' by KTXT, on the MMKatalog database of the SQL Server stand-in.
 <Collection("MMShared settings")>
 Public Class MMSharedToolTests
@@ -10,7 +10,7 @@ Public Class MMSharedToolTests
     End Sub
 
     <Fact>
-    Public Sub M1_Tool_LoadedByMnr_FoundByKtxt()
+    Public Sub Tool_LoadedByMnr_FoundByKtxt()
         Dim mnr = "M1-" & Guid.NewGuid().ToString("N").Substring(0, 12)
         Dim ktxt = "Bohrhalter " & mnr
         Dim nameId = SqlStandIn.Execute("MMKatalog", "INSERT INTO tblDocumentTranslation (de) VALUES (@p0); SELECT CAST(SCOPE_IDENTITY() AS int)", "Bohrhalter")

@@ -1,6 +1,6 @@
 Imports OBREREN.MediaManagement.MMShared
 
-' M13: a vendor, a type and a specification added, joined to a machine, and read back through the
+' A vendor, a type and a specification added, joined to a machine, and read back through the
 ' vendor's type list and the machine list, on the MMKatalog database of the SQL Server stand-in.
 <Collection("MMShared settings")>
 Public Class MMSharedVendorTests
@@ -10,7 +10,7 @@ Public Class MMSharedVendorTests
     End Sub
 
     <Fact>
-    Public Sub M13_VendorTypeSpecification_AddedAndReadBack()
+    Public Sub VendorTypeSpecification_AddedAndReadBack()
         Dim key = Guid.NewGuid().ToString("N").Substring(0, 12)
         Dim vendorName = "Hersteller " & key, typName = "Typ " & key, specName = "Spezifikation " & key
 

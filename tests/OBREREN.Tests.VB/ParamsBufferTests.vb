@@ -1,6 +1,6 @@
 Imports MM = OBREREN.MediaManagement.MMShared
 
-' M30: pending parameter strings in the params buffer (tool.params.clsParamsBuffer) moved onto their
+' Pending parameter strings in the params buffer (tool.params.clsParamsBuffer) moved onto their
 ' catalogue tools by Datenuebernahme through clsParams, on the MMKatalog database of the SQL Server
 ' stand-in.
 <Collection("MMShared settings")>
@@ -11,7 +11,7 @@ Public Class ParamsBufferTests
     End Sub
 
     <Fact>
-    Public Sub M30_BufferedParams_TransferredToTheirTool()
+    Public Sub BufferedParams_TransferredToTheirTool()
         Dim key = Guid.NewGuid().ToString("N").Substring(0, 10)
         Dim dimID = Insert("MMKatalog", "INSERT INTO tblDimensioning (Comment, Dimensioning) VALUES (@p0, @p1)", "Fraeser " & key, "D1;L1")
         Dim toolID = Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT, Dimension) VALUES (@p0, @p1, @p2)", "M" & key, "Fraeser " & key, "D1=6")
@@ -37,7 +37,7 @@ Public Class ParamsBufferTests
     End Sub
 
     <Fact>
-    Public Sub M30_NothingChecked_NothingTransferred()
+    Public Sub NothingChecked_NothingTransferred()
         Dim key = Guid.NewGuid().ToString("N").Substring(0, 10)
         Dim buffer As New MM.tool.params.clsParamsBuffer
         Dim id = buffer.AddNew("N" & key, "D1=10", 1)
@@ -47,7 +47,7 @@ Public Class ParamsBufferTests
     End Sub
 
     <Fact>
-    Public Sub M30_BufferEntry_UpdatedAndDeleted()
+    Public Sub BufferEntry_UpdatedAndDeleted()
         Dim key = Guid.NewGuid().ToString("N").Substring(0, 10)
         Dim buffer As New MM.tool.params.clsParamsBuffer
         Dim id = buffer.AddNew("M" & key, "D1=8", 1)
@@ -63,7 +63,7 @@ Public Class ParamsBufferTests
     End Sub
 
     <Fact>
-    Public Sub M30_ToolGoneBeforeTransfer_ListedInFailureWindow()
+    Public Sub ToolGoneBeforeTransfer_ListedInFailureWindow()
         Dim key = Guid.NewGuid().ToString("N").Substring(0, 10)
         Dim toolID = Insert("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT) VALUES (@p0, @p1)", "M" & key, "Fraeser " & key)
         Dim buffer As New MM.tool.params.clsParamsBuffer

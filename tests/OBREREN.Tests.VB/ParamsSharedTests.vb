@@ -1,7 +1,7 @@
 Imports OBREREN.Global.ToolBox.Settings
 Imports OBREREN.MediaManagement.Params.ParamsShared
 
-' D1 / D2 / D3: dimension definitions, one definition record and the allocation rules on the MMKatalog
+' Dimension definitions, one definition record and the allocation rules on the MMKatalog
 ' database of the SQL Server stand-in (SqlStandIn).
 ' One class, so the tests share modObjects.AppSettings one after the other.
 Public Class ParamsSharedTests
@@ -33,7 +33,7 @@ Public Class ParamsSharedTests
     End Function
 
     <Fact>
-    Public Sub D1_ParamsDefinition_AddSaveUpdateUsageUnusedDrawingsDelete()
+    Public Sub ParamsDefinition_AddSaveUpdateUsageUnusedDrawingsDelete()
         File.WriteAllText(Path.Combine(_vorlagen, "used.png"), "x")
         File.WriteAllText(Path.Combine(_vorlagen, "unused.png"), "x")
         Dim def As New clsParamsDefinition
@@ -82,7 +82,7 @@ Public Class ParamsSharedTests
     End Sub
 
     <Fact>
-    Public Sub D1_ParamsDefinition_CatalogPictureFromTif()
+    Public Sub ParamsDefinition_CatalogPictureFromTif()
         Dim tif = Path.Combine(_vorlagen, "skizze.tif")
         Using bmp As New Drawing.Bitmap(200, 100)
             bmp.Save(tif, Drawing.Imaging.ImageFormat.Tiff)
@@ -105,7 +105,7 @@ Public Class ParamsSharedTests
     End Sub
 
     <Fact>
-    Public Sub D2_ParamsDefinitionBase_AddLoadUpdateDelete()
+    Public Sub ParamsDefinitionBase_AddLoadUpdateDelete()
         Dim record As New clsParamsDefinitionBase
         Dim changed = 0
         AddHandler record.DataChanged, Sub() changed += 1
@@ -130,7 +130,7 @@ Public Class ParamsSharedTests
     End Sub
 
     <Fact>
-    Public Sub D2_ParamsDefinitionBase_DuplicateName_RaisesErrorAndReturnsMinusOne()
+    Public Sub ParamsDefinitionBase_DuplicateName_RaisesErrorAndReturnsMinusOne()
         Dim record As New clsParamsDefinitionBase
         Dim errors As New List(Of String)
         AddHandler record.ErrorOccurred, Sub(e) errors.Add(e.FunctionName & ": " & e.FriendlyErrorText)
@@ -142,7 +142,7 @@ Public Class ParamsSharedTests
     End Sub
 
     <Fact>
-    Public Sub D3_ParamsAllocation_AddUpdateLoadDelete()
+    Public Sub ParamsAllocation_AddUpdateLoadDelete()
         Dim dimID = New clsParamsDefinitionBase().AddNew(_name)
         Dim allocation As New clsParamsAllocation
         Dim sts1 = "sts-" & Guid.NewGuid().ToString("N")

@@ -1,6 +1,6 @@
 Imports OBREREN.MediaManagement.Params.Parser
 
-' P2: Parser.Parse(MNR) and GetMNRforKTXT against DORVEREN and the catalogue (SQL Server stand-in).
+' Parser.Parse(MNR) and GetMNRforKTXT against DORVEREN and the catalogue (SQL Server stand-in).
 Public Class ParserDatabaseTests
 
     Private Shared Function NewParser() As Parser

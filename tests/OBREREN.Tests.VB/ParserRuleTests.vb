@@ -1,6 +1,6 @@
 Imports OBREREN.MediaManagement.Params.Parser
 
-' P1: the rule language of Parser.ParseTables / ParseTablesWithSTS1.
+' The rule language of Parser.ParseTables / ParseTablesWithSTS1.
 Public Class ParserRuleTests
 
     Private Shared Function NewSTSTable() As DataTable

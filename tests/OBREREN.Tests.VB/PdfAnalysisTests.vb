@@ -2,7 +2,7 @@ Imports OBREREN.Global.PDFBox.Analyse.Dorveren.Auftrag
 Imports OBREREN.Global.PDFBox.Analyse.Dorveren.Kommissionierliste
 Imports UglyToad.PdfPig.Writer
 
-' R1 / R2: order remarks and pick-list positions, read from PDFs written here with text at known places.
+' Order remarks and pick-list positions, read from PDFs written here with text at known places.
 Public Class PdfAnalysisTests
 
     ' Writes 10 pt Helvetica text; y is measured from the top of an A4 page to the baseline.
@@ -29,7 +29,7 @@ Public Class PdfAnalysisTests
     End Class
 
     <Fact>
-    Public Sub R1_ReadBemerkung_ReadsSecondColumnRemarkUpToNettowarenwert()
+    Public Sub ReadBemerkung_ReadsSecondColumnRemarkUpToNettowarenwert()
         Dim pdf = New TestPdf().NewPage() _
             .Text(185, 300, "BEMERKUNGEN").Text(354.7, 300, "BEMERKUNGEN") _
             .Text(100, 320, "Kunde").Text(360, 320, "Bitte bis").Text(420, 320, " Freitag liefern") _
@@ -45,7 +45,7 @@ Public Class PdfAnalysisTests
     End Sub
 
     <Fact>
-    Public Sub R1_ReadBemerkung_ContinuesOnFollowPageBelowHeaderAndEndsAtStk()
+    Public Sub ReadBemerkung_ContinuesOnFollowPageBelowHeaderAndEndsAtStk()
         Dim pdf = New TestPdf() _
             .NewPage().Text(354.7, 700, "BEMERKUNGEN").Text(360, 720, "Erste Zeile") _
             .NewPage().Text(360, 100, "Kopf Seite 2").Text(360, 300, "Zweite Zeile").Text(360, 350, "Stk").Save()
@@ -59,12 +59,12 @@ Public Class PdfAnalysisTests
     End Sub
 
     <Fact>
-    Public Sub R1_ReadBemerkung_WithoutPdf_ThrowsErrorArgsException()
+    Public Sub ReadBemerkung_WithoutPdf_ThrowsErrorArgsException()
         Assert.Throws(Of OBREREN.Global.ToolBox.ErrorHandling.ErrorArgsException)(Function() New OrderReader().ReadBemerkung())
     End Sub
 
     <Fact>
-    Public Sub R2_GetPositionsOnPicklist_BuildsPositionsFromColumns()
+    Public Sub GetPositionsOnPicklist_BuildsPositionsFromColumns()
         Dim pdf = New TestPdf().NewPage() _
             .Text(50, 150, "Ressource").Text(130, 150, "Kurztext").Text(520, 150, "Menge") _
             .Text(50, 200, "123456789").Text(50, 212, "(0010)").Text(130, 200, "Schaftfraeser").Text(520, 200, "2").Text(50, 224, "S/N 4711") _

@@ -1,6 +1,6 @@
 Imports OBREREN.Global.ToolBox.ActiveDirectory
 
-' T10: ADUserBase.Load looks a user up on the domain controller dc01.corp.example, which /etc/hosts points at
+' ADUserBase.Load looks a user up on the domain controller dc01.corp.example, which /etc/hosts points at
 ' 127.0.0.1, where stubs/Ldap's slapd holds the user of its users.ldif.
 Public Class ToolBoxActiveDirectoryTests
 

@@ -3,7 +3,7 @@ Imports OBREREN.Global.ToolBox.Dorveren.DorverenDefinition
 Imports OBREREN.Global.ToolBox.ErrorHandling
 Imports OBREREN.Global.ToolBox.Settings
 
-' T13: the article master in DORVEREN (tblArtikel, tblArtikelOBTAVEX) read by DorverenArtikel and
+' The article master in DORVEREN (tblArtikel, tblArtikelOBTAVEX) read by DorverenArtikel and
 ' DorverenArtikelBase (part 002) over the SQL Server stand-in, with the connection string that the
 ' settings (SettingsSQL, SQL login) build.
 Public Class ToolBoxArticleMasterTests

@@ -1,6 +1,6 @@
 Imports OBREREN.Global.ToolBox.Functions
 
-' T7: AutostartShortCutHelper.CreateShortcut writes LinkName.lnk into the Startup folder through WSH
+' AutostartShortCutHelper.CreateShortcut writes LinkName.lnk into the Startup folder through WSH
 ' (stubs/IWshRuntimeLibrary writes the shortcut as a .desktop-style text file). Mono gives "" for the Startup folder,
 ' so the link lands at the file-system root; the test removes it.
 Public Class ToolBoxAutostartTests

@@ -2,7 +2,7 @@ Imports System.Data.Odbc
 Imports OBREREN.Global.ToolBox.Dorveren
 Imports OBREREN.Global.ToolBox.Settings
 
-' T14: the ERP readers of part 002 over ODBC, against the ERP stand-in (stubs/ErpOdbc/setup.sh: DSN
+' The ERP readers of part 002 over ODBC, against the ERP stand-in (stubs/ErpOdbc/setup.sh: DSN
 ' DEVELOPMENT_PEWS on PostgreSQL, schema db/ERP.sql). Each test empties the ERP and writes its rows first; other
 ' test classes that write into the ERP join the collection "ERP" so that they do not run alongside.
 <Collection("ERP")>

@@ -1,7 +1,7 @@
 Imports OBREREN.Global.ToolBox.ErrorHandling
 Imports OBREREN.Global.ToolBox.InformationReader
 
-' T9: an error report mailed to the admin. InformationHelper.SendAdminEmail has InformationReader write the system
+' An error report mailed to the admin. InformationHelper.SendAdminEmail has InformationReader write the system
 ' report and the body, and EmailHelper send them through mailserver.example, which /etc/hosts points at 127.0.0.1,
 ' where stubs/Smtp receives every mail into its Maildir.
 <Collection("WinForms")>

@@ -2,7 +2,7 @@ Imports OBREREN.Global.Enums.Definitions
 Imports OBREREN.Global.ToolBox.ErrorHandling
 Imports OBREREN.Global.ToolBox.Functions
 
-' T1: FileHelper of part 002 (MIME/DocTyp/extension mapping, type from magic bytes, MD5, gzip, stream to bytes).
+' FileHelper of part 002 (MIME/DocTyp/extension mapping, type from magic bytes, MD5, gzip, stream to bytes).
 Public Class ToolBoxFileHelperTests
 
     <Fact>

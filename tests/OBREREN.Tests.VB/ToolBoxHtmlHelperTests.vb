@@ -1,6 +1,6 @@
 Imports OBREREN.Global.ToolBox
 
-' T2: umlauts to HTML entities (HTMLHelper.ReplaceUmlaut of part 002).
+' Umlauts to HTML entities (HTMLHelper.ReplaceUmlaut of part 002).
 Public Class ToolBoxHtmlHelperTests
 
     <Fact>

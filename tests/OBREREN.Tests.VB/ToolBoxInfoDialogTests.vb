@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports OBREREN.Global.ToolBox.InformationReader
 
-' T8: InformationReader.ShowAssemblyInfo collects PC, screen, drive, file and assembly data and shows it in the
+' InformationReader.ShowAssemblyInfo collects PC, screen, drive, file and assembly data and shows it in the
 ' InfoViewer dialog (under Xvfb); the test reads the dialog's text and closes it.
 <Collection("WinForms")>
 Public Class ToolBoxInfoDialogTests

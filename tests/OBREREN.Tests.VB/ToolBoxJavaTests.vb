@@ -1,7 +1,7 @@
 Imports System.Runtime.InteropServices
 Imports OBREREN.Global.ToolBox.Functions
 
-' T6: JavaHelper.JavaEXEFinder finds java.exe under "C:\Program Files\Java". On Linux that path names a folder in the
+' JavaHelper.JavaEXEFinder finds java.exe under "C:\Program Files\Java". On Linux that path names a folder in the
 ' current directory, where the test lays out a Java installation. Mono's MONO_IOMAP=all maps the backslashes when it
 ' lists a folder but not when it checks that the folder exists, so the folder stands under its Windows name too.
 Public Class ToolBoxJavaTests

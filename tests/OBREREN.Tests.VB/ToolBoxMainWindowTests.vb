@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports OBREREN.Global.ToolBox.GUI
 Imports OBREREN.Global.ToolBox.InformationReader
 
-' T12: the ToolBox windows under Xvfb: the main window base (title with version, menu ?->Info and Datei->Beenden),
+' The ToolBox windows under Xvfb: the main window base (title with version, menu ?->Info and Datei->Beenden),
 ' the multi-line input box and the web page window.
 <Collection("WinForms")>
 Public Class ToolBoxMainWindowTests

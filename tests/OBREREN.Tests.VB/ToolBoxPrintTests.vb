@@ -1,6 +1,6 @@
 Imports OBREREN.Global.ToolBox.Functions
 
-' T3: PrintHelper.PrintDocument prints an image on the default printer. stubs/Cups makes CUPS' cups-pdf printer the
+' PrintHelper.PrintDocument prints an image on the default printer. stubs/Cups makes CUPS' cups-pdf printer the
 ' default; it writes each job as a PDF into its output folder.
 Public Class ToolBoxPrintTests
 

@@ -1,7 +1,7 @@
 Imports Microsoft.Win32
 Imports OBREREN.Global.ToolBox.Functions
 
-' T5: RegEditHelper.DisableConnectedStandBy sets HKLM\...\Power\CsEnabled to 0 (Mono keeps the registry in files;
+' RegEditHelper.DisableConnectedStandBy sets HKLM\...\Power\CsEnabled to 0 (Mono keeps the registry in files;
 ' the test writes the key first, as Windows 8-10 has it).
 Public Class ToolBoxRegistryTests
 

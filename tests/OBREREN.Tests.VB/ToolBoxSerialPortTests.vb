@@ -1,7 +1,7 @@
 Imports OBREREN.Global.ToolBox.ErrorHandling
 Imports OBREREN.Global.ToolBox.Functions
 
-' T4: SerialPortHelper finds a serial device by name and its hardware id through WMI's Win32_PnPEntity query.
+' SerialPortHelper finds a serial device by name and its hardware id through WMI's Win32_PnPEntity query.
 ' stubs/Wmi answers it from sysfs. Serial ports differ from machine to machine (none in many containers), so the
 ' stand-in reads (WMI_SYSFS) a sysfs tree laid out here as the kernel lays out a USB barcode scanner at ttyACM0.
 Public Class ToolBoxSerialPortTests

@@ -1,7 +1,7 @@
 Imports OBREREN.Global.ToolBox.Settings
 Imports OBREREN.MediaManagement.Params.ParamsShared
 
-' T11: application settings kept by AppSettingsWrapperBase (part 002) in its settings file, through the Params
+' Application settings kept by AppSettingsWrapperBase (part 002) in its settings file, through the Params
 ' add-in's own wrapper and container (006's clsAppSettingsWrapper, clsMyAppSettings): the first Load gives a new
 ' container its defaults, validates and stores it; a new wrapper loads what was saved.
 Public Class ToolBoxSettingsTests

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports OBREREN.Global.ToolBox.Settings
 Imports OBREREN.MediaManagement.Params.ParamsShared
 
-' T11 (rest): the setup dialog of the Params add-in's settings (006's clsAppSettingsWrapper.ShowSetupDialog: frmSetup,
+' The setup dialog of the Params add-in's settings (006's clsAppSettingsWrapper.ShowSetupDialog: frmSetup,
 ' a property grid under Xvfb) and the printer list of PrinterSelectionConverter (CUPS printer "PDF" from stubs/Cups).
 <Collection("WinForms")>
 Public Class ToolBoxSetupTests

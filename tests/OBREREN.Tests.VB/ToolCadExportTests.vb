@@ -1,6 +1,6 @@
 Imports MM = OBREREN.MediaManagement.MMShared
 
-' M28: the CAD-export analysis (tool.files.clsToolCadExport.AnalyzeDimensions) over a folder of
+' The CAD-export analysis (tool.files.clsToolCadExport.AnalyzeDimensions) over a folder of
 ' exported drawing PDFs: each name MNR_Doc_Version is split, its KTXT read from the ERP database
 ' (DORVEREN on the SQL Server stand-in), the catalogue tool looked up (MMKatalog) and the matching
 ' DXF and PNG found in their folders.
@@ -12,7 +12,7 @@ Public Class ToolCadExportTests
     End Sub
 
     <Fact>
-    Public Sub M28_ExportedDrawings_MatchedWithErpCatalogueAndFiles()
+    Public Sub ExportedDrawings_MatchedWithErpCatalogueAndFiles()
         Dim key = Guid.NewGuid().ToString("N").Substring(0, 10)
         Dim root = Path.Combine(Path.GetTempPath(), "cadexport" & key)
         Dim pdfDir = Directory.CreateDirectory(Path.Combine(root, "PDF")).FullName

@@ -2,7 +2,7 @@ Imports System.Runtime.Serialization
 Imports MM = OBREREN.MediaManagement.MMShared
 Imports S3 = OBREREN.MediaManagement.MMShared.ToolCatalogS3
 
-' M26: the schema-3 tool catalogue (ToolCatalogS3) built through its own AddNew/Save on the MMKatalog
+' The schema-3 tool catalogue (ToolCatalogS3) built through its own AddNew/Save on the MMKatalog
 ' database of the SQL Server stand-in, loaded as a joined table, filtered down to the tools of a
 ' step-3 entry and exported as the web-service contract (clsToolCatalogWS).
 <Collection("MMShared settings")>
@@ -13,7 +13,7 @@ Public Class ToolCatalogS3Tests
     End Sub
 
     <Fact>
-    Public Sub M26_Schema3Catalog_BuiltJoinedFilteredAndExported()
+    Public Sub Schema3Catalog_BuiltJoinedFilteredAndExported()
         Dim key = Guid.NewGuid().ToString("N").Substring(0, 10)
         Dim dimID = Insert("MMKatalog", "INSERT INTO tblDimensioning (Comment, Dimensioning) VALUES (@p0, @p1)", "Bohrer " & key, "D1;L1")
         Dim kt1 = Insert("MMKatalog", "INSERT INTO tblKategorieTranslation (de, en) VALUES (@p0, @p1)", "Bohren " & key, "Drilling " & key)
@@ -64,7 +64,7 @@ Public Class ToolCatalogS3Tests
     End Sub
 
     <Fact>
-    Public Sub M26_Step3ByLanguage_KeepsOnlyEntriesWithAMatchingTool()
+    Public Sub Step3ByLanguage_KeepsOnlyEntriesWithAMatchingTool()
         Dim key = Guid.NewGuid().ToString("N").Substring(0, 10)
         Dim dimID = Insert("MMKatalog", "INSERT INTO tblDimensioning (Comment, Dimensioning) VALUES (@p0, @p1)", "Fraeser " & key, "D1;L1")
         Dim sal = Insert("MMKatalog", "INSERT INTO tblSTSAllocation (FK_tblDocumentTranslationID) VALUES (@p0)", Insert("MMKatalog", "INSERT INTO tblDocumentTranslation (de) VALUES (@p0)", "Fraeser"))

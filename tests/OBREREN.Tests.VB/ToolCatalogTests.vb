@@ -1,6 +1,6 @@
 Imports MM = OBREREN.MediaManagement.MMShared
 
-' M25: the five-level tool catalogue (ToolCatalog) loaded from rows the test writes on the MMKatalog
+' The five-level tool catalogue (ToolCatalog) loaded from rows the test writes on the MMKatalog
 ' database of the SQL Server stand-in (127.0.0.1:14330, SQL login from SQLSTUB_USER / SQLSTUB_PASSWORD).
 ' Tests that set 003's modObjects.AppSettings share one collection, so they run one after the other.
 <Collection("MMShared settings")>
@@ -11,7 +11,7 @@ Public Class ToolCatalogTests
     End Sub
 
     <Fact>
-    Public Sub M25_FiveLevels_JoinedAndToolsFilteredBySTS()
+    Public Sub FiveLevels_JoinedAndToolsFilteredBySTS()
         Dim key = Guid.NewGuid().ToString("N").Substring(0, 10)
         Dim dimID = Insert("MMKatalog", "INSERT INTO tblDimensioning (Comment, Dimensioning) VALUES (@p0, @p1)", "Fraeser " & key, "D1;L1")
         Dim mainID = Insert("MMKatalog", "INSERT INTO tblPCMainCategory (Name, SchemaType) VALUES (@p0, 0)", "Main " & key)

@@ -1,7 +1,7 @@
 Imports OBREREN.Global.Enums.Definitions
 Imports MM = OBREREN.MediaManagement.MMShared
 
-' M27: a file stored for a tool (tool.files.clsToolFile) and read back, on the MMKatalog database of the
+' A file stored for a tool (tool.files.clsToolFile) and read back, on the MMKatalog database of the
 ' SQL Server stand-in (127.0.0.1:14330, SQL login from SQLSTUB_USER / SQLSTUB_PASSWORD).
 ' Tests that set 003's modObjects.AppSettings share one collection, so they run one after the other.
 <Collection("MMShared settings")>
@@ -12,7 +12,7 @@ Public Class ToolFileStoreTests
     End Sub
 
     <Fact>
-    Public Sub M27_StepFileStoredForATool_IsReadBack()
+    Public Sub StepFileStoredForATool_IsReadBack()
         Dim key = Guid.NewGuid().ToString("N").Substring(0, 10)
         Dim theme = "Theme " & key
         Execute("MMKatalog", "INSERT INTO tblTheme (Name) VALUES (@p0)", theme)

@@ -1,7 +1,7 @@
 Imports OBREREN.Global.Enums.Definitions
 Imports MM = OBREREN.MediaManagement.MMShared
 
-' M31: STS translations (tool.translations.clsToolTranslationSTS): an STS pattern in tblSTSAllocation
+' STS translations (tool.translations.clsToolTranslationSTS): an STS pattern in tblSTSAllocation
 ' linked to its document translation, changed, copied, unlinked and deleted on the MMKatalog database
 ' of the SQL Server stand-in; the list shows each allocation with its German texts.
 <Collection("MMShared settings")>
@@ -16,7 +16,7 @@ Public Class ToolTranslationSTSTests
     End Function
 
     <Fact>
-    Public Sub M31_Allocation_LinkedChangedCopiedAndDeleted()
+    Public Sub Allocation_LinkedChangedCopiedAndDeleted()
         Dim key = Guid.NewGuid().ToString("N").Substring(0, 10)
         Dim docID = Insert("MMKatalog", "INSERT INTO tblDocumentTranslation (de, en) VALUES (@p0, @p1)", "Schaftfräser " & key, "End mill " & key)
         Dim comID = Insert("MMKatalog", "INSERT INTO tblCommentTranslation (de, en) VALUES (@p0, @p1)", "mit Radius " & key, "with radius " & key)

@@ -4,7 +4,7 @@ Imports ClosedXML.Excel
 Imports Microsoft.Office.Interop
 Imports MM = OBREREN.MediaManagement.MMShared
 
-' M32: the sales mail automation (Vertrieb.VertriebAutomation.NewOutlookMailHandler) on an Outlook mail whose
+' The sales mail automation (Vertrieb.VertriebAutomation.NewOutlookMailHandler) on an Outlook mail whose
 ' subject names an ERP quote or order. The ERP rows go over ODBC into the ERP stand-in (DSN DEVELOPMENT_PEWS), the
 ' translations and languages into MMKatalog on the SQL Server stand-in; the test starts the PLM and the online
 ' catalogue stand-in servers (stubs/OBREREN.Cad.Profile.Logic/server.py, stubs/ewsweb.shared/server.py) on free
@@ -114,7 +114,7 @@ Public Class VertriebAutomationTests
     End Function
 
     <Fact>
-    Public Sub M32_QuoteMail_LinksCatalogueArticles_AttachesDrawingsAndExcelList()
+    Public Sub QuoteMail_LinksCatalogueArticles_AttachesDrawingsAndExcelList()
         ' M1 and M3 are in the online catalogue, M2 is not (its drawing comes from the PLM); the text position is left out.
         WriteDocument("RELFBA", "BELEGNRANFR", "AG" & Key, "RQ-" & Key, 1, "DE", {
             ({"M1" & Key, "Bohrer D10"}), ({"M2" & Key, "Sonderfraeser 12/3"}), ({"M3" & Key, "Gewindebohrer M8"}), ({"TX", "BEMERKUNGEN"})})
@@ -144,7 +144,7 @@ Public Class VertriebAutomationTests
     End Sub
 
     <Fact>
-    Public Sub M32_OrderMail_EnglishCustomer_GetsLinksAndDrawingsButNoExcel()
+    Public Sub OrderMail_EnglishCustomer_GetsLinksAndDrawingsButNoExcel()
         ' M3 is in the online catalogue, M4 is not; M2 is neither there nor in the PLM.
         WriteDocument("RELFB", "BELEGNRBEST", "KA" & Key, "PO-" & Key, 1, "EN", {
             ({"M3" & Key, "Gewindebohrer M8"}), ({"M4" & Key, "Reibahle 8H7"}), ({"X" & Key, "Sonderteil"})})
