@@ -256,7 +256,7 @@ namespace Infragistics.Win.UltraWinGrid
             Columns.Clear();
             foreach (var c in band.Columns)
             {
-                DataGridViewColumn col = c.Style == ColumnStyle.CheckBox || c.DataType == typeof(bool) ? new DataGridViewCheckBoxColumn() : (DataGridViewColumn)new DataGridViewTextBoxColumn();
+                DataGridViewColumn col = c.Style == ColumnStyle.CheckBox || c.DataType == typeof(bool) ? new DataGridViewCheckBoxColumn() : new DataGridViewTextBoxColumn();
                 col.Name = c.Key;
                 col.DataPropertyName = c.Unbound ? "" : c.Key;
                 col.HeaderText = c.Header.Caption ?? c.Key;

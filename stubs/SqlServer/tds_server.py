@@ -315,7 +315,7 @@ def decode_nullable(t, data, scale):
         ticks = ticks / 300 if len(data) == 8 else ticks * 60
         return fmt_dt(EPOCH_DT + datetime.timedelta(days=days, seconds=ticks))
     if t == 0x24:
-        return str(uuid.UUID(bytes_le=bytes(data))).upper()
+        return str(uuid.UUID(bytes_le=data)).upper()
     if t in (0x6A, 0x6C):
         n = decimal.Decimal(int.from_bytes(data[1:], 'little')).scaleb(-scale)
         return float(n if data[0] else -n)
@@ -609,8 +609,7 @@ def handle(sock):
 
 
 def rpc(session, payload):
-    hdr, = struct.unpack_from('<I', payload)
-    pos = hdr
+    pos, = struct.unpack_from('<I', payload)
     n, = struct.unpack_from('<H', payload, pos)
     if n == 0xFFFF:
         proc, = struct.unpack_from('<H', payload, pos + 2)
@@ -653,10 +652,9 @@ def returnvalue(name, value):
 
 def create_databases():
     for name in CFG.catalogs.split(','):
-        f = name + '.sql'
         path = os.path.join(CFG.data, name + '.sqlite')
         CATALOGS[name.lower()] = (name, path)
-        ddl = re.sub(r'\(\s*max\s*\)', '(-1)', open(os.path.join(CFG.schemas, f), encoding='utf-8').read(), flags=re.I)
+        ddl = re.sub(r'\(\s*max\s*\)', '(-1)', open(os.path.join(CFG.schemas, name + '.sql'), encoding='utf-8').read(), flags=re.I)
         if not os.path.exists(path):
             db = sqlite3.connect(path)
             db.execute('PRAGMA journal_mode=WAL')

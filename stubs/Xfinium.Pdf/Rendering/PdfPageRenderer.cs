@@ -42,9 +42,8 @@ namespace Xfinium.Pdf.Rendering
             {
                 string pdf = Path.Combine(dir, "page.pdf"), root = Path.Combine(dir, "page");
                 File.WriteAllBytes(pdf, _page.DocumentContent);
-                string number = _page.Source.Number.ToString(CultureInfo.InvariantCulture);
                 string args = string.Format(CultureInfo.InvariantCulture, "-png -singlefile -f {0} -l {0} -rx {1} -ry {2}{3} \"{4}\" \"{5}\"",
-                    number, settings.DpiX, settings.DpiY,
+                    _page.Source.Number, settings.DpiX, settings.DpiY,
                     settings.RenderingSurface is RenderingSurfaces.PdfGrayscaleByteRenderingSurface ? " -gray" : "", pdf, root);
                 using (var process = Process.Start(new ProcessStartInfo("pdftoppm", args) { UseShellExecute = false, RedirectStandardError = true }))
                 {
