@@ -49,8 +49,7 @@ class Handler(BaseHTTPRequestHandler):
             return self.reply(404)
         if not self.authorized():
             return self.reply(401)
-        name = os.path.basename(parts[1]), os.path.basename(parts[2]) + ".pdf"
-        path = os.path.join(self.server.root, *name)
+        path = os.path.join(self.server.root, os.path.basename(parts[1]), os.path.basename(parts[2]) + ".pdf")
         if not os.path.isfile(path):
             return self.reply(404)
         with open(path, "rb") as f:
@@ -61,7 +60,7 @@ if __name__ == "__main__":
     ap = argparse.ArgumentParser()
     ap.add_argument("--port", type=int, default=8091)
     ap.add_argument("--root", required=True)
-    a = ap.parse_args()
-    server = ThreadingHTTPServer(("127.0.0.1", a.port), Handler)
-    server.root = a.root
+    args = ap.parse_args()
+    server = ThreadingHTTPServer(("127.0.0.1", args.port), Handler)
+    server.root = args.root
     server.serve_forever()
