@@ -27,10 +27,10 @@ Namespace Auftrag
         Private _PosP2 As PosP2
 
         ''' <summary>
-        ''' Keys are "Bemerkung" plus a number and sort as text, so "Bemerkung10" comes before
-        ''' "Bemerkung2".
+        ''' Keys are "Bemerkung" plus a number and sort by length first, then as text, so
+        ''' "Bemerkung2" comes before "Bemerkung10".
         ''' </summary>
-        Private _Bemerkungen As New SortedList(Of String, String)
+        Private _Bemerkungen As New SortedList(Of String, String)(New BemerkungKeyComparer())
         Private _tempBemerkung As String = ""
         Private _BemerkungNr As Integer = 1
         Private _bReadBemerkung As Boolean = False
@@ -56,6 +56,8 @@ Namespace Auftrag
                 If value.Exists Then
                     '   setze mit übergebener PDF Datei das PDF Bibliotheksobjekt 
                     _PDFDocument = New Xfinium.Pdf.PdfFixedDocument(value.FullName)
+                Else
+                    _PDFDocument = Nothing
                 End If
             End Set
         End Property
@@ -81,6 +83,7 @@ Namespace Auftrag
             _Bemerkungen.Clear()
             _tempBemerkung = ""
             _BemerkungNr = 1
+            _bReadBemerkung = False
             _PosP1 = Nothing
             _PosP2 = Nothing
         End Sub
@@ -256,6 +259,18 @@ Namespace Auftrag
             End If
 
         End Sub
+
+        ''' <summary>
+        ''' Orders keys by length first, then ordinally, so numbered keys keep numeric order.
+        ''' </summary>
+        Private Class BemerkungKeyComparer
+            Implements IComparer(Of String)
+
+            Public Function Compare(x As String, y As String) As Integer Implements IComparer(Of String).Compare
+                If x.Length <> y.Length Then Return x.Length.CompareTo(y.Length)
+                Return String.CompareOrdinal(x, y)
+            End Function
+        End Class
 
 #End Region
 
