@@ -38,14 +38,15 @@ Namespace Kommissionierliste
 #Region "Properties"
 
         ''' <summary>
-        ''' If the file does not exist, the assignment is ignored and any document loaded before
-        ''' stays in place.
+        ''' If the file does not exist, any document loaded before is dropped.
         ''' </summary>
         Public WriteOnly Property PDF As System.IO.FileInfo
             Set(value As System.IO.FileInfo)
                 If value.Exists Then
                     '   setze mit übergebener PDF Datei das PDF Bibliotheksobjekt 
                     _PDFDocument = New Xfinium.Pdf.PdfFixedDocument(value.FullName)
+                Else
+                    _PDFDocument = Nothing
                 End If
             End Set
         End Property
@@ -105,15 +106,16 @@ Namespace Kommissionierliste
                 ' is not joined.
                 Dim strMNRFragment As String = "", strKTXTFragment As String = "", strLFNR As String = ""
                 Dim coll As Xfinium.Pdf.Content.PdfTextFragmentCollection = objextractor.ExtractTextFragments
-                ' This is the Y of the column heading row. Each page must carry one of these
-                ' headings; otherwise FirstOrDefault yields Nothing and reading its corners
-                ' throws.
-                Dim dblStart As Double = coll.Where(Function(y As Xfinium.Pdf.Content.PdfTextFragment) y.Text.Equals("Ressource") _
+                ' This is the Y of the column heading row. A page that carries none of these
+                ' headings is skipped.
+                Dim fragHeading As Xfinium.Pdf.Content.PdfTextFragment = coll.Where(Function(y As Xfinium.Pdf.Content.PdfTextFragment) y.Text.Equals("Ressource") _
                                                               Or y.Text.Equals("Kurztext") _
                                                               Or y.Text.Equals("Termin") _
                                                               Or y.Text.Equals("Lagerort") _
                                                               Or y.Text.Equals("Menge") _
-                                                              Or y.Text.Equals("ME")).FirstOrDefault.FragmentCorners.Item(0).Y()
+                                                              Or y.Text.Equals("ME")).FirstOrDefault
+                If fragHeading Is Nothing Then Continue For
+                Dim dblStart As Double = fragHeading.FragmentCorners.Item(0).Y()
 
                 For Each Fragment As Xfinium.Pdf.Content.PdfTextFragment In objextractor.ExtractTextFragments
 
@@ -177,10 +179,10 @@ Namespace Kommissionierliste
                                             strMNRFragment = ""
                                             System.GC.Collect()
                                         End If
-                                    ' The part after the first ")" is appended to the waiting
+                                    ' The part before the first ")" is appended to the waiting
                                     ' opening part, and the result is stored as running number.
                                     ElseIf .Text.Trim.Contains(")") Then
-                                        strMNRFragment &= CStr(.Text.Trim.Split(")"c)(1))
+                                        strMNRFragment &= CStr(.Text.Trim.Split(")"c)(0))
                                         Dim dsElement As dsPicklistReader.PageElementsRow = dtPicklistElements.NewPageElementsRow
                                         With dsElement
                                             .yCoord = Fragment.FragmentCorners.Item(0).Y
@@ -331,9 +333,9 @@ Namespace Kommissionierliste
                 End With
             Next
 
-            ' For the last position a running number is also required, and the "bemerkung" filter
-            ' is not applied.
-            If currentPos.MNR <> "" AndAlso currentPos.KTXT <> "" AndAlso currentPos.LFNR <> "" AndAlso currentPos.Menge > 0 Then
+            ' For the last position the same checks as in the quantity case apply, including the
+            ' "bemerkung" filter.
+            If currentPos.MNR <> "" AndAlso currentPos.KTXT <> "" AndAlso currentPos.Menge > 0 AndAlso Not currentPos.KTXT.ToLower.Contains("bemerkung") Then
                 Dim dsP As dsPicklistReader.PositionsRow = Me.tblPositions.NewPositionsRow
                 dsP.MNR = currentPos.MNR
                 dsP.LFDNR = currentPos.LFNR
