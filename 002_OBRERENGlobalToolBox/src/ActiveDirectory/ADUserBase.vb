@@ -245,16 +245,20 @@ Namespace ActiveDirectory
                 Case Definitions.ADSearchType.LogonName : SearchResultCol = Search("(&(objectClass=user)(samaccountname=" & EscapeFilterValue(Value) & "))")
                 Case Definitions.ADSearchType.Mailadresse : SearchResultCol = Search("(&(objectClass=user)(mail=" & EscapeFilterValue(Value) & "))")
             End Select
-            If IsNothing(SearchResultCol) Then
-            ElseIf SearchResultCol.Count = 1 Then
-                FillProperties(SearchResultCol.Item(0))
-                result = Definitions.LoadResult.Match
-            ElseIf SearchResultCol.Count < 1 Then
-                result = Definitions.LoadResult.NoMatch
-            ElseIf SearchResultCol.Count > 1 Then
-                result = Definitions.LoadResult.MultipleMatch
-            Else
-            End If
+            Try
+                If IsNothing(SearchResultCol) Then
+                ElseIf SearchResultCol.Count = 1 Then
+                    FillProperties(SearchResultCol.Item(0))
+                    result = Definitions.LoadResult.Match
+                ElseIf SearchResultCol.Count < 1 Then
+                    result = Definitions.LoadResult.NoMatch
+                ElseIf SearchResultCol.Count > 1 Then
+                    result = Definitions.LoadResult.MultipleMatch
+                Else
+                End If
+            Finally
+                If SearchResultCol IsNot Nothing Then SearchResultCol.Dispose()
+            End Try
             Return result
         End Function
         ''' <summary>
@@ -340,8 +344,8 @@ Namespace ActiveDirectory
             ' notifications are not raised.
             For Each DN As String In GetPropertyArray(SearchResult, "DistinguishedName")
                 _listDistinguishedName.Add(DN)
-                NotifyPropertyChanged("Distinguishedname")
             Next
+            NotifyPropertyChanged("DistinguishedName")
             ' Each group DN is keyed by the value of its first component. For example,
             ' CN=Sales,OU=Groups,DC=corp gives the key Sales, with the full DN rejoined as the
             ' value. SortedList.Add throws on a repeated key, so two groups with the same
