@@ -423,7 +423,11 @@ Namespace Dorveren.Angebot
 
                 ' Example: RABSUM 50 and a position sum of 1000 give 50 * 100 / 1000 = 5.
                 ' Math.Round without a mode rounds halves to even, so 2.5 becomes 2.
-                i_FixRabattUeberAllePosInProzent = Math.Round(((i_FixRabattUeberAllePos * 100) / SumNetto1), 0)
+                If SumNetto1 <> 0.0 Then
+                    i_FixRabattUeberAllePosInProzent = Math.Round(((i_FixRabattUeberAllePos * 100) / SumNetto1), 0)
+                Else
+                    i_FixRabattUeberAllePosInProzent = 0.0
+                End If
 
                 'Anschriften
                 If Not .Rows(0).IsNull("ADRNR0") Then _AnschriftAngebot.Load(.Rows(0)!ADRNR0)
