@@ -272,6 +272,7 @@ Namespace Dorveren.Artikel
                                     ' The column name here is GEWICHT, and it is read into
                                     ' Gewicht.
                                     If Not IsDBNull(dbreader("GEWICHT")) Then Gewicht = dbreader.Item("GEWICHT")
+                                    If Not IsDBNull(dbreader("SATZART")) Then Satzart = dbreader.Item("SATZART")
                                     If Not IsDBNull(dbreader("StandardPreis")) Then StandardPreis = dbreader.Item("StandardPreis")
                                     If Not IsDBNull(dbreader("SETFLAG")) Then SETFLAG = dbreader.Item("SETFLAG")
                                     If Not IsDBNull(dbreader("StandardRabatt")) Then StandardRabatt = dbreader.Item("StandardRabatt")
