@@ -36,7 +36,7 @@ Public Class ToolBoxErpReaderTests
 
     <Fact>
     Public Sub NativeArticleIsReadWithFeaturesAndCustomerArticleNumber()
-        Insert("RELAC", "MNR,KTXT,CREATEDATE,SAINT,ME,DB_USREVISION", "M-100", "Bohrer D10", "2024-01-05 08:00:00", 10, "ST", "B")
+        Insert("RELAC", "MNR,KTXT,CREATEDATE,SAINT,ME,USREVISION", "M-100", "Bohrer D10", "2024-01-05 08:00:00", 10, "ST", "B")
         Insert("RELQIS", "MNR,GRP,KTXT,ATTRIB01,ATTRIB02", "M-100", "BO", "Bohrer", "D10", "HSS")
         Insert("RELACD", "MNR,RESSPL_NFT_IDNR", "M-100", "4711")
         Insert("RELFA", "MNR,GP,EXTARTNR,EXTKTXT", "M-100", "K-1", "KA-9", "Kundenbohrer")

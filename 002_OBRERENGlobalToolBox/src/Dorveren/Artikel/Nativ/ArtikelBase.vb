@@ -179,7 +179,7 @@ Namespace Dorveren.Artikel.Nativ
                              relac.STOREADDRESSNO, relac.SOURCEC_STORENO, relac.SOURCEC_X, relac.SOURCEC_Y, relac.SOURCEC_Z, relac.TARGETC_STORENO, relac.TARGETC_X, relac.TARGETC_Y, relac.TARGETC_Z, 
                              relac.SOKNZ_1, relac.SOKNZ_2, relac.SOKNZ_3, relac.SOKNZ_4, relac.SOKNZ_5, relac.ZCHNUMMER, relac.ZCHINDEX, relac.ZCHDATUM, relac.GKNZ_1, relac.GKNZ_2, relac.GKNZ_3, relac.GKNZ_4, 
                              relac.GKNZ_5, relac.WEIGHT, relac.WEIGHTUNIT, relac.WEIGHTBASE, relac.VOLUME, relac.VOLUMEUNIT, relac.VOLUMEBASE, relac.PLMCHANGE, relac.MAKEORBUYKNZ, relac.USDESIGNSTATUS, 
-                             relac.DB_USREVISION as USREVISION, relac.DB_USVERSION as USVERSION, relqis.SPRACHKNZ, relqis.QISRNR, relqis.GRP, relqis.PARTNER, relqis.KTXT AS KTXT_QIS, relqis.EXTMNR, relqis.ATTRIB01, relqis.ATTRIB02, relqis.ATTRIB03, 
+                             relac.USREVISION, relac.USVERSION, relqis.SPRACHKNZ, relqis.QISRNR, relqis.GRP, relqis.PARTNER, relqis.KTXT AS KTXT_QIS, relqis.EXTMNR, relqis.ATTRIB01, relqis.ATTRIB02, relqis.ATTRIB03, 
                              relqis.ATTRIB04, relqis.ATTRIB05, relqis.ATTRIB06, relqis.ATTRIB07, relqis.ATTRIB08, relqis.ATTRIB09, relqis.ATTRIB10, relqis.ATTRIB11, relqis.ATTRIB12, relqis.ATTRIB13, relqis.ATTRIB14, relqis.ATTRIB15, 
                              relqis.ATTRIB16, relqis.ATTRIB17, relqis.ATTRIB18, relqis.ATTRIB19, relqis.ATTRIB20, relqis.ITEMTEXT, relqis.INTERNALTEXT, relAcd.RESSPL_NFT_IDNR AS PLMID, relAc.SetType AS SetArtikel, 
                              relac.rverwend_1 AS Einkaufsteil, relac.rverwend_2 AS Verkaufsteil, relac.rverwend_3 AS Eigenfertigung
