@@ -430,13 +430,13 @@ Namespace Dorveren.Angebot
                 End If
 
                 'Anschriften
-                If Not .Rows(0).IsNull("ADRNR0") Then _AnschriftAngebot.Load(.Rows(0)!ADRNR0)
+                If Not .Rows(0).IsNull("ADRNR0") Then _AnschriftAngebot.Load(.Rows(0)!ADRNR0) Else _AnschriftAngebot.Clear()
                 ' ADRNR1 to ADRNR3 feed AnschriftAuftrag, AnschriftLieferschein and
-                ' AnschriftRechnung, after ADRNR0 for AnschriftAngebot above. A null number leaves
-                ' that contact as the previous load left it; only Clear resets contacts.
-                If Not .Rows(0).IsNull("ADRNR1") Then _AnschriftAuftrag.Load(.Rows(0)!ADRNR1)
-                If Not .Rows(0).IsNull("ADRNR2") Then _AnschriftLieferschein.Load(.Rows(0)!ADRNR2)
-                If Not .Rows(0).IsNull("ADRNR3") Then _AnschriftRechnung.Load(.Rows(0)!ADRNR3)
+                ' AnschriftRechnung, after ADRNR0 for AnschriftAngebot above. A null number clears
+                ' that contact.
+                If Not .Rows(0).IsNull("ADRNR1") Then _AnschriftAuftrag.Load(.Rows(0)!ADRNR1) Else _AnschriftAuftrag.Clear()
+                If Not .Rows(0).IsNull("ADRNR2") Then _AnschriftLieferschein.Load(.Rows(0)!ADRNR2) Else _AnschriftLieferschein.Clear()
+                If Not .Rows(0).IsNull("ADRNR3") Then _AnschriftRechnung.Load(.Rows(0)!ADRNR3) Else _AnschriftRechnung.Clear()
 
                 'Aktuelle Zeile löschen, da diese nur Stammdaten beinhaltet
                 .Rows.RemoveAt(0)
@@ -457,7 +457,7 @@ Namespace Dorveren.Angebot
             CType(_AnschriftRechnung, AnsprechpartnerBase).Clear()
         End Sub
         ''' <summary>
-        ''' Resets only the string values, raising PropertyChanged for each one.
+        ''' Resets the header values, raising PropertyChanged for each one.
         ''' </summary>
         Private Sub ClearMe()
             i_Kundennummer = ""
@@ -473,6 +473,9 @@ Namespace Dorveren.Angebot
             i_BelegdatumAuftrag = ""
             i_BelegdatumLieferschein = ""
             i_BelegdatumBestellung = ""
+            i_NettoGesamtOhneAufwendungen = 0.0
+            i_NettoGesamtMitAufwendungen = 0.0
+            i_FixRabattUeberAllePos = 0.0
         End Sub
     End Class
 End Namespace

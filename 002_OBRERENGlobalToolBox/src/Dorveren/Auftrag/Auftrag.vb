@@ -62,12 +62,13 @@ Namespace Dorveren.Auftrag
       End Get
     End Property
     ''' <summary>
-    ''' This setter and i_Sachbearbeiter raise no PropertyChanged, so bound controls do not refresh
-    ''' when Zustand or Sachbearbeiter change. ClearMe does not reset either field.
+    ''' This setter and i_Sachbearbeiter raise PropertyChanged, so bound controls refresh
+    ''' when Zustand or Sachbearbeiter change. ClearMe resets both fields.
     ''' </summary>
     Private WriteOnly Property i_Zustand As String
       Set(ByVal value As String)
         _strZustand = value
+        NotifyPropertyChanged("Zustand")
       End Set
     End Property
     Private _strSachbearbeiter As String = ""
@@ -79,6 +80,7 @@ Namespace Dorveren.Auftrag
     Private WriteOnly Property i_Sachbearbeiter As String
       Set(ByVal value As String)
         _strSachbearbeiter = value
+        NotifyPropertyChanged("Sachbearbeiter")
       End Set
     End Property
 #End Region
@@ -500,8 +502,8 @@ Namespace Dorveren.Auftrag
         End If
 
 
-        ' The date is only assigned when the column has a value. Otherwise the field keeps its
-        ' previous value, or DateTime.MinValue if it was never set.
+        ' The date is only assigned when the column has a value. Otherwise the field keeps the
+        ' DateTime.MinValue set by ClearMe.
         If Not IsDBNull(.Rows(0)("BELEGDATANFR")) Then
           If Not IsNothing(.Rows(0)("BELEGDATANFR")) Then
             i_BelegdatumAnfrage = CDate(.Rows(0)("BELEGDATANFR"))
@@ -524,6 +526,7 @@ Namespace Dorveren.Auftrag
             ' CDate throws InvalidCastException if the column value cannot be converted to a date,
             ' which aborts the rest of FillFields.
             i_BelegdatumAuftrag = CDate(.Rows(0)("BELEGDATAUFT"))
+            _dtBELEGDATAUFT = i_BelegdatumAuftrag
           End If
         End If
         If Not IsDBNull(.Rows(0)("BELEGDATLIEF")) Then
@@ -534,25 +537,34 @@ Namespace Dorveren.Auftrag
         If Not IsDBNull(.Rows(0)("BELEGDATBEST")) Then
           If Not IsNothing(.Rows(0)("BELEGDATBEST")) Then
             i_BelegdatumBestellung = CDate(.Rows(0)("BELEGDATBEST"))
+            _dtBELEGDATBEST = i_BelegdatumBestellung
           End If
         End If
         ' The column-to-address mapping does not follow declaration order: ADRNR0 is the offer,
         ' ADRNR1 the order, ADRNR2 the delivery note and ADRNR3 the invoice.
         If Not .Rows(0).IsNull("ADRNR0") Then
           _AnschriftAngebot.Load(CType(.Rows(0)("ADRNR0"), String))
+        Else
+          _AnschriftAngebot.Clear()
         End If
         If Not .Rows(0).IsNull("ADRNR1") Then
           _AnschriftAuftrag.Load(CType(.Rows(0)("ADRNR1"), String))
+        Else
+          _AnschriftAuftrag.Clear()
         End If
         If Not .Rows(0).IsNull("ADRNR2") Then
           _AnschriftLieferschein.Load(CType(.Rows(0)("ADRNR2"), String))
+        Else
+          _AnschriftLieferschein.Clear()
         End If
         If Not .Rows(0).IsNull("ADRNR3") Then
           _AnschriftRechnung.Load(CType(.Rows(0)("ADRNR3"), String))
+        Else
+          _AnschriftRechnung.Clear()
         End If
 
         ' IsNull and IsDBNull are both used in this block. Either way a null column skips the
-        ' assignment and keeps the current value.
+        ' assignment and keeps the value ClearMe set.
         If Not .Rows(0).IsNull("ZUSTAND") Then
           i_Zustand = CType(.Rows(0)("ZUSTAND"), String)
         End If
@@ -614,9 +626,8 @@ Namespace Dorveren.Auftrag
     End Sub
 
     ''' <summary>
-    ''' Only the customer and document-number strings are reset. Dates, addresses, status, clerk and
-    ''' return fields keep their previous values when the next row holds DBNull in those columns.
-    ''' Each reset raises PropertyChanged.
+    ''' Resets this class's own fields to their initial values; addresses are handled in FillFields.
+    ''' Each reset through an i_ setter raises PropertyChanged.
     ''' </summary>
     Private Sub ClearMe()
       i_Kundennummer = ""
@@ -627,6 +638,22 @@ Namespace Dorveren.Auftrag
       i_BelegnummerAuftrag = ""
       i_BelegnummerLieferschein = ""
       i_BelegnummerBestellung = ""
+      i_BelegdatumAnfrage = DateTime.MinValue
+      i_BelegdatumAngebot = DateTime.MinValue
+      i_BelegdatumAuftrag = DateTime.MinValue
+      i_BelegdatumLieferschein = DateTime.MinValue
+      i_BelegdatumBestellung = DateTime.MinValue
+      _dtBELEGDATAUFT = DateTime.MinValue
+      _dtBELEGDATBEST = DateTime.MinValue
+      i_Zustand = ""
+      i_Sachbearbeiter = ""
+      i_RNR = ""
+      i_ServiceAuftragStatus = ""
+      i_StatusRLM = 0
+      i_RücklieferungsTyp = -1
+      i_Rücklieferungsgrund = ""
+      i_ReparaturErgebnis = 0
+      i_InitiatorDerRücklieferung = Nothing
 
     End Sub
 

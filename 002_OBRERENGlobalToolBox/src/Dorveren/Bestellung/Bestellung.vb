@@ -79,12 +79,10 @@ Namespace Dorveren.Bestellung
             End Get
         End Property
 
-        ''' <summary>
-        ''' This setter raises no PropertyChanged, unlike the other i_ setters.
-        ''' </summary>
         Private WriteOnly Property i_Sachbearbeiter As String
             Set(value As String)
                 _strSachbearbeiter = value
+                NotifyPropertyChanged("Sachbearbeiter")
 
             End Set
         End Property
@@ -369,8 +367,7 @@ Namespace Dorveren.Bestellung
 
             Dim drBestellung As dsBestellung.BestellungDataTable
 
-            ' Only the customer fields and document numbers are reset here. Dates, Sachbearbeiter
-            ' and addresses keep earlier values when the new row holds DBNull in those columns.
+            ' The header fields are reset here, so DBNull columns leave them empty.
             ClearMe()
 
             ' Positionen returns the live table, not a copy, so the RemoveAt below also changes
@@ -432,6 +429,7 @@ Namespace Dorveren.Bestellung
                     End Try
 
                     i_BelegdatumAuftrag = drBestellung.Rows(0)("BELEGDATAUFT")
+                    _dtBELEGDATAUFT = i_BelegdatumAuftrag
 
                 End If
             End If
@@ -444,6 +442,7 @@ Namespace Dorveren.Bestellung
             If IsDBNull(drBestellung.Rows(0)("BELEGDATBEST")) = False Then
                 If IsNothing(drBestellung.Rows(0)("BELEGDATBEST")) = False Then
                     i_BelegdatumBestellung = drBestellung.Rows(0)("BELEGDATBEST")
+                    _dtBELEGDATBEST = i_BelegdatumBestellung
 
                 End If
             End If
@@ -452,15 +451,23 @@ Namespace Dorveren.Bestellung
             ' note, ADRNR3 the invoice.
             If Not drBestellung.Rows(0).IsNull("ADRNR0") Then
                 _AnschriftAngebot.Load(drBestellung.Rows(0)("ADRNR0"))
+            Else
+                _AnschriftAngebot.Clear()
             End If
             If Not drBestellung.Rows(0).IsNull("ADRNR1") Then
                 _AnschriftBestellung.Load(drBestellung.Rows(0)("ADRNR1"))
+            Else
+                _AnschriftBestellung.Clear()
             End If
             If Not drBestellung.Rows(0).IsNull("ADRNR2") Then
                 _AnschriftLieferschein.Load(drBestellung.Rows(0)("ADRNR2"))
+            Else
+                _AnschriftLieferschein.Clear()
             End If
             If Not drBestellung.Rows(0).IsNull("ADRNR3") Then
                 _AnschriftRechnung.Load(drBestellung.Rows(0)("ADRNR3"))
+            Else
+                _AnschriftRechnung.Clear()
             End If
             If Not drBestellung.Rows(0).IsNull("SACHBEARBEITER") Then
                 i_Sachbearbeiter = drBestellung.Rows(0)("SACHBEARBEITER")
@@ -503,6 +510,15 @@ Namespace Dorveren.Bestellung
             i_BelegnummerAuftrag = ""
             i_BelegnummerLieferschein = ""
             i_BelegnummerBestellung = ""
+            i_Auftragsnummer = ""
+            i_BelegdatumAnfrage = DateTime.MinValue
+            i_BelegdatumAngebot = DateTime.MinValue
+            i_BelegdatumAuftrag = DateTime.MinValue
+            i_BelegdatumLieferschein = DateTime.MinValue
+            i_BelegdatumBestellung = DateTime.MinValue
+            _dtBELEGDATAUFT = DateTime.MinValue
+            _dtBELEGDATBEST = DateTime.MinValue
+            i_Sachbearbeiter = ""
         End Sub
     End Class
 

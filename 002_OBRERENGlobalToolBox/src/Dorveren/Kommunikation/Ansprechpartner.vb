@@ -52,7 +52,7 @@ Namespace Dorveren.Kommunikation
         End Function
 
 
-        Private Sub Clear()
+        Public Shadows Sub Clear()
             MyBase.Clear()
             _AnschriftBase.Clear()
             _KomDetailBase.Clear()

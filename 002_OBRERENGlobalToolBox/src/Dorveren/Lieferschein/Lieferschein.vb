@@ -324,10 +324,10 @@ Namespace Dorveren.Lieferschein
                 ' The address numbers map in this order: 0 is the quotation, 1 the order, 2 the
                 ' delivery note and 3 the invoice. This is not the order in which the fields are
                 ' declared.
-                If Not .Rows(0).IsNull("ADRNR0") Then _AnschriftAngebot.Load(.Rows(0)("ADRNR0"))
-                If Not .Rows(0).IsNull("ADRNR1") Then _AnschriftAuftrag.Load(.Rows(0)("ADRNR1"))
-                If Not .Rows(0).IsNull("ADRNR2") Then _AnschriftLieferschein.Load(.Rows(0)("ADRNR2"))
-                If Not .Rows(0).IsNull("ADRNR3") Then _AnschriftRechnung.Load(.Rows(0)("ADRNR3"))
+                If Not .Rows(0).IsNull("ADRNR0") Then _AnschriftAngebot.Load(.Rows(0)("ADRNR0")) Else _AnschriftAngebot.Clear()
+                If Not .Rows(0).IsNull("ADRNR1") Then _AnschriftAuftrag.Load(.Rows(0)("ADRNR1")) Else _AnschriftAuftrag.Clear()
+                If Not .Rows(0).IsNull("ADRNR2") Then _AnschriftLieferschein.Load(.Rows(0)("ADRNR2")) Else _AnschriftLieferschein.Clear()
+                If Not .Rows(0).IsNull("ADRNR3") Then _AnschriftRechnung.Load(.Rows(0)("ADRNR3")) Else _AnschriftRechnung.Clear()
 
                 ' The first row is the source of all the values above. It is removed so that
                 ' Positionen afterwards holds only the rows that follow it. This must stay after
