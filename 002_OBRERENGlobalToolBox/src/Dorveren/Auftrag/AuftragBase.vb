@@ -37,7 +37,7 @@ Namespace Dorveren.Auftrag
 
         ''' <summary>
         ''' The connection is opened here, so it must be passed in closed; ADO.NET refuses Open on
-        ''' an open connection. It is closed again only when the load succeeds.
+        ''' an open connection. It is closed again when the load returns.
         ''' </summary>
         Public Overloads Function Load(AuftragNr As String, ByRef oracleDB As OdbcConnection) As Boolean
 
@@ -47,11 +47,13 @@ Namespace Dorveren.Auftrag
             ' The rows are cleared before querying, so a failed or empty load leaves an empty
             ' table rather than stale positions.
             _AuftragPositionen.Rows.Clear()
+            Dim blnOpened As Boolean = False
 
             Try
 
                 With oracleDB
                     .Open()
+                    blnOpened = True
                     ' Wenn Verbindung offen
                     If .State <> ConnectionState.Open Then
                         Throw New ErrorArgsException(Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod().Name, New Exception("Fehler beim Abrufen des Auftrags " & AuftragNr & " es konnte keine Verbindung zur Datenbank hergestellt werden."))
@@ -191,6 +193,7 @@ Namespace Dorveren.Auftrag
                     Return False 'Auftrag nicht vorhanden
                 End If
             Catch ex As Exception
+                If blnOpened Then oracleDB.Close()
                 ' Every failure, including a refused connection, is rethrown wrapped with the
                 ' order number.
                 Throw New ErrorArgsException(Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod().Name, ex,
