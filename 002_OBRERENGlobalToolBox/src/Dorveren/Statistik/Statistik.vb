@@ -23,7 +23,7 @@ Public Class Statistik
     ''' <returns>Liste mit allen Statistik-Sätze der übergebenen Satzart</returns>
     Public Function GetStatistikBySatzart(ByVal Satzart As StatistikDefinitionen.StatistikSatzarten) As List(Of tblStatistik)
         ' The method returns either Nothing or a list with at least one record. Nothing means no
-        ' matching rows or any failure, and callers cannot tell these apart.
+        ' matching rows. Any failure is passed on to the caller as an exception.
         If IsNothing(Satzart) Then Return Nothing
         Dim lstTmpStatistik As List(Of tblStatistik)
         ' The list is only handed back at the end of the Try block. Records gathered before a
@@ -36,8 +36,8 @@ Public Class Statistik
                 With tmpConnection
                     .Open()
                     If Not .State = ConnectionState.Open Then
-                        ' This exception is caught by the method's own Catch. It never reaches the
-                        ' caller, who sees only Nothing.
+                        ' This exception is caught by the method's own Catch and passed on to the
+                        ' caller.
                         Throw New ErrorHandling.ErrorArgsException(Me.GetType.Name, System.Reflection.MethodBase.GetCurrentMethod.Name,
                                                                    New Exception("Es konnte keine Verbindung zur Datenbank hergestellt werden."))
                     End If
@@ -65,7 +65,7 @@ Public Class Statistik
                                     Dim t As Type = tmpReaderSelect.Item("SYSF").GetType
                                     ' CType to Byte() works only if the driver delivers this
                                     ' column as a byte array. Any other type throws an
-                                    ' InvalidCastException and the call returns Nothing.
+                                    ' InvalidCastException that is passed on to the caller.
                                     If Not IsDBNull(tmpReaderSelect.Item("SYSF")) Then tmpStatistik.SYSF = CType(tmpReaderSelect.Item("SYSF"), Byte())
                                     ' From here on, values are assigned without explicit
                                     ' conversion and rely on implicit late-bound conversion to
@@ -79,12 +79,12 @@ Public Class Statistik
                                     ' The stored name is parsed back to the enum member, and CInt
                                     ' stores its numeric value on the record. Matching is
                                     ' case-sensitive, and text naming no member throws, so the
-                                    ' whole call returns Nothing. Numeric text is also accepted by
+                                    ' whole call fails. Numeric text is also accepted by
                                     ' Enum.Parse.
                                     If Not IsDBNull(tmpReaderSelect.Item("Satzart")) Then tmpStatistik.Satzart = CInt(System.Enum.Parse(GetType(StatistikDefinitionen.StatistikSatzarten), tmpReaderSelect.Item("Satzart")))
                                     ' Every column is looked up by name. A column that is renamed
                                     ' or missing in the table raises an exception, so each call
-                                    ' then returns Nothing, not just a partial record.
+                                    ' then fails, not just a partial record.
                                     If Not IsDBNull(tmpReaderSelect.Item("Datenfelder_1")) Then tmpStatistik.Datenfelder_1 = tmpReaderSelect.Item("Datenfelder_1")
                                     If Not IsDBNull(tmpReaderSelect.Item("Datenfelder_2")) Then tmpStatistik.Datenfelder_2 = tmpReaderSelect.Item("Datenfelder_2")
                                     If Not IsDBNull(tmpReaderSelect.Item("Datenfelder_3")) Then tmpStatistik.Datenfelder_3 = tmpReaderSelect.Item("Datenfelder_3")
@@ -311,11 +311,11 @@ Public Class Statistik
                 End With
             End Using
             ' This is the only place a result is assigned. If any exception occurs earlier, the
-            ' empty Catch leaves the return value at Nothing and the error is not passed on.
+            ' Catch passes it on to the caller.
             GetStatistikBySatzart = lstTmpStatistik
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
 
