@@ -412,8 +412,8 @@ Namespace Dorveren.fertigungsauftrag
             Try
                 With Reader
                     ' ANR, MNR, KTXT and ZUST are assigned without a DBNull check. A null in any
-                    ' of them throws, the catch below swallows the error, and the header stays
-                    ' only partly filled. The Load functions ignore the return value.
+                    ' of them throws, and the catch below passes the error on to the Load
+                    ' function, which wraps it. The Load functions ignore the return value.
                     i_Auftragsnummer = .Item("ANR")
                     i_MNR = .Item("MNR")
                     i_KTXT = .Item("KTXT")
@@ -433,7 +433,7 @@ Namespace Dorveren.fertigungsauftrag
                 End With
                 SetPropertiesFromHeaderRow = True
             Catch ex As Exception
-                SetPropertiesFromHeaderRow = False
+                Throw
             End Try
         End Function
 
@@ -458,7 +458,7 @@ Namespace Dorveren.fertigungsauftrag
 
                     _FertigungsSchritte.Arbeitsgänge.Rows.Add(tmp)
                 End With
-                AddArbeitsgang = False
+                AddArbeitsgang = True
             Catch ex As Exception
                 AddArbeitsgang = False
             End Try
