@@ -158,7 +158,7 @@ Public Class FileHelper
     ''' <remarks></remarks>
     Public Shared Function GenMD5Hash(File() As Byte) As String
         Dim tmp As String = ""
-        Dim md5Transform As MD5CryptoServiceProvider = New Security.Cryptography.MD5CryptoServiceProvider()
+        Using md5Transform As MD5CryptoServiceProvider = New Security.Cryptography.MD5CryptoServiceProvider()
 
         Try
             ' A 16-byte MD5 hash becomes "D4-1D-..." from BitConverter; removing the dashes and
@@ -167,6 +167,7 @@ Public Class FileHelper
         Catch ex As Exception
             RaiseEvent ErrorOccurred(New ErrorArgs("FileHelper", "GenMD5Hash(File() as Byte)", ex))
         End Try
+        End Using
 
         Return tmp
     End Function
@@ -200,15 +201,24 @@ Public Class FileHelper
     ''' <remarks></remarks>
     Public Shared Function GenMD5Hash(File As IO.Stream) As String
         Dim tmp As String = ""
-        Dim md5Transform As MD5CryptoServiceProvider = New Security.Cryptography.MD5CryptoServiceProvider()
-        ' The buffer size comes from Length, so the stream must be seekable and positioned at its
+        ' The buffer size comes from Length, so the stream must be seekable; it is read from its
         ' start. CInt throws OverflowException for streams over 2 GB.
-        Dim buffer As Byte() = New Byte(CInt(File.Length) - 1) {}
+        Dim buffer As Byte() = Nothing
 
-        File.Read(buffer, 0, CInt(File.Length))
-        ' The caller's stream is closed here and cannot be used afterwards. The FileInfo overload
-        ' relies on this to release the file handle.
-        File.Close()
+        Try
+            buffer = New Byte(CInt(File.Length) - 1) {}
+            File.Position = 0
+            Dim offset As Integer = 0
+            Dim count As Integer = 1
+            While offset < buffer.Length AndAlso count > 0
+                count = File.Read(buffer, offset, buffer.Length - offset)
+                offset += count
+            End While
+        Finally
+            ' The caller's stream is closed here and cannot be used afterwards. The FileInfo overload
+            ' relies on this to release the file handle.
+            File.Close()
+        End Try
 
         tmp = GenMD5Hash(buffer)
 
@@ -280,9 +290,9 @@ Public Class FileHelper
     ''' <remarks></remarks>
     Public Shared Function FileStreamToByte(ioFileStream As IO.FileStream) As Byte()
         Dim tmpReturn() As Byte = Nothing
-        ' An empty stream gives a zero-length array. Reading starts at the current position, so
-        ' the stream should be at 0.
+        ' An empty stream gives a zero-length array. The stream is read from its start.
         Dim rawData(CInt(ioFileStream.Length) - 1) As Byte
+        ioFileStream.Position = 0
         ioFileStream.Read(rawData, 0, CInt(ioFileStream.Length))
         tmpReturn = rawData
         Return tmpReturn
@@ -299,6 +309,7 @@ Public Class FileHelper
         ' A MemoryStream that was just written to stands at its end. Without rewinding to 0 first,
         ' Read copies nothing and the array stays all zeros.
         Dim rawData(CInt(ioMemoryStream.Length) - 1) As Byte
+        ioMemoryStream.Position = 0
         ioMemoryStream.Read(rawData, 0, CInt(ioMemoryStream.Length))
         tmpReturn = rawData
         Return tmpReturn
