@@ -22,7 +22,7 @@ Public Class PrintHelper
         If Path.ToLower.EndsWith(".pdf") Or Path.ToLower.EndsWith(".doc") Or Path.ToLower.EndsWith(".docx") Then
             Dim TmpDatei As IO.FileInfo = New IO.FileInfo(Path)
 
-            ' A missing file prints nothing, yet the function still returns True.
+            ' A missing file prints nothing, and the function returns False.
             If TmpDatei.Exists Then
 
                 Using PrintProcess As New Process
@@ -37,6 +37,8 @@ Public Class PrintHelper
                     PrintProcess.Dispose()
                 End Using
 
+            Else
+                Return False
             End If
             TmpDatei = Nothing
         Else 'Bilder usw mit VB
@@ -63,9 +65,10 @@ Public Class PrintHelper
         ' Files that are not images fail here, during printing. The image is drawn once at the
         ' top-left corner in its own size on the default printer; HasMorePages is never set, so
         ' exactly one page is printed and larger images are cut off at the page edge.
-        Dim Bild As Drawing.Image = Drawing.Image.FromFile(_Path)
-        Dim Gr As Drawing.Graphics = e.Graphics
-        Gr.DrawImage(Bild, 0, 0)
+        Using Bild As Drawing.Image = Drawing.Image.FromFile(_Path)
+            Dim Gr As Drawing.Graphics = e.Graphics
+            Gr.DrawImage(Bild, 0, 0)
+        End Using
     End Sub
 End Class
 End Namespace
