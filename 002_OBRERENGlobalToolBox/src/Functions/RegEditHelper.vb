@@ -25,15 +25,19 @@ Public Class RegEditHelper
         Try
             ' The value is read without write access first, so write access is only requested when
             ' a change is needed. A missing value reads as Nothing, and CShort turns it into 0.
-            If CShort(My.Computer.Registry.LocalMachine.OpenSubKey("System\CurrentControlSet\Control\Power", False).GetValue("CsEnabled")) <> 0 Then
+            Using tmpReadKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("System\CurrentControlSet\Control\Power", False)
+            If CShort(tmpReadKey.GetValue("CsEnabled")) <> 0 Then
                 ' Opening HKLM for writing needs administrator rights; without them this throws,
                 ' the Catch runs, and the result is False.
-                My.Computer.Registry.LocalMachine.OpenSubKey("System\CurrentControlSet\Control\Power", True).SetValue("CsEnabled", 0)
+                Using tmpWriteKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("System\CurrentControlSet\Control\Power", True)
+                    tmpWriteKey.SetValue("CsEnabled", 0)
+                End Using
             Else
                 ' Exit Function returns False here, so "already disabled" cannot be told apart
                 ' from an error by the return value alone.
                 Exit Function
             End If
+            End Using
         Catch ex As Exception
             ' A missing Power key makes OpenSubKey return Nothing, and the following call then
             ' throws into this Catch.
