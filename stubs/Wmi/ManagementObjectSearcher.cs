@@ -1,5 +1,6 @@
 // Stand-in for System.Management (WMI): ManagementObjectSearcher, ManagementObjectCollection, ManagementObject,
-// PropertyDataCollection, PropertyData; only the members Functions.SerialPortHelper calls. It answers
+// PropertyDataCollection, PropertyData; only the members Functions.SerialPortHelper calls (the searcher and the collection
+// are disposed by Using and hold nothing to release). It answers
 // "Select * from Win32_PnPEntity [where <Property> like '<pattern>']" from Linux sysfs: every serial port under
 // /sys/class/tty that has a device behind it (and, for UARTs, a chip present) is one entity, named
 // "<USB product or driver> (/dev/<port>)", with the hardware ids Windows would give: USB\VID_x&PID_y&REV_z and
@@ -14,7 +15,7 @@ using System.Text.RegularExpressions;
 
 namespace System.Management
 {
-    public class ManagementObjectSearcher
+    public class ManagementObjectSearcher : IDisposable
     {
         private static readonly Regex Wql = new Regex(
             @"^\s*select\s+\*\s+from\s+(\w+)(?:\s+where\s+(\w+)\s+like\s+'((?:[^'\\]|\\.)*)')?\s*$",
@@ -25,6 +26,10 @@ namespace System.Management
         public ManagementObjectSearcher(string queryString)
         {
             _query = queryString;
+        }
+
+        public void Dispose()
+        {
         }
 
         public ManagementObjectCollection Get()
@@ -146,7 +151,7 @@ namespace System.Management
         private static extern void free(IntPtr p);
     }
 
-    public class ManagementObjectCollection : IEnumerable
+    public class ManagementObjectCollection : IEnumerable, IDisposable
     {
         private readonly List<ManagementObject> _items;
 
@@ -163,6 +168,10 @@ namespace System.Management
         public IEnumerator GetEnumerator()
         {
             return _items.GetEnumerator();
+        }
+
+        public void Dispose()
+        {
         }
     }
 

@@ -36,9 +36,9 @@ Public Class SerialPortHelper
         Dim ComPort As String = Nothing
         For Each GeräteName As String In Name
             Dim PortNames As New List(Of String)
-            Dim searcher As New ManagementObjectSearcher("Select * from Win32_PnPEntity where Name like '" & EscapeWql(GeräteName) & "'")
+            Using searcher As New ManagementObjectSearcher("Select * from Win32_PnPEntity where Name like '" & EscapeWql(GeräteName) & "'")
             Try
-                Dim queryCollection As ManagementObjectCollection = searcher.Get()
+                Using queryCollection As ManagementObjectCollection = searcher.Get()
                 If queryCollection.Count = 1 Then ' nur den ersten gefundenen.
 
                     Dim mo As ManagementObject = queryCollection.Cast(Of Object)()(0)
@@ -57,6 +57,7 @@ Public Class SerialPortHelper
                     Return ComPort
                 End If
                 Return ComPort
+                End Using
             Catch ex As Exception
                 ' Any query or parse error ends the whole search; the remaining patterns are not
                 ' tried.
@@ -69,6 +70,7 @@ Public Class SerialPortHelper
                 RaiseEvent ErrorOccurred(ErrorArg)
                 Return ComPort
             End Try
+            End Using
         Next
 
         Dim NotFoundArg As New OBREREN.[Global].ToolBox.ErrorHandling.ErrorArgs("SerialPortHelper", "SearchSerialPort()", _
@@ -86,9 +88,9 @@ Public Class SerialPortHelper
         Dim HardwardId As String = Nothing
 
         Dim PnPIDs As New List(Of String)
-        Dim searcher As New ManagementObjectSearcher("Select * from Win32_PnPEntity where Name like '" & EscapeWql(ComPort) & "'")
+        Using searcher As New ManagementObjectSearcher("Select * from Win32_PnPEntity where Name like '" & EscapeWql(ComPort) & "'")
         Try
-            Dim queryCollection As ManagementObjectCollection = searcher.Get()
+            Using queryCollection As ManagementObjectCollection = searcher.Get()
             ' With several matches, the first one in collection order is used.
             If queryCollection.Count > 0 Then ' nur den ersten gefundenen.
 
@@ -105,6 +107,7 @@ Public Class SerialPortHelper
                                vbNewLine & "Bitte prüfen Sie das System.")
                 RaiseEvent ErrorOccurred(ErrorArg)
             End If
+            End Using
         Catch ex As Exception
             Dim ErrorArg As New OBREREN.[Global].ToolBox.ErrorHandling.ErrorArgs
             With ErrorArg
@@ -114,6 +117,7 @@ Public Class SerialPortHelper
             End With
             RaiseEvent ErrorOccurred(ErrorArg)
         End Try
+        End Using
 
         'WIA\VID_0C27&PID_3BFA&REV_0100  ' Beispiel für die Interne Waage
 
@@ -124,6 +128,7 @@ Public Class SerialPortHelper
 
 #Region "SerialReadHelper"
     Public Class SerialReadHelper
+        Implements IDisposable
 
         Private WithEvents _ComPort As SerialPort
         ''' <summary>
@@ -146,6 +151,15 @@ Public Class SerialPortHelper
         Sub New(ByVal SerialPort As String, ByVal baudRate As Integer, ByVal Parity As Parity, ByVal DataBits As Integer, ByVal StopBits As StopBits)
             _ComPort = New IO.Ports.SerialPort(SerialPort, baudRate, Parity, DataBits, StopBits)
             _ComPort.Open()
+        End Sub
+
+        ''' <summary>
+        ''' Closes and releases the serial port.
+        ''' </summary>
+        Public Sub Dispose() Implements IDisposable.Dispose
+            If _ComPort IsNot Nothing Then
+                _ComPort.Dispose()
+            End If
         End Sub
 
         Private Sub Received() Handles _ComPort.DataReceived
