@@ -155,6 +155,11 @@ Public Class InformationReader
 
     Dim returnCode As Boolean = False
 
+    _dtScreen.Clear()
+    _dtFile.Clear()
+    _dtDrive.Clear()
+    _dtAssembly.Clear()
+
     Try
       _strPCName = My.Computer.Name
       _strOSFullName = My.Computer.Info.OSFullName
@@ -165,7 +170,7 @@ Public Class InformationReader
       _strUserName = My.User.Name
       _bNetworkAvailable = My.Computer.Network.IsAvailable
 
-      If IsNothing(My.Computer.Mouse.ButtonsSwapped) Then
+      If Not SystemInformation.MousePresent Then
         _bMouseButtonSwapped = False
       Else : _bMouseButtonSwapped = My.Computer.Mouse.ButtonsSwapped
       End If
@@ -310,6 +315,8 @@ Public Class InformationReader
   Private Function BuildString() As Boolean
 
     Dim returnCode As Boolean = False
+
+    _Log.Length = 0
 
     Try
       ' RTF header. The 1252 code page declared here is the one used by the hex escapes at the end
@@ -592,15 +599,14 @@ Public Class InformationReader
           Dim Writer As IO.StreamWriter = New IO.StreamWriter(Path)
           Writer.Write(_Log.ToString)
           Writer.Close()
+          FileNfo = New IO.FileInfo(Path)
         End If
       End If
     Catch ex As Exception
-      ' Nothing is returned only when an exception escapes the steps above.
+      ' Nothing is returned when an exception escapes the steps above.
       Return FileNfo
     End Try
-    ' A FileInfo for Path is returned even when FillProperties or BuildString returned False and
-    ' nothing was written.
-    FileNfo = New IO.FileInfo(Path)
+    ' A FileInfo for Path is returned only when the report was written; otherwise Nothing.
     Return FileNfo
   End Function
 
