@@ -162,7 +162,7 @@ Namespace API
                     End If
                     _SQLCon.Close()
                 End Using
-                Return True
+                Return _itblApiID <> -1
             Catch objEx As Exception
                 Dim objErrorArgs As New ErrorArgs
                 With objErrorArgs
@@ -195,7 +195,7 @@ Namespace API
                                 .Add("urlbasepath", SqlDbType.NVarChar).Value = UrlBasePath
                                 .Add("id", SqlDbType.Int).Value = _itblApiID
                             End With
-                            objSqlCmmd.ExecuteNonQuery()
+                            If Not objSqlCmmd.ExecuteNonQuery() = 1 Then Return False
                         End Using
                     End If
                     _SQLCon.Close()
