@@ -337,17 +337,15 @@ Public Class clsGroupSTSAllocation
     Public Function CopyAdvanced() As Integer
         Dim iReturn As Integer = -1
 
-        Dim frmGroupSel As New dlgMachineGroupSelection()
-
-
-
         Dim iGroupID As Integer
-        If frmGroupSel.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            iGroupID = frmGroupSel.GroupID
+        Using frmGroupSel As New dlgMachineGroupSelection()
+            If frmGroupSel.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                iGroupID = frmGroupSel.GroupID
 
-        Else
-            Return iReturn
-        End If
+            Else
+                Return iReturn
+            End If
+        End Using
 
         Using SQLConn As New SqlClient.SqlConnection(AppSettings.NativSettingsObject.GetSettingsBasedKatalogSQLConnection() & ";Application Name='MMShared - clsGroupSTSAllocation'")
             SQLConn.Open()
@@ -602,7 +600,7 @@ Public Class clsGroupSTSAllocationDataRecord
     Public Function Load(ByVal tblGroupSTSAllocationID As Integer, ByVal tool As clsToolLight) As Boolean
         _itblGroupSTSAllocationID = tblGroupSTSAllocationID
         _Tool = tool
-        LoadFromDatabase()
+        Return LoadFromDatabase()
 
     End Function
 
