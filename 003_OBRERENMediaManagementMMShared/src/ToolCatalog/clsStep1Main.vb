@@ -114,14 +114,14 @@ Namespace ToolCatalog
             End If
 
             ' Callers pass Nothing for "no date filter", which becomes Date.MinValue with zero
-            ' ticks. Any other date keeps only rows modified strictly before it.
+            ' ticks. Any other date keeps only rows modified on or after it.
             If ModifiedDate.Ticks <> 0 Then
                 ' The joined query needs the PMC alias, because Modified alone could also match a
                 ' column of the joined table.
                 If Sprache <> "" Then
-                    sSQL &= " AND PMC.Modified < @Modified"
+                    sSQL &= " AND PMC.Modified >= @Modified"
                 Else
-                    sSQL &= " AND Modified < @Modified"
+                    sSQL &= " AND Modified >= @Modified"
                 End If
             End If
 
@@ -160,9 +160,10 @@ Namespace ToolCatalog
         Public Function LoadCollection() As Boolean
             LoadCollection = False
 
-            ' The load result is not checked. After a failed load the table has just been cleared,
-            ' so the collection is built empty and True is still returned.
-            LoadListFromDatabase("", Nothing)
+            ' A failed load returns False without building the collection.
+            If Not LoadListFromDatabase("", Nothing) Then
+                Exit Function
+            End If
             If Not CreateCollection() Then
                 Exit Function
             End If
@@ -173,7 +174,9 @@ Namespace ToolCatalog
         Public Function LoadCollection(ByVal ModifiedSince As Date) As Boolean
             LoadCollection = False
 
-            LoadListFromDatabase("", ModifiedSince)
+            If Not LoadListFromDatabase("", ModifiedSince) Then
+                Exit Function
+            End If
             If Not CreateCollection() Then
                 Exit Function
             End If
@@ -203,7 +206,9 @@ Namespace ToolCatalog
         Public Function LoadCollectionList() As Boolean
             LoadCollectionList = False
 
-            LoadListFromDatabase("", Nothing)
+            If Not LoadListFromDatabase("", Nothing) Then
+                Exit Function
+            End If
             If Not CreateCollectionList() Then
                 Exit Function
             End If
@@ -214,7 +219,9 @@ Namespace ToolCatalog
         Public Function LoadCollectionList(ByVal ModifiedSince As Date) As Boolean
             LoadCollectionList = False
 
-            LoadListFromDatabase("", ModifiedSince)
+            If Not LoadListFromDatabase("", ModifiedSince) Then
+                Exit Function
+            End If
             If Not CreateCollectionList() Then
                 Exit Function
             End If
@@ -251,6 +258,7 @@ Namespace ToolCatalog
 
         Public Overrides Sub Clear()
             ClearMe()
+            _WebListCollection.Clear()
             MyBase.Clear()
         End Sub
 
@@ -328,11 +336,12 @@ Namespace ToolCatalog
                 Next
             Catch ex As Exception
                 RaiseEvent ErrorOccurred(New ErrorArgs("clsStep1Main", "CompressAllFiles", ex, ":/"))
+                Return False
             End Try
 
 
-            ' False is returned only when the ID query fails. An exception inside the loop raises
-            ' ErrorOccurred and still returns True.
+            ' False is returned when the ID query fails or an exception inside the loop raises
+            ' ErrorOccurred.
             Return True
         End Function
     End Class
