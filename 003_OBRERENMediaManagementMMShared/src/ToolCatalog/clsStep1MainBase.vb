@@ -78,9 +78,7 @@ Public Class clsStep1MainBase
         Get
             If IsNothing(_abPicture) Then Return Nothing
             If _abPicture.Length = 0 Then Return Nothing
-            Using ms As New IO.MemoryStream(_abPicture)
-                Return Image.FromStream(ms)
-            End Using
+            Return Image.FromStream(New IO.MemoryStream(_abPicture))
         End Get
         Set(value As Image)
         End Set
