@@ -22,7 +22,7 @@ Namespace ToolCatalog
 
     ''' <summary>
     ''' Load and save failures are reported through this event instead of being thrown. The calling
-    ''' method then returns False, except for CompressAllFiles.
+    ''' method then returns False, CompressAllFiles included.
     ''' </summary>
     Public Event ErrorOccurred(ByVal ErrorArgs As OBREREN.Global.ToolBox.ErrorHandling.ErrorArgs)
 
@@ -209,11 +209,11 @@ Namespace ToolCatalog
 
       'insert the clause, that not all properties have to be revised
       If ModifiedDate.Ticks <> 0 AndAlso Sprache <> "" Then
-        ' Only rows modified strictly before ModifiedDate are kept. DateTime.MinValue has Ticks =
+        ' Only rows modified on or after ModifiedDate are kept. DateTime.MinValue has Ticks =
         ' 0, which means no date filter.
-        Sql &= " AND PCTC.Modified < @Modified"
+        Sql &= " AND PCTC.Modified >= @Modified"
       ElseIf ModifiedDate.Ticks <> 0 Then
-        Sql &= " AND PCTC.Modified < @Modified"
+        Sql &= " AND PCTC.Modified >= @Modified"
       End If
 
       ' All three branches add the same clause: any value other than -1 restricts the query to
@@ -284,9 +284,10 @@ Namespace ToolCatalog
 
       Dim bLoadingOK As Boolean = False
 
-      ' The load result is not checked. After a failed load the table is empty, because ClearMe
-      ' ran first, so an empty collection is built and True is returned.
-      LoadListFromDatabase("", DateTime.MinValue, -1)
+      ' After a failed load the table is empty, because ClearMe ran first, so False is returned.
+      If Not LoadListFromDatabase("", DateTime.MinValue, -1) Then
+        Exit Function
+      End If
 
       If Not CreateCollection() Then
         ' Exit Function returns the default value False.
@@ -303,7 +304,9 @@ Namespace ToolCatalog
 
       Dim bLoadingOK As Boolean = False
 
-      LoadListFromDatabase("", ModifiedSince, -1)
+      If Not LoadListFromDatabase("", ModifiedSince, -1) Then
+        Exit Function
+      End If
 
       If Not CreateCollection() Then
         Exit Function
@@ -319,7 +322,9 @@ Namespace ToolCatalog
 
       Dim bLoadingOK As Boolean = False
 
-      LoadListFromDatabase("", ModifiedSince, fk_tblPCMainCategoryID)
+      If Not LoadListFromDatabase("", ModifiedSince, fk_tblPCMainCategoryID) Then
+        Exit Function
+      End If
 
       If Not CreateCollection() Then
         Exit Function
@@ -336,7 +341,9 @@ Namespace ToolCatalog
 
       Dim bLoadingOK As Boolean = False
 
-      LoadListFromDatabase("", DateTime.MinValue, fk_tblPCMainCategoryID)
+      If Not LoadListFromDatabase("", DateTime.MinValue, fk_tblPCMainCategoryID) Then
+        Exit Function
+      End If
 
       If Not CreateCollection() Then
         Exit Function
@@ -387,7 +394,9 @@ Namespace ToolCatalog
 
       Dim bLoadingOK As Boolean = False
 
-      LoadListFromDatabase("", DateTime.MinValue, -1)
+      If Not LoadListFromDatabase("", DateTime.MinValue, -1) Then
+        Exit Function
+      End If
 
       If Not CreateCollectionList() Then
         Exit Function
@@ -403,7 +412,9 @@ Namespace ToolCatalog
 
       Dim bLoadingOK As Boolean = False
 
-      LoadListFromDatabase("", ModifiedSince, -1)
+      If Not LoadListFromDatabase("", ModifiedSince, -1) Then
+        Exit Function
+      End If
 
       If Not CreateCollectionList() Then
         Exit Function
@@ -419,7 +430,9 @@ Namespace ToolCatalog
 
       Dim bLoadingOK As Boolean = False
 
-      LoadListFromDatabase("", ModifiedSince, fk_tblPCMainCategoryID)
+      If Not LoadListFromDatabase("", ModifiedSince, fk_tblPCMainCategoryID) Then
+        Exit Function
+      End If
 
       If Not CreateCollectionList() Then
         Exit Function
@@ -436,7 +449,9 @@ Namespace ToolCatalog
 
       Dim bLoadingOK As Boolean = False
 
-      LoadListFromDatabase("", DateTime.MinValue, fk_tblPCMainCategoryID)
+      If Not LoadListFromDatabase("", DateTime.MinValue, fk_tblPCMainCategoryID) Then
+        Exit Function
+      End If
 
       If Not CreateCollectionList() Then
         Exit Function
@@ -500,6 +515,7 @@ Namespace ToolCatalog
     Public Overrides Sub Clear()
       ' Own data is cleared before the base class data.
       ClearMe()
+      _WebListCollection.Clear()
       MyBase.Clear()
     End Sub
 
@@ -614,9 +630,10 @@ Namespace ToolCatalog
 
       Catch ex As Exception
         RaiseEvent ErrorOccurred(New OBREREN.Global.ToolBox.ErrorHandling.ErrorArgs("clsStep2Main", "CompressAllFiles", ex, ":/"))
+        Return False
       End Try
-      ' Returns True even after an exception was caught. Only a failure in GetAllIDs returns
-      ' False.
+      ' Reached only when no exception was caught. A failure in GetAllIDs or an exception in the
+      ' loop returns False.
       Return True
     End Function
 
