@@ -181,9 +181,9 @@ Namespace ToolCatalog
                 If IsNothing(_abPicture) = True Then Return Nothing
                 If _abPicture.Length = 0 Then Return Nothing
 
-                Using ms As New System.IO.MemoryStream(_abPicture)
-                    Return Image.FromStream(ms)
-                End Using
+                ' The stream stays open for the lifetime of the image, as GDI+ requires.
+                Dim ms As New System.IO.MemoryStream(_abPicture)
+                Return Image.FromStream(ms)
 
             End Get
             Set(ByVal value As Image)
@@ -560,6 +560,8 @@ Namespace ToolCatalog
             If tblPCToolCategoryID <> -1 Then
                 _Step2MainBase.Load(tblPCToolCategoryID)
             End If
+
+            _DBTranslationBase = New clsDBTranslationBase("tblKategorieTranslation")
 
             If _Step2MainBase.fktblKategorietranslationID <> -1 Then
                 _DBTranslationBase.Load(_Step2MainBase.fktblKategorietranslationID)
