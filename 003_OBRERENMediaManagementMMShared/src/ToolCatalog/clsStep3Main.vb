@@ -214,12 +214,12 @@ Public Class clsStep3Main
         End If
 
         ' Both branches add the same clause, so only ModifiedDate decides. Passing Nothing gives
-        ' Ticks = 0 and no date filter. Otherwise only rows modified strictly before the given
+        ' Ticks = 0 and no date filter. Otherwise only rows modified on or after the given
         ' date are returned.
         If Not (ModifiedDate.Ticks = 0) AndAlso Not Sprache = "" Then 'Änderungsdatum angegeben!
-            strSQL = strSQL + " AND PCTSC.Modified < @Modified"
+            strSQL = strSQL + " AND PCTSC.Modified >= @Modified"
         ElseIf Not (ModifiedDate.Ticks = 0) Then 'Änderungsdatum angegeben!
-            strSQL = strSQL + " AND PCTSC.Modified < @Modified"
+            strSQL = strSQL + " AND PCTSC.Modified >= @Modified"
         End If
 
         ' All three branches add the same clause, so only the ID decides: -1 means no filter. The
@@ -295,9 +295,9 @@ Public Class clsStep3Main
     Public Function LoadCollection() As Boolean
         Dim bolReturn As Boolean = False
 
-        ' The load result is ignored. A failed load leaves the table empty, so an empty collection
-        ' is built and True is still returned. The failure shows only through ErrorOccurred.
-        LoadListFromDatabase("", Nothing, -1, False)
+        ' A failed load is reported through ErrorOccurred and returns False without building the
+        ' collection.
+        If Not LoadListFromDatabase("", Nothing, -1, False) Then Exit Function
 
         If CreateCollection() = False Then
             Exit Function
@@ -311,7 +311,7 @@ Public Class clsStep3Main
     Public Function LoadCollection(ByVal ModifiedSince As Date) As Boolean
         Dim bolReturn As Boolean = False
 
-        LoadListFromDatabase("", ModifiedSince, -1, False)
+        If Not LoadListFromDatabase("", ModifiedSince, -1, False) Then Exit Function
 
         If CreateCollection() = False Then
             Exit Function
@@ -325,7 +325,7 @@ Public Class clsStep3Main
     Public Function LoadCollection(ByVal ModifiedSince As Date, ByVal fk_tblPCToolCategoryID As Integer) As Boolean
         Dim bolReturn As Boolean = False
 
-        LoadListFromDatabase("", ModifiedSince, fk_tblPCToolCategoryID, False)
+        If Not LoadListFromDatabase("", ModifiedSince, fk_tblPCToolCategoryID, False) Then Exit Function
 
         If CreateCollection() = False Then
             Exit Function
@@ -339,7 +339,7 @@ Public Class clsStep3Main
     Public Function LoadCollection(ByVal fk_tblPCToolCategoryID As Integer) As Boolean
         Dim bolReturn As Boolean = False
 
-        LoadListFromDatabase("", Nothing, fk_tblPCToolCategoryID, False)
+        If Not LoadListFromDatabase("", Nothing, fk_tblPCToolCategoryID, False) Then Exit Function
 
         If CreateCollection() = False Then
             Exit Function
@@ -390,7 +390,7 @@ Public Class clsStep3Main
     Public Function LoadCollectionList() As Boolean
         Dim bolReturn As Boolean = False
 
-        LoadListFromDatabase("", Nothing, -1, False)
+        If Not LoadListFromDatabase("", Nothing, -1, False) Then Exit Function
 
         If CreateCollectionList() = False Then
             Exit Function
@@ -404,7 +404,7 @@ Public Class clsStep3Main
     Public Function LoadCollectionList(ByVal ModifiedSince As Date) As Boolean
         Dim bolReturn As Boolean = False
 
-        LoadListFromDatabase("", ModifiedSince, -1, False)
+        If Not LoadListFromDatabase("", ModifiedSince, -1, False) Then Exit Function
 
         If CreateCollectionList() = False Then
             Exit Function
@@ -418,7 +418,7 @@ Public Class clsStep3Main
     Public Function LoadCollectionList(ByVal ModifiedSince As Date, ByVal fk_tblPCMainCategoryID As Integer) As Boolean
         Dim bolReturn As Boolean = False
 
-        LoadListFromDatabase("", ModifiedSince, fk_tblPCMainCategoryID, False)
+        If Not LoadListFromDatabase("", ModifiedSince, fk_tblPCMainCategoryID, False) Then Exit Function
 
         If CreateCollectionList() = False Then
             Exit Function
@@ -432,7 +432,7 @@ Public Class clsStep3Main
     Public Function LoadCollectionList(ByVal fk_tblPCMainCategoryID As Integer) As Boolean
         Dim bolReturn As Boolean = False
 
-        LoadListFromDatabase("", Nothing, fk_tblPCMainCategoryID, False)
+        If Not LoadListFromDatabase("", Nothing, fk_tblPCMainCategoryID, False) Then Exit Function
 
         If CreateCollectionList() = False Then
             Exit Function
@@ -493,6 +493,7 @@ Public Class clsStep3Main
     ''' </summary>
     Public Overrides Sub Clear()
         ClearMe()
+        _WebListCollection.Clear()
         MyBase.Clear()
     End Sub
 
@@ -551,8 +552,8 @@ Public Class clsStep3Main
     ''' </summary>
     Public Function CompressAllFiles() As Boolean
         Try
-            ' False comes back only when the ID query fails. An exception inside the loop stops
-            ' the remaining rows, is reported through ErrorOccurred, and True is still returned.
+            ' False comes back when the ID query fails. An exception inside the loop stops
+            ' the remaining rows, is reported through ErrorOccurred, and False is returned.
             If Not GetAllIDs() Then Return False
 
             For Each row As DataRow In tblIDs.Rows
@@ -587,9 +588,10 @@ Public Class clsStep3Main
 
             Next
         Catch ex As Exception
-            ' The loop is stopped, but the method still falls through to return True.
+            ' The loop is stopped and the method returns False.
             Dim errarg As New ErrorArgs("clsStep3Main", "CompressAllFiles", ex, ":/")
             RaiseEvent ErrorOccurred(errarg)
+            Return False
         End Try
 
 
