@@ -93,9 +93,8 @@ Namespace ToolCatalog
                     If _abPicture.Length = 0 Then
                         Return Nothing
                     Else
-                        Using ms As MemoryStream = New MemoryStream(_abPicture)
-                            Return Image.FromStream(ms)
-                        End Using
+                        Dim ms As MemoryStream = New MemoryStream(_abPicture)
+                        Return Image.FromStream(ms)
                     End If
                 End If
             End Get
@@ -415,7 +414,7 @@ Namespace ToolCatalog
                             .Parameters.Add("DIMID", SqlDbType.Int).Value = _ifk_tblDimensioningID
                             ' After ClearMe the picture is a zero-length array. That is stored as
                             ' empty binary, not NULL.
-                            .Parameters.Add("Picture", SqlDbType.VarBinary).Value = _abPicture
+                            .Parameters.Add("Picture", SqlDbType.VarBinary).Value = If(CObj(_abPicture), DBNull.Value)
                         End With
                         cmd.ExecuteNonQuery()
                     End Using
@@ -501,13 +500,15 @@ Namespace ToolCatalog
 
 
         ''' <summary>
-        ''' Same sequence as the constructor, reusing the existing wrapped instances.
+        ''' Same sequence as the constructor, reusing the existing main record instance.
         ''' </summary>
         Public Sub Load(tblPCToolSubCategoryID As Integer)
 
             If tblPCToolSubCategoryID <> -1 Then
                 _Step3MainBase.Load(tblPCToolSubCategoryID)
             End If
+
+            _DBTranslationBase = New clsDBTranslationBase("tblKategorieTranslation")
 
             If _Step3MainBase.fktblKategorietranslationID <> -1 Then
                 _DBTranslationBase.Load(_Step3MainBase.fktblKategorietranslationID)

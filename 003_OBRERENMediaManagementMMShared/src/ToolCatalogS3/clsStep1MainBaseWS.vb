@@ -35,6 +35,7 @@ Public Class clsStep1MainBaseWS
     ''' </summary>
     Public Sub Load(ByVal tblPCMainCategoryID As Integer)
         If tblPCMainCategoryID <> -1 Then _Step1MainBase.Load(tblPCMainCategoryID)
+        _DBTranslationBase = New clsDBTranslationBase("tblKategorieTranslation")
         If _Step1MainBase.fktblKategorietranslationID <> -1 Then _DBTranslationBase.Load(_Step1MainBase.fktblKategorietranslationID)
     End Sub
 

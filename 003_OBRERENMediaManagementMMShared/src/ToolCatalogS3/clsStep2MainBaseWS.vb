@@ -26,6 +26,7 @@ Public Class clsStep2MainBaseWS
 
     Public Sub Load(tblPCToolSubCategoryID As Integer)
         If Not tblPCToolSubCategoryID = -1 Then _Step3MainBase.Load(tblPCToolSubCategoryID)
+        _DBTranslationBase = New clsDBTranslationBase("tblKategorieTranslation")
         If Not _Step3MainBase.fktblKategorietranslationID = -1 Then _DBTranslationBase.Load(_Step3MainBase.fktblKategorietranslationID)
     End Sub
 

@@ -44,11 +44,16 @@ Public Class clsStep3MainBaseWS
 
 
     ''' <summary>
-    ''' Same steps as the constructor. A key of -1 skips the load, so on reuse that slot keeps
-    ''' whatever an earlier Load put there.
+    ''' Same steps as the constructor. The translation objects are re-created first, so a key of
+    ''' -1 leaves that slot empty instead of keeping what an earlier Load put there.
     ''' </summary>
     Sub Load(tblPCStep4STSID As Integer)
         _Step3MainBase.Load(tblPCStep4STSID)
+
+        _DBTranslationDocument = New clsDBTranslationBase("tblDocumentTranslation")
+        _DBTranslationDocument2 = New clsDBTranslationBase("tblDocumentTranslation")
+        _DBTranslationComment = New clsDBTranslationBase("tblCommentTranslation")
+        _DBTranslationComment2 = New clsDBTranslationBase("tblCommentTranslation")
 
         With _Step3MainBase
             If Not .fk_tblCommentTranslationID = -1 Then
