@@ -156,9 +156,7 @@ Namespace ToolCatalog
                 ElseIf Me._abPicture.Length = 0 Then
                     Return Nothing
                 Else
-                    Using S As New MemoryStream(Me._abPicture)
-                        Return Image.FromStream(S)
-                    End Using
+                    Return Image.FromStream(New MemoryStream(Me._abPicture))
                 End If
             End Get
         End Property
