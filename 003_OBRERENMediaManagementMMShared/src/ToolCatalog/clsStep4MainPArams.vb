@@ -134,9 +134,9 @@ Public Class clsStep4MainPArams
             If IsNothing(_abPicture) Then Return Nothing
             If _abPicture.Length = 0 Then Return Nothing
 
-            Using ms = New IO.MemoryStream(_abPicture)
-                Return Image.FromStream(ms)
-            End Using
+            ' The stream stays open for the lifetime of the returned image, as GDI+ requires.
+            Dim ms As New IO.MemoryStream(_abPicture)
+            Return Image.FromStream(ms)
         End Get
     End Property
 
