@@ -99,7 +99,7 @@ Namespace ToolCatalog
             LoadListFromDatabase = False
 
             'Bereits bestehende Liste löschen
-            ClearMe()
+            _tblPCStep5.Rows.Clear()
 
             _strSprache = Sprache
             ' Only the one fourth-level entry asked for is read, and only if its dimensioning is
@@ -136,11 +136,11 @@ Namespace ToolCatalog
             End If
 
             ' A Date passed as Nothing has zero ticks, so the filter is only added when a real
-            ' date is given. It keeps entries modified strictly before that date.
+            ' date is given. It keeps entries modified on or after that date.
             If (Not ModifiedDate.Ticks = Nothing) AndAlso Sprache <> "" Then
-                SQL += " AND s4.Modified < @Modified"
+                SQL += " AND s4.Modified >= @Modified"
             ElseIf Not ModifiedDate.Ticks = Nothing Then
-                SQL += " AND s4.Modified < @Modified"
+                SQL += " AND s4.Modified >= @Modified"
             End If
 
 
@@ -198,13 +198,14 @@ Namespace ToolCatalog
         ''' </summary>
         Public Function LoadCollection(ModifiedSince As Date, tblPCStep4STSID As Integer) As Boolean
             LoadCollection = False
+            _WebCollection.Clear()
 
             ' Step4 is only constructed here and is passed on without being loaded.
             Dim Step4 As New clsStep4Main(_SchemaType)
             With Step4
                 'Daten aus Datenbank laden
-                LoadListFromDatabase("", ModifiedSince, tblPCStep4STSID)
-                RemoveNotLinked()
+                If LoadListFromDatabase("", ModifiedSince, tblPCStep4STSID) = False Then Exit Function
+                If RemoveNotLinked() = False Then Exit Function
 
                 If CreateCollection(Step4) = False Then Exit Function
             End With
@@ -218,12 +219,13 @@ Namespace ToolCatalog
         ''' </summary>
         Public Function LoadCollection(tblPCStep4STSID As Integer) As Boolean
             LoadCollection = False
+            _WebCollection.Clear()
 
             Dim Step4 As New clsStep4Main(_SchemaType)
             With Step4
                 'Daten aus Datenbank laden
-                LoadListFromDatabase("", Nothing, tblPCStep4STSID)
-                RemoveNotLinked()
+                If LoadListFromDatabase("", Nothing, tblPCStep4STSID) = False Then Exit Function
+                If RemoveNotLinked() = False Then Exit Function
 
                 If CreateCollection(Step4) = False Then Exit Function
             End With
@@ -236,6 +238,7 @@ Namespace ToolCatalog
         ''' </summary>
         Public Function LoadCollection(ModifiedSince As Date) As Boolean
             LoadCollection = False
+            _WebCollection.Clear()
 
             Dim Step4 As New clsStep4Main(_SchemaType)
             With Step4
@@ -244,6 +247,7 @@ Namespace ToolCatalog
                 For Each Row As dsPropertyCatalog.PCStep4STSRow In .tblPCStep4STS.Rows
                     LoadListFromDatabase("", ModifiedSince, Row.tblPCStep4STSID)
                     RemoveNotLinked()
+                    Step4.Load(Row.tblPCStep4STSID)
                     If CreateCollection(Step4) = False Then Exit Function
                 Next
             End With
@@ -257,6 +261,7 @@ Namespace ToolCatalog
         ''' </summary>
         Public Function LoadCollection() As Boolean
             LoadCollection = False
+            _WebCollection.Clear()
 
             Dim Step4 As New clsStep4Main(_SchemaType)
             With Step4
@@ -281,10 +286,6 @@ Namespace ToolCatalog
         ''' </summary>
         Private Function CreateCollection(Step4 As clsStep4Main) As Boolean
             CreateCollection = False
-
-            ' This is cleared on every call, so when the loops call it once per fourth-level
-            ' entry, only the result of the last entry remains afterwards.
-            _WebCollection.Clear()
 
             Try
 
@@ -313,6 +314,7 @@ Namespace ToolCatalog
         ''' </summary>
         Public Function LoadCollectionList(ModifiedSince As Date, tblPCStep4STSID As Integer) As Boolean
             LoadCollectionList = False
+            _WebListCollection.Clear()
 
             Dim Step4 As New clsStep4Main(_SchemaType)
             With Step4
@@ -331,6 +333,7 @@ Namespace ToolCatalog
         ''' </summary>
         Public Function LoadCollectionList(tblPCStep4STSID As Integer) As Boolean
             LoadCollectionList = False
+            _WebListCollection.Clear()
 
             Dim Step4 As New clsStep4Main(_SchemaType)
             With Step4
@@ -350,6 +353,7 @@ Namespace ToolCatalog
         ''' </summary>
         Public Function LoadCollectionList(ModifiedSince As Date) As Boolean
             LoadCollectionList = False
+            _WebListCollection.Clear()
 
             Dim Step4 As New clsStep4Main(_SchemaType)
             With Step4
@@ -371,6 +375,7 @@ Namespace ToolCatalog
         ''' </summary>
         Public Function LoadCollectionList() As Boolean
             LoadCollectionList = False
+            _WebListCollection.Clear()
 
             Dim Step4 As New clsStep4Main(_SchemaType)
             With Step4
@@ -394,15 +399,14 @@ Namespace ToolCatalog
         Private Function CreateCollectionList(Step4 As clsStep4Main) As Boolean
             CreateCollectionList = False
 
-            ' This is cleared on every call, so in the loops over all fourth-level entries only
-            ' the tools of the last entry remain afterwards.
-            _WebListCollection.Clear()
+            ' The callers clear this once before loading, so in the loops over all fourth-level
+            ' entries the tools of every entry remain afterwards.
 
             Try
 
                 For Each Row As DataRow In tblDocument.Rows
                     ' Each tool is keyed by its KTXT text and carries only its document ID.
-                    _WebListCollection.Add(CStr(Row.Item("KTXT")),
+                    If Not _WebListCollection.ContainsKey(CStr(Row.Item("KTXT"))) Then _WebListCollection.Add(CStr(Row.Item("KTXT")),
                                       New clsToolLight(CInt(Row.Item("tblDocumentID"))))
                 Next
 
@@ -464,6 +468,7 @@ Namespace ToolCatalog
         Public Sub Clear()
             'Liste leeren
             ClearMe()
+            _WebListCollection.Clear()
         End Sub
 
         ''' <summary>
