@@ -108,6 +108,7 @@ Public Class clsToolCatalog
 
                 SQLConnection.Close()
             End Using
+            Return True
 
         Catch ex As Exception
             Dim ErrorInfo As New Global.OBREREN.Global.ToolBox.ErrorHandling.ErrorArgs
