@@ -92,6 +92,7 @@ Public Class clsToolCatalogWS
     ''' Passes level errors on unchanged to this object's ErrorOccurred.
     ''' </summary>
     Private Sub ErrorOccured(ErrorArgs As Global.OBREREN.Global.ToolBox.ErrorHandling.ErrorArgs) Handles _Step1.ErrorOccurred,
+        _Step2.ErrorOccurred,
         _Step3.ErrorOccurred,
         _Step4.ErrorOccurred,
         _Step5.ErrorOccurred
