@@ -34,12 +34,17 @@ Namespace ToolCatalog
         End Sub
 
         ''' <summary>
-        ''' Reuses the existing translation objects. A translation whose id is -1 keeps whatever an
-        ''' earlier Load put into it.
+        ''' Re-creates the translation objects, so a translation whose id is -1 stays empty instead
+        ''' of keeping what an earlier Load put into it.
         ''' </summary>
         Public Sub Load(ByVal tblPCStep4STSID As Integer)
 
             _Step4MainBase.Load(tblPCStep4STSID)
+
+            _DBTranslationDocument = New clsDBTranslationBase("tblDocumentTranslation")
+            _DBTranslationDocument2 = New clsDBTranslationBase("tblDocumentTranslation")
+            _DBTranslationComment = New clsDBTranslationBase("tblCommentTranslation")
+            _DBTranslationComment2 = New clsDBTranslationBase("tblCommentTranslation")
 
             With _Step4MainBase
                 If .fk_tblCommentTranslationID <> -1 Then _DBTranslationComment.Load(.fk_tblCommentTranslationID)
@@ -212,11 +217,11 @@ Namespace ToolCatalog
             End If
 
             ' A Date passed as Nothing equals DateTime.MinValue, which means no date filter. Any
-            ' other date keeps only entries modified strictly before it, whatever the language.
+            ' other date keeps only entries modified at or after it, whatever the language.
             If ModifiedDate <> Nothing AndAlso Sprache <> "" Then
-                Sql &= " AND s4.Modified < @Modified"
+                Sql &= " AND s4.Modified >= @Modified"
             ElseIf ModifiedDate <> Nothing Then
-                Sql &= " AND s4.Modified < @Modified"
+                Sql &= " AND s4.Modified >= @Modified"
             End If
             ' The subcategory clause is added whenever the id is not -1, with or without a date or
             ' language.
@@ -269,9 +274,9 @@ Namespace ToolCatalog
 
         Public Function LoadCollection() As Boolean
             Dim bReturn = False
-            ' The results of the load and of RemoveNotLinked are ignored. The return value
-            ' reflects only whether the collection was built.
-            LoadListFromDatabase("", Nothing, -1)
+            ' The result of RemoveNotLinked is ignored. The return value reflects whether the
+            ' load succeeded and the collection was built.
+            If Not LoadListFromDatabase("", Nothing, -1) Then Return bReturn
             RemoveNotLinked()
             If Not CreateCollection() Then
             Else
@@ -281,7 +286,7 @@ Namespace ToolCatalog
         End Function
         Public Function LoadCollection(ByVal ModifiedSince As Date) As Boolean
             Dim bReturn = False
-            LoadListFromDatabase("", ModifiedSince, -1)
+            If Not LoadListFromDatabase("", ModifiedSince, -1) Then Return bReturn
             RemoveNotLinked()
             If Not CreateCollection() Then
             Else
@@ -292,7 +297,7 @@ Namespace ToolCatalog
 
         Public Function LoadCollection(ByVal ModifiedSince As Date, ByVal fk_PCToolSubCategoryID As Integer) As Boolean
             Dim bReturn = False
-            LoadListFromDatabase("", ModifiedSince, fk_PCToolSubCategoryID)
+            If Not LoadListFromDatabase("", ModifiedSince, fk_PCToolSubCategoryID) Then Return bReturn
             RemoveNotLinked()
             If Not CreateCollection() Then
             Else
@@ -303,7 +308,7 @@ Namespace ToolCatalog
 
         Public Function LoadCollection(ByVal fk_PCToolSubCategoryID As Integer) As Boolean
             Dim bReturn = False
-            LoadListFromDatabase("", Nothing, fk_PCToolSubCategoryID)
+            If Not LoadListFromDatabase("", Nothing, fk_PCToolSubCategoryID) Then Return bReturn
             RemoveNotLinked()
             If Not CreateCollection() Then
             Else
@@ -335,7 +340,7 @@ Namespace ToolCatalog
 
         Public Function LoadCollectionList() As Boolean
             Dim bReturn = False
-            LoadListFromDatabase("", Nothing, -1)
+            If Not LoadListFromDatabase("", Nothing, -1) Then Return bReturn
             RemoveNotLinked()
             If Not CreateCollectionList() Then
             Else
@@ -345,7 +350,7 @@ Namespace ToolCatalog
         End Function
         Public Function LoadCollectionList(ByVal ModifiedSince As Date) As Boolean
             Dim bReturn = False
-            LoadListFromDatabase("", ModifiedSince, -1)
+            If Not LoadListFromDatabase("", ModifiedSince, -1) Then Return bReturn
             RemoveNotLinked()
             If Not CreateCollectionList() Then
             Else
@@ -356,7 +361,7 @@ Namespace ToolCatalog
 
         Public Function LoadCollectionList(ByVal ModifiedSince As Date, ByVal fk_PCToolSubCategoryID As Integer) As Boolean
             Dim bReturn = False
-            LoadListFromDatabase("", ModifiedSince, fk_PCToolSubCategoryID)
+            If Not LoadListFromDatabase("", ModifiedSince, fk_PCToolSubCategoryID) Then Return bReturn
             RemoveNotLinked()
             If Not CreateCollectionList() Then
             Else
@@ -367,7 +372,7 @@ Namespace ToolCatalog
 
         Public Function LoadCollectionList(ByVal fk_PCToolSubCategoryID As Integer) As Boolean
             Dim bReturn = False
-            LoadListFromDatabase("", Nothing, fk_PCToolSubCategoryID)
+            If Not LoadListFromDatabase("", Nothing, fk_PCToolSubCategoryID) Then Return bReturn
             RemoveNotLinked()
             If Not CreateCollectionList() Then
             Else
@@ -413,7 +418,10 @@ Namespace ToolCatalog
 
                 Dim _toolList As New clsToolList(ListTyp.Default, DocumentReturnSelection.Drawing, Nothing)
 
-                If Not _toolList.Load Then Exit Function
+                If Not _toolList.Load Then
+                    RaiseEvent ErrorOccurred(New OBREREN.Global.ToolBox.ErrorHandling.ErrorArgs("clsStep4Main", "RemoveNotLinked", "Die Werkzeugliste konnte nicht geladen werden."))
+                    Exit Function
+                End If
 
                 For Each row As DataRow In _tblPCStep4STS.Rows
                     blFound = False
@@ -520,10 +528,12 @@ Namespace ToolCatalog
         ''' base data ends up holding the last entry processed.
         ''' </summary>
         Public Function CompressAllFiles() As Boolean
+            Dim blAllOk = True
 
             Try
-                ' Returns False only when the id list cannot be read. A later error is reported
-                ' through ErrorOccurred, and the function still returns True.
+                ' Returns False when the id list cannot be read. A later error is reported
+                ' through ErrorOccurred, the remaining entries are still processed, and the
+                ' function returns False.
                 If Not GetAllIDs() Then Return False
 
                 For Each row As DataRow In tblIDs.Rows
@@ -538,20 +548,25 @@ Namespace ToolCatalog
                         If IsNothing(abPicture) OrElse abPicture.Length < 1 Then
                             Continue For
                         Else
-                            Dim ms As IO.MemoryStream
-                            ' ImageConverter decodes the stored bytes in whatever format they were
-                            ' saved in.
-                            Using bmp As System.Drawing.Bitmap = (New System.Drawing.ImageConverter).ConvertFrom(abPicture)
-                                ms = New IO.MemoryStream
-                                bmp.Save(ms, System.Drawing.Imaging.ImageFormat.Png)
-                            End Using
+                            Try
+                                Dim ms As IO.MemoryStream
+                                ' ImageConverter decodes the stored bytes in whatever format they were
+                                ' saved in.
+                                Using bmp As System.Drawing.Bitmap = (New System.Drawing.ImageConverter).ConvertFrom(abPicture)
+                                    ms = New IO.MemoryStream
+                                    bmp.Save(ms, System.Drawing.Imaging.ImageFormat.Png)
+                                End Using
 
-                            ' The picture is replaced by its PNG encoding and saved, even if the
-                            ' new encoding is larger.
-                            abPicture = ms.ToArray
-                            Save(False)
-                            ms.Close()
-                            ms.Dispose()
+                                ' The picture is replaced by its PNG encoding and saved, even if the
+                                ' new encoding is larger.
+                                abPicture = ms.ToArray
+                                Save(False)
+                                ms.Close()
+                                ms.Dispose()
+                            Catch exItem As Exception
+                                blAllOk = False
+                                RaiseEvent ErrorOccurred(New OBREREN.Global.ToolBox.ErrorHandling.ErrorArgs("clsStep4Main", "CompressAllFiles", exItem, "Hoppla, da ging was schief!"))
+                            End Try
                         End If
                     End If
 
@@ -560,9 +575,10 @@ Namespace ToolCatalog
             Catch ex As Exception
                 Dim errArgs As New OBREREN.Global.ToolBox.ErrorHandling.ErrorArgs("clsStep4Main", "CompressAllFiles", ex, "Hoppla, da ging was schief!")
                 RaiseEvent ErrorOccurred(errArgs)
+                blAllOk = False
             End Try
 
-            Return True
+            Return blAllOk
         End Function
 
 #End Region
