@@ -96,9 +96,9 @@ Namespace ToolCatalogS3
 			If ModifiedDate.Ticks <> 0 Then
 				' The joined query names the table S3Step1, so the column must be qualified there.
 				If Sprache <> "" Then
-					strSQL &= " AND S3Step1.Modified < @Modified"
+					strSQL &= " AND S3Step1.Modified >= @Modified"
 				Else
-					strSQL &= " AND Modified < @Modified"
+					strSQL &= " AND Modified >= @Modified"
 				End If
 			End If
 
@@ -140,7 +140,7 @@ Namespace ToolCatalogS3
 			Dim results As Boolean = False
 			' An empty language means the keys come from the untranslated Name column of
 			' tblPCS3Step1.
-			LoadListFromDatabase("", Date.MinValue)
+			If Not LoadListFromDatabase("", Date.MinValue) Then Exit Function
 			If CreateCollection() = False Then
 				Exit Function
 			End If
@@ -151,7 +151,7 @@ Namespace ToolCatalogS3
 
 		Function LoadCollection(ByVal ModifiedSince As Date) As Boolean
 			Dim results As Boolean = False
-			LoadListFromDatabase("", ModifiedSince)
+			If Not LoadListFromDatabase("", ModifiedSince) Then Exit Function
 			If CreateCollection() = False Then
 				Exit Function
 			End If
@@ -184,7 +184,7 @@ Namespace ToolCatalogS3
 
 		Function LoadCollectionList() As Boolean
 			Dim results As Boolean = False
-			LoadListFromDatabase("", Date.MinValue)
+			If Not LoadListFromDatabase("", Date.MinValue) Then Exit Function
 			If CreateCollectionList() = False Then
 				Exit Function
 			End If
@@ -195,7 +195,7 @@ Namespace ToolCatalogS3
 
 		Function LoadCollectionList(ByVal ModifiedSince As Date) As Boolean
 			Dim results As Boolean = False
-			LoadListFromDatabase("", ModifiedSince)
+			If Not LoadListFromDatabase("", ModifiedSince) Then Exit Function
 			If CreateCollectionList() = False Then
 				Exit Function
 			End If
@@ -238,6 +238,7 @@ Namespace ToolCatalogS3
 		''' </summary>
 		Public Overrides Sub Clear()
 			ClearMe()
+			_WebListCollection.Clear()
 			MyBase.Clear()
 		End Sub
 
