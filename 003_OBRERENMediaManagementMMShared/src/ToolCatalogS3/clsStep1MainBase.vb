@@ -118,9 +118,9 @@ Public Class clsStep1MainBase
             If _abPicture.Length = 0 Then
                 Return Nothing
             End If
-            Using mstream As New MemoryStream(_abPicture)
-                Return Image.FromStream(mstream)
-            End Using
+            ' The stream stays open for the lifetime of the returned image.
+            Dim mstream As New MemoryStream(_abPicture)
+            Return Image.FromStream(mstream)
         End Get
         Set(value As Image)
             'Wird seperat über das Byte array bearbeitet
