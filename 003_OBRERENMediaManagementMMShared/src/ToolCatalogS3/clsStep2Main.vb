@@ -113,11 +113,11 @@ Namespace ToolCatalogS3
 					 "INNER JOIN tblDimensioning As Dim On S3Step2.fk_tblDimensioningID=Dim.tblDimensioningID INNER JOIN tblPCS3Step1 As S3Step1 On S3Step1.tblPCS3Step1ID=S3Step2.fk_tblPCS3Step1ID  WHERE S3Step1.SchemaType=@SchemaType "
 
 			' Nothing stands for Date's default value, which means no date filter. Only rows
-			' modified strictly before the given date are kept.
+			' modified on or after the given date are kept.
 			If ModifiedDate <> Nothing AndAlso Sprache <> "" Then
-				strSQL += " And S3Step2.Modified < @Modified"
+				strSQL += " And S3Step2.Modified >= @Modified"
 			ElseIf ModifiedDate <> Nothing Then
-				strSQL += " And S3Step2.Modified < @Modified"
+				strSQL += " And S3Step2.Modified >= @Modified"
 			End If
 			' -1 means no parent filter.
 			If ModifiedDate <> Nothing AndAlso Sprache <> "" AndAlso fk_tblPCS3Step1ID <> -1 Then
@@ -160,30 +160,30 @@ Namespace ToolCatalogS3
 		End Function
 		Public Function LoadCollection() As Boolean
 			Dim OK As Boolean = False
-			' The load result is ignored. A failed load leaves the table empty, so this returns
-			' True with an empty collection unless CreateCollection itself fails.
-			LoadListFromDatabase("", Nothing, -1)
+			' A failed load is reported through ErrorOccurred and returns False without building the
+			' collection.
+			If Not LoadListFromDatabase("", Nothing, -1) Then Exit Function
 			If Not CreateCollection() Then Exit Function
 			OK = True
 			Return OK
 		End Function
 		Public Function LoadCollection(ByVal ModifiedSince As Date) As Boolean
 			Dim OK As Boolean = False
-			LoadListFromDatabase("", ModifiedSince, -1)
+			If Not LoadListFromDatabase("", ModifiedSince, -1) Then Exit Function
 			If Not CreateCollection() Then Exit Function
 			OK = True
 			Return OK
 		End Function
 		Public Function LoadCollection(ByVal ModifiedSince As Date, ByVal fk_tblPCS3Step1ID As Integer) As Boolean
 			Dim OK As Boolean = False
-			LoadListFromDatabase("", ModifiedSince, fk_tblPCS3Step1ID, False)
+			If Not LoadListFromDatabase("", ModifiedSince, fk_tblPCS3Step1ID, False) Then Exit Function
 			If Not CreateCollection() Then Exit Function
 			OK = True
 			Return OK
 		End Function
 		Public Function LoadCollection(ByVal fk_tblPCS3Step1ID As Integer) As Boolean
 			Dim OK As Boolean = False
-			LoadListFromDatabase("", Nothing, fk_tblPCS3Step1ID, False)
+			If Not LoadListFromDatabase("", Nothing, fk_tblPCS3Step1ID, False) Then Exit Function
 			If Not CreateCollection() Then Exit Function
 			OK = True
 			Return OK
@@ -211,28 +211,28 @@ Namespace ToolCatalogS3
 		End Function
 		Public Function LoadCollectionList() As Boolean
 			Dim OK As Boolean = False
-			LoadListFromDatabase("", Nothing, -1)
+			If Not LoadListFromDatabase("", Nothing, -1) Then Exit Function
 			If Not CreateCollectionList() Then Exit Function
 			OK = True
 			Return OK
 		End Function
 		Public Function LoadCollectionList(ByVal ModifiedSince As Date) As Boolean
 			Dim OK As Boolean = False
-			LoadListFromDatabase("", ModifiedSince, -1)
+			If Not LoadListFromDatabase("", ModifiedSince, -1) Then Exit Function
 			If Not CreateCollectionList() Then Exit Function
 			OK = True
 			Return OK
 		End Function
 		Public Function LoadCollectionList(ByVal ModifiedSince As Date, ByVal fk_tblPCS3Step1ID As Integer) As Boolean
 			Dim OK As Boolean = False
-			LoadListFromDatabase("", ModifiedSince, fk_tblPCS3Step1ID, False)
+			If Not LoadListFromDatabase("", ModifiedSince, fk_tblPCS3Step1ID, False) Then Exit Function
 			If Not CreateCollectionList() Then Exit Function
 			OK = True
 			Return OK
 		End Function
 		Public Function LoadCollectionList(ByVal fk_tblPCS3Step1ID As Integer) As Boolean
 			Dim OK As Boolean = False
-			LoadListFromDatabase("", Nothing, fk_tblPCS3Step1ID, False)
+			If Not LoadListFromDatabase("", Nothing, fk_tblPCS3Step1ID, False) Then Exit Function
 			If Not CreateCollectionList() Then Exit Function
 			OK = True
 			Return OK
@@ -274,11 +274,12 @@ Namespace ToolCatalogS3
 #Region "Clear"
 		Public Overrides Sub Clear()
 			ClearMe()
+			_WebListCollection.Clear()
 			MyBase.Clear()
 		End Sub
 		''' <summary>
-		''' _WebListCollection is not cleared here. It is cleared only when CreateCollectionList
-		''' runs again.
+		''' _WebListCollection is not cleared here. It is cleared by Clear and when
+		''' CreateCollectionList runs again.
 		''' </summary>
 		Private Sub ClearMe()
 			_WebCollection.Clear()
