@@ -85,9 +85,9 @@ Public Class clsStep2MainBase
         Get
             If IsNothing(_abPicture) = True Then Return Nothing
             If _abPicture.Length = 0 Then Return Nothing
-            Using oStream As New IO.MemoryStream(_abPicture)
-                Return Drawing.Image.FromStream(oStream)
-            End Using
+            ' The stream must stay open for the lifetime of the returned Image.
+            Dim oStream As New IO.MemoryStream(_abPicture)
+            Return Drawing.Image.FromStream(oStream)
         End Get
     End Property
 
@@ -376,7 +376,7 @@ Auto:
                         .Parameters.Add("KTID", SqlDbType.Int).Value = _ifktblKategorietranslationID
                         .Parameters.Add("PCS3S1ID", SqlDbType.Int).Value = _ifk_tblPCS3Step1ID
                         .Parameters.Add("DIMID", SqlDbType.Int).Value = _ifk_tblDimensioningID
-                        .Parameters.Add("Picture", SqlDbType.VarBinary).Value = _abPicture
+                        .Parameters.Add("Picture", SqlDbType.VarBinary).Value = If(CObj(_abPicture), DBNull.Value)
                     End With
                     oCommand.ExecuteNonQuery()
                 End Using
