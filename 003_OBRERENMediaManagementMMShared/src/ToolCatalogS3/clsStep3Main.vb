@@ -140,24 +140,20 @@ Namespace ToolCatalogS3
 
 
             ' This branch replaces whichever command was built above, so ForBasisDaten has no
-            ' effect once a language is given. The text holds two SELECT statements sent as one
-            ' batch.
+            ' effect once a language is given. The text holds one SELECT statement that also
+            ' returns the translated names.
             If Sprache <> "" Then
                 Dim strSpalte As String = "[" & Sprache.Replace("]", "]]") & "]"
                 ' The language is used as a column name, so it is bracket-quoted and every closing
                 ' bracket is doubled. For example, "de]x" becomes "[de]]x]", and the bracket
                 ' inside the name cannot end the identifier.
-                strCommand = " Select step3.*,step2.fk_tblDimensioningID from tblPCS3Step3 As step3 " & _
-                " INNER JOIN tblPCS3Step2 As step2 On step3.fk_tblPCS3Step2ID=step2.tblPCS3Step2ID " & _
-                " INNER JOIN tblPCS3Step1 As step1 On step1.tblPCS3Step1ID=step2.fk_tblPCS3Step1ID WHERE step1.SchemaType=@SchemaType " & _
-                 " And step2.fk_tblDimensioningID In (Select Distinct fk_tblDimensioningID from tblDocument)" & _
-                " Select step3.*,step2.fk_tblDimensioningID, DOC1." & strSpalte & " As Name1, DOC2." & strSpalte & " As Name3, COM1." & strSpalte & " As Name2, COM2." & strSpalte & " As Name4" & _
+                strCommand = " Select step3.*,step2.fk_tblDimensioningID, DOC1." & strSpalte & " As Name1, DOC2." & strSpalte & " As Name3, COM1." & strSpalte & " As Name2, COM2." & strSpalte & " As Name4" & _
                  " from tblPCS3Step3 As step3 " & _
                  " inner join tblPCS3Step2 As step2 On step3.fk_tblPCS3Step2ID=step2.tblPCS3Step2ID " & _
-                 " INNER JOIN tblDocumentTranslation As DOC1 On step3.fk_tblDocumentTranslationID=DOC1.tblDocumentTranslationID " & _
-                 " INNER JOIN tblDocumentTranslation As DOC2 On step3.fk_tblDocumentTranslation2ID=DOC2.tblDocumentTranslationID " & _
-                 " INNER JOIN tblCommentTranslation As COM1 On step3.fk_tblCommentTranslationID=COM1.tblCommentTranslationID " & _
-                 " INNER JOIN tblCommentTranslation As COM2 On step3.fk_tblCommentTranslation2ID=COM2.tblCommentTranslationID " & _
+                 " LEFT JOIN tblDocumentTranslation As DOC1 On step3.fk_tblDocumentTranslationID=DOC1.tblDocumentTranslationID " & _
+                 " LEFT JOIN tblDocumentTranslation As DOC2 On step3.fk_tblDocumentTranslation2ID=DOC2.tblDocumentTranslationID " & _
+                 " LEFT JOIN tblCommentTranslation As COM1 On step3.fk_tblCommentTranslationID=COM1.tblCommentTranslationID " & _
+                 " LEFT JOIN tblCommentTranslation As COM2 On step3.fk_tblCommentTranslation2ID=COM2.tblCommentTranslationID " & _
                  " INNER JOIN tblPCS3Step1 As step1 On step1.tblPCS3Step1ID=step2.fk_tblPCS3Step1ID WHERE step1.SchemaType=@SchemaType " & _
                  " And step2.fk_tblDimensioningID In (Select Distinct fk_tblDimensioningID from tblDocument)"
             End If
@@ -165,9 +161,8 @@ Namespace ToolCatalogS3
             ' Date.MinValue has zero ticks and means "no date filter". This test and the parameter
             ' binding below must stay the same, or the query refers to an unbound @Modified.
             If ModifiedDate.Ticks <> 0 Then
-                ' The appended AND clauses attach to the WHERE of the last SELECT in the command
-                ' text.
-                strCommand = strCommand & " And step3.Modified < @Modified"
+                ' The appended AND clauses attach to the WHERE of the SELECT.
+                strCommand = strCommand & " And step3.Modified >= @Modified"
             End If
 
             ' -1 means "no parent filter". It must match the test that binds @fk_tblPCS3Step2ID.
@@ -226,11 +221,10 @@ Namespace ToolCatalogS3
         Public Function LoadCollection() As Boolean
             Dim blnReturn As Boolean = False
 
-            ' Only CreateCollection decides the return value. A failed load is still reported
-            ' through ErrorOccurred.
-            Me.LoadListFromDatabase("", Date.MinValue, -1, False)
+            ' A failed load is reported through ErrorOccurred and returns False.
+            If Not Me.LoadListFromDatabase("", Date.MinValue, -1, False) Then Return blnReturn
 
-            Me.RemoveNotLinked()
+            If Not Me.RemoveNotLinked() Then Return blnReturn
 
             If Me.CreateCollection = False Then Return blnReturn
 
@@ -248,9 +242,9 @@ Namespace ToolCatalogS3
         Public Function LoadCollection(ByVal ModifiedSince As Date) As Boolean
             Dim blnReturn As Boolean = False
 
-            Me.LoadListFromDatabase("", ModifiedSince, -1, False)
+            If Not Me.LoadListFromDatabase("", ModifiedSince, -1, False) Then Return blnReturn
 
-            Me.RemoveNotLinked()
+            If Not Me.RemoveNotLinked() Then Return blnReturn
 
             If Me.CreateCollection = False Then Return blnReturn
 
@@ -271,9 +265,9 @@ Namespace ToolCatalogS3
             Dim blnReturn As Boolean = False
 
             ' The ID filters on step3.fk_tblPCS3Step2ID.
-            Me.LoadListFromDatabase("", ModifiedSince, fk_PCToolSubCategoryID, False)
+            If Not Me.LoadListFromDatabase("", ModifiedSince, fk_PCToolSubCategoryID, False) Then Return blnReturn
 
-            Me.RemoveNotLinked()
+            If Not Me.RemoveNotLinked() Then Return blnReturn
 
             If Me.CreateCollection = False Then Return blnReturn
 
@@ -291,9 +285,9 @@ Namespace ToolCatalogS3
         Public Function LoadCollection(ByVal fk_PCToolSubCategoryID As Integer) As Boolean
             Dim blnReturn As Boolean = False
 
-            Me.LoadListFromDatabase("", Date.MinValue, fk_PCToolSubCategoryID, False)
+            If Not Me.LoadListFromDatabase("", Date.MinValue, fk_PCToolSubCategoryID, False) Then Return blnReturn
 
-            Me.RemoveNotLinked()
+            If Not Me.RemoveNotLinked() Then Return blnReturn
 
             If Me.CreateCollection = False Then Return blnReturn
 
@@ -338,11 +332,10 @@ Namespace ToolCatalogS3
         Public Function LoadCollectionList() As Boolean
             Dim blnReturn As Boolean = False
 
-            ' Only CreateCollectionList decides the return value. A failed load is still reported
-            ' through ErrorOccurred.
-            Me.LoadListFromDatabase("", Date.MinValue, -1, False)
+            ' A failed load is reported through ErrorOccurred and returns False.
+            If Not Me.LoadListFromDatabase("", Date.MinValue, -1, False) Then Return blnReturn
 
-            Me.RemoveNotLinked()
+            If Not Me.RemoveNotLinked() Then Return blnReturn
 
             If Me.CreateCollectionList = False Then Return blnReturn
 
@@ -360,9 +353,9 @@ Namespace ToolCatalogS3
         Public Function LoadCollectionList(ByVal ModifiedSince As Date) As Boolean
             Dim blnReturn As Boolean = False
 
-            Me.LoadListFromDatabase("", ModifiedSince, -1, False)
+            If Not Me.LoadListFromDatabase("", ModifiedSince, -1, False) Then Return blnReturn
 
-            Me.RemoveNotLinked()
+            If Not Me.RemoveNotLinked() Then Return blnReturn
 
             If Me.CreateCollectionList = False Then Return blnReturn
 
@@ -381,9 +374,9 @@ Namespace ToolCatalogS3
         Public Function LoadCollectionList(ByVal ModifiedSince As Date, ByVal fk_tblPCS3Step2ID As Integer) As Boolean
             Dim blnReturn As Boolean = False
 
-            Me.LoadListFromDatabase("", ModifiedSince, fk_tblPCS3Step2ID, False)
+            If Not Me.LoadListFromDatabase("", ModifiedSince, fk_tblPCS3Step2ID, False) Then Return blnReturn
 
-            Me.RemoveNotLinked()
+            If Not Me.RemoveNotLinked() Then Return blnReturn
 
             If Me.CreateCollectionList = False Then Return blnReturn
 
@@ -401,9 +394,9 @@ Namespace ToolCatalogS3
         Public Function LoadCollectionList(ByVal fk_tblPCS3Step2ID As Integer) As Boolean
             Dim blnReturn As Boolean = False
 
-            Me.LoadListFromDatabase("", Date.MinValue, fk_tblPCS3Step2ID, False)
+            If Not Me.LoadListFromDatabase("", Date.MinValue, fk_tblPCS3Step2ID, False) Then Return blnReturn
 
-            Me.RemoveNotLinked()
+            If Not Me.RemoveNotLinked() Then Return blnReturn
 
             If Me.CreateCollectionList = False Then Return blnReturn
 
@@ -451,9 +444,12 @@ Namespace ToolCatalogS3
                 Dim objTool As clsToolLight
                 Dim objTable As dsPropertyCatalog.PCS3Step3DataTable
                 ' The drawing list is loaded once and used for every row. If it fails to load,
-                ' False is returned without ErrorOccurred and no row is removed.
+                ' ErrorOccurred is raised, False is returned and no row is removed.
                 Dim objToolList As New clsToolList(ListTyp.Default, DocumentReturnSelection.Drawing, Date.MinValue)
-                If objToolList.Load = False Then Return blnReturn
+                If objToolList.Load = False Then
+                    RaiseEvent ErrorOccurred(New ErrorArgs("clsStep3Main", "RemoveNotLinked", "Die Werkzeugliste konnte nicht geladen werden."))
+                    Return blnReturn
+                End If
                 For Each row As DataRow In _tblPCS3Step3.Rows
                     blnLinked = False
                     ' A row can only be linked through a tool with the same dimensioning ID. The
