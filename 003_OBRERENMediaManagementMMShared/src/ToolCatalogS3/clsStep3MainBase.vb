@@ -79,9 +79,10 @@ Public Class clsStep3MainBase
         Get
             If IsNothing(_abPicture) Then Return Nothing
             If _abPicture.Length = 0 Then Return Nothing
-            Using oMS As New IO.MemoryStream(_abPicture)
-                Return Image.FromStream(oMS)
-            End Using
+            ' The stream must stay open for the lifetime of the returned Image, so it is not
+            ' disposed here. A MemoryStream holds no unmanaged resources.
+            Dim oMS As New IO.MemoryStream(_abPicture)
+            Return Image.FromStream(oMS)
         End Get
     End Property
     Public Property abPicture As Byte()
