@@ -59,7 +59,7 @@ Public Class clsStep4Main
         Dim SQLSelect As String
         LoadListFromDatabase = False
         ' Empties the table first so rows from an earlier call are not mixed into this fill.
-        ClearMe()
+        _tblPCStep4.Rows.Clear()
         _strSprache = Sprache
 
         ' Only entries of the requested schema type whose dimensioning is used by at least one row
@@ -80,11 +80,11 @@ Public Class clsStep4Main
         End If
 
         ' Nothing for a Date is Date.MinValue and means no date filter. Otherwise only entries
-        ' modified strictly before the date are kept.
+        ' modified on or after the date are kept.
         If ModifiedDate <> Nothing AndAlso Sprache <> "" Then
-            SQLSelect += " AND s3.Modified < @Modified"
+            SQLSelect += " AND s3.Modified >= @Modified"
         ElseIf ModifiedDate <> Nothing Then
-            SQLSelect += " AND s3.Modified < @Modified"
+            SQLSelect += " AND s3.Modified >= @Modified"
         End If
         Try
             Using con As New SqlClient.SqlConnection(AppSettings.NativSettingsObject.GetSettingsBasedKatalogSQLConnection & ";Application Name='MMShared - PropertyCatalog.clsStep4MainBase'")
@@ -115,19 +115,21 @@ Public Class clsStep4Main
         LoadListFromDatabase = True
     End Function
     ''' <summary>
-    ''' Loops over every step-3 entry modified before the date. Only a CreateCollection failure
+    ''' Loops over every step-3 entry modified since the date. Only a CreateCollection failure
     ''' stops the loop and returns False.
     ''' </summary>
     Function LoadCollection(ModifiedSince As Date) As Boolean
 
 
         LoadCollection = False
+        _WebCollection.Clear()
         Dim STEP4 As New clsStep3Main(_SchemaType)
         With STEP4
             .LoadList(ModifiedSince)
             For Each drStep3 As dsPropertyCatalog.PCS3Step3Row In .tblPCS3Step3.Rows
                 LoadListFromDatabase("", ModifiedSince, drStep3.tblPCS3Step3ID)
                 RemoveNotLinked()
+                STEP4.Load(drStep3.tblPCS3Step3ID)
                 If Not CreateCollection(STEP4) Then Exit Function
             Next
         End With
@@ -139,6 +141,7 @@ Public Class clsStep4Main
 
 
         LoadCollection = False
+        _WebCollection.Clear()
         Dim STEP4 As New clsStep3Main(_SchemaType)
         With STEP4
             .LoadList()
