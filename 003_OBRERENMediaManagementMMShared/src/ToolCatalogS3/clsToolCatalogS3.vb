@@ -106,6 +106,7 @@ Public Class clsToolCatalogS3
                 End Using
 
                 Connection.Close()
+                Return True
 
 
             End Using
