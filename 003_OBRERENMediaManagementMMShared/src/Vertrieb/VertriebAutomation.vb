@@ -130,7 +130,7 @@ Public Class VertriebAutomation
         Dim logFilename As String = "VISLOG.txt"
         _LoggerFileInfoObject = New System.IO.FileInfo(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\" & logFilename)
         If Not _LoggerFileInfoObject.Exists Then
-            _LoggerFileInfoObject.Create()
+            _LoggerFileInfoObject.Create().Close()
         End If
 
         LogToFile("Anwendung gestartet")
