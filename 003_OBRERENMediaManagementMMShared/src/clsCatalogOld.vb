@@ -282,6 +282,7 @@ Public Class clsCatalogBase
             ' Exports the title report, which now holds every page.
             myTitleSheet.ExportToPdf(FileName, exportOptions)
         End With
+        CreateCatalog = True
 
     End Function
 
