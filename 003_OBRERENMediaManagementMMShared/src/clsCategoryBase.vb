@@ -206,9 +206,10 @@ Public Class clsCategoryBase
                 Exit Function
             End If
 
-            ' Name is written to the base column Kategorie, whatever language it was loaded
-            ' in.
+            ' Name is written to the column of the language it was loaded in: Kategorie for
+            ' "de", otherwise the matching column of tblKategorieTranslation.
             strSQL = "Update tblKategorie Set Kategorie=@Kategorie,Typ=@Typ where tblKategorieID=@ID"
+            If _strLanguageCode <> "de" Then strSQL = "Update tblKategorie Set Typ=@Typ where tblKategorieID=@ID;Update tblKategorieTranslation Set [" & Replace(_strLanguageCode, "]", "]]") & "]=@Kategorie where tblKategorieTranslationID=(select Fk_tblKategorieTranslationID from tblKategorie where tblKategorieID=@ID)"
             Using oCom As New SqlCommand(strSQL, objSqlConn)
                 With oCom
                     .Parameters.Add("ID", SqlDbType.Int)
