@@ -56,8 +56,8 @@ Public Class clsCommonCatalogBase
         Dim str As System.Text.StringBuilder
         '
         With dtReportDataSource
-            ' dtReportDataSource is not cleared here, so each call adds these rows after any rows
-            ' from earlier calls.
+            ' dtReportDataSource is cleared here, so each call holds only the rows of this call.
+            .Clear()
             For Each itm As dsCommonCatalogBase.CommonCatalogSourceRow In dtCatalogSource.Rows
                 Tool.Load(itm.tblDocumentID)
                 str = New System.Text.StringBuilder
@@ -135,14 +135,14 @@ Public Class clsCommonCatalogBase
                 Titel.Pages.Remove(Titel.Pages(1))
                 'Das Titelbild als Bitmap aus XtraReport heraus provitieren.
                 Titel.ExportToImage(stmExportStream, ImgExportOpt)
+                stmExportStream.Position = 0
                 Dim dummyReport As New xrDummy()
                 With dummyReport
-                    .XrPictureBox2.Image = Image.FromStream(stmExportStream)
+                    .XrPictureBox2.Image = New Bitmap(Image.FromStream(stmExportStream))
                     .CreateDocument()
                 End With
                 .Pages.Insert(0, dummyReport.Pages(0))
-                ' Disposed only after dummyReport.CreateDocument, because the Image read from this
-                ' stream is needed while that page is rendered.
+                ' The picture box holds a copy of the image, so the stream is no longer needed.
                 stmExportStream.Dispose()
             Else
                 'Titelbild in das XtraReport einfügen
@@ -182,6 +182,7 @@ Public Class clsCommonCatalogBase
             .PermissionsOptions.EnableScreenReaders = True
         End With
         Graphics.ExportToPdf(Path, exportOptions)
+        Return True
         '
     End Function
 
