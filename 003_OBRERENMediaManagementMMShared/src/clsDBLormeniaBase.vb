@@ -172,13 +172,12 @@ Public Class clsDBLormeniaBase
                             .Parameters.Add("Beschreibung", SqlDbType.NVarChar).Value = Beschreibung
                         End With
 
-                        ' A SqlException from the insert is swallowed, so the function still
-                        ' raises Reload and returns True. Only connection failures and other
-                        ' exceptions give False.
+                        ' A SqlException from the insert returns False without raising Reload,
+                        ' as do connection failures and other exceptions.
                         Try
                             DBACommand.ExecuteScalar()
                         Catch x As SqlClient.SqlException
-
+                            Exit Function
                         End Try
 
 
@@ -220,11 +219,11 @@ Public Class clsDBLormeniaBase
                             .Parameters.Add("ID", SqlDbType.NVarChar).Value = _iDBLormeniaPartnersID
                         End With
 
-                        ' As in AddNewPartner, a rejected insert still counts as success.
+                        ' As in AddNewPartner, a rejected insert returns False.
                         Try
                             DBACommand.ExecuteScalar()
                         Catch x As SqlClient.SqlException
-
+                            Exit Function
                         End Try
                     End Using
 
