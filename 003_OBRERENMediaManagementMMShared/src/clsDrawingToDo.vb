@@ -133,6 +133,9 @@ Public Class clsDrawingToDo
 
         Dim report As New DevExpress.XtraPrinting.PrintTool(objReport.PrintingSystem)
         report.ShowPreviewDialog()
+        report.Dispose()
+        objReport.Dispose()
+        Return True
     End Function
 #End Region
 
