@@ -171,6 +171,7 @@ Public Class clsDrawingToDoDataRecord
                 sqlSTSCommand.Parameters("FK_tblSuggestionID").Value = tblSuggestionID
                 sqlSTSCommand.ExecuteNonQuery()
             End Using
+            SetSuggestion = True
             connSTS.Close()
         End Using
     End Function
@@ -194,6 +195,7 @@ Public Class clsDrawingToDoDataRecord
                 sqlSTSCommand.Parameters("Date").Value = Now()
                 sqlSTSCommand.ExecuteNonQuery()
             End Using
+            Update = True
             connSTS.Close()
         End Using
         ' The reload opens its own connection after the first one is disposed. If the row is gone,
