@@ -233,6 +233,7 @@ Public Class clsDBTranslationBase
                     Else
                         MessageBox.Show(ex.Message, "Error...", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
+                    Exit Function
                 End Try
             End Using
             MainConnection.Close()

@@ -168,6 +168,7 @@ Public Class clsGUITranslationBase
                         MessageBox.Show(ex.Message, "Error...", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
 
+                    Exit Function
                 End Try
 
             End Using
