@@ -175,11 +175,13 @@ Public Class clsGroup
 
     Public Function ShowToolSTSAllocation() As Boolean
         ' AnalyzePreview removes this handler again, so each call shows the preview once.
+        RemoveHandler _AlocationAnalyzer.Finished, AddressOf AnalyzePreview
         AddHandler _AlocationAnalyzer.Finished, AddressOf AnalyzePreview
-        LoadToolSTSAllocation(False)
+        If Not LoadToolSTSAllocation(False) AndAlso Not _AlocationAnalyzer.IsRunning Then RemoveHandler _AlocationAnalyzer.Finished, AddressOf AnalyzePreview
     End Function
 
     Private Function LoadToolSTSAllocation(ByVal FilterToolsCreatedBeforBlacklistDate As Boolean) As Boolean
+        If _AlocationAnalyzer.IsRunning Then MessageBox.Show("Es läuft bereits eine Analyse.", "Hinweis...", MessageBoxButtons.OK, MessageBoxIcon.Information) : Exit Function
         ' The result is cleared before the analysis, so callers see only this run's groups.
         _AlocationAnalyzer.Result.Clear()
         Dim ToolList As clsToolList
@@ -193,7 +195,6 @@ Public Class clsGroup
         ToolList.Load()
         LoadToolSTSAllocation = False
         If _iGroupID = -1 Then Exit Function
-        If _AlocationAnalyzer.IsRunning Then MessageBox.Show("Es läuft bereits eine Analyse.", "Hinweis...", MessageBoxButtons.OK, MessageBoxIcon.Information)
         _AlocationAnalyzer.GroupID = _iGroupID
         Dim QueueTools As New Queue(Of Integer)
         ' Tools are queued in the row order of the loaded tool list.
