@@ -59,7 +59,7 @@ Public Class clsGroupBase
 		End Get
 		Set(value As Date)
 			_LastActualisationDate = value
-			NotifyPropertyChanged("LastMachineActualisation")
+			NotifyPropertyChanged("LastActualisationDate")
 		End Set
 	End Property
 	Public Property Name As String
