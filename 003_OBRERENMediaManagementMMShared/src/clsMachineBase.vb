@@ -174,6 +174,8 @@ Public Class clsMachineBase
 
     Private Sub ClearMe()
         _strFriendlyName = ""
+        _strHerstellerName = ""
+        _strTypName = ""
         _iHerstellerID = -1
         _iTypID = -1
         _iHerstellerTypID = -1
