@@ -481,7 +481,7 @@ Public Class clsMachineSpec
         _Groups.Groups(tblGroupID).RemoveMachine(_iSpezifikationTypHerstellerID)
 
         ' A reload follows so Groups and the other lists match the database after the removal.
-        LoadSpecsFromDatabase(_iSpezifikationTypHerstellerID)
+        Return LoadSpecsFromDatabase(_iSpezifikationTypHerstellerID)
     End Function
 
     Private Sub ReloadSTSBlacklist() Handles _STSBlacklist.Reload
