@@ -37,7 +37,9 @@ Public Class clsMachineSpecBase
 
             Using mstream As New System.IO.MemoryStream(_abPicture)
                 ' Each call decodes a new Image from the stored bytes.
-                Return Image.FromStream(mstream)
+                Using imgDecoded As Image = Image.FromStream(mstream)
+                    Return New Bitmap(imgDecoded)
+                End Using
             End Using
         End Get
     End Property
