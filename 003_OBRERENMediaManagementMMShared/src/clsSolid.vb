@@ -310,6 +310,7 @@ Public Class clsSolid
         Dim fiSAT As New FileInfo(AppSettings.NativSettingsObject.ExportFolder3D & "\" & MNR & ".sat.zip")
 
         Dim fiSTEP As New FileInfo(AppSettings.NativSettingsObject.ExportFolder3D & "\" & MNR & ".stp.zip")
+        Dim fiSTEPDIN4003 As New FileInfo(AppSettings.NativSettingsObject.ExportFolder3D & "\" & MNR & "_DIN4003.stp.zip")
 
         Dim fiSTL As New FileInfo(AppSettings.NativSettingsObject.ExportFolder3D & "\" & MNR & ".stl.zip")
 
@@ -331,6 +332,10 @@ Public Class clsSolid
 
 
         With fiSTEP
+            If .Exists Then .Delete()
+        End With
+
+        With fiSTEPDIN4003
             If .Exists Then .Delete()
         End With
 
@@ -367,6 +372,7 @@ Public Class clsSolid
         End With
 
 
+        b = True
         Return b
     End Function
 
