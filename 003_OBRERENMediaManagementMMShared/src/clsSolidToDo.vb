@@ -59,6 +59,9 @@ Public Class clsSolidToDo
         xr.DataSource = GetStatusTable(Typ)
         Dim tool As New DevExpress.XtraPrinting.PrintTool(xr.PrintingSystem)
         tool.ShowPreviewDialog()
+        rv = True
+        tool.Dispose()
+        xr.Dispose()
         Return rv
     End Function
     ''' <summary>

@@ -149,6 +149,8 @@ Public Class clsSuggestion
 
         ' The preview dialog is modal and blocks the caller until it closes.
         pt.ShowPreviewDialog()
+        pt.Dispose()
+        r.Dispose()
 
 
     End Sub
