@@ -230,6 +230,7 @@ Public Class clsSolidToDoDataRecord
                 objSQLCommand.Parameters.Add("FK_tblSuggestionID", SqlDbType.Int)
                 objSQLCommand.Parameters("FK_tblSuggestionID").Value = tblSuggestionID
                 objSQLCommand.ExecuteNonQuery()
+                SetSuggestion = True
             End Using
 
             objSQLConnection.Close()
@@ -260,6 +261,7 @@ Public Class clsSolidToDoDataRecord
                 objSQLCommand.Parameters("Date").Value = Now
 
                 objSQLCommand.ExecuteNonQuery()
+                Update = True
             End Using
 
             objSQLConnection.Close()
