@@ -29,9 +29,9 @@ Public Class clsSpecificationBase
     Public ReadOnly Property Picture As Image
         Get
             If _abPicture Is Nothing OrElse _abPicture.Length = 0 Then Return Nothing
-            Using ms As New MemoryStream(_abPicture)
-                Return Image.FromStream(ms)
-            End Using
+            ' The stream stays open for the lifetime of the returned image, which reads from it.
+            Dim ms As New MemoryStream(_abPicture)
+            Return Image.FromStream(ms)
         End Get
     End Property
 
