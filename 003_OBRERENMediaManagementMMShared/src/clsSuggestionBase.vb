@@ -179,7 +179,7 @@ Public Class clsSuggestionBase
                 Catch ex As SqlException
                     ' Only this error code is reported as a duplicate and returns at once. Other
                     ' SQL errors show the general message and fall through with a result of 0.
-                    If ex.ErrorCode = "-2146232060" Then
+                    If ex.Number = 2627 OrElse ex.Number = 2601 Then
                         If Not _bWeb Then System.Windows.Forms.MessageBox.Show("Es wurde bereits ein Datesatz mit den angegebenen Daten angelegt.", "Hinweis...", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Information)
                         Return False
                     Else
@@ -450,7 +450,7 @@ Public Class clsSuggestionBase
                     Try
                         iInsertResult = cmdInsert.ExecuteNonQuery
                     Catch ex As SqlException
-                        If ex.ErrorCode = "-2146232060" Then
+                        If ex.Number = 2627 OrElse ex.Number = 2601 Then
                             If Not _bWeb Then System.Windows.Forms.MessageBox.Show("Es wurde bereits ein Datesatz mit den angegebenen Daten angelegt.", "Hinweis...", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Information)
                             Return False
                         Else
@@ -663,6 +663,7 @@ Public Class clsSuggestionBase
                     ' The object is reset to the unloaded state only after the definition row
                     ' itself was deleted.
                     Clear()
+                    bResult = True
                 End Using
                 Conn.Close()
             End Using
@@ -694,7 +695,7 @@ Public Class clsSuggestionBase
                     Try
                         iResult = cmdInsert.ExecuteNonQuery
                     Catch ex As SqlException
-                        If ex.ErrorCode = "-2146232060" Then
+                        If ex.Number = 2627 OrElse ex.Number = 2601 Then
                             If Not _bWeb Then System.Windows.Forms.MessageBox.Show("Es wurde bereits ein Datesatz mit den angegebenen Daten angelegt.", "Hinweis...", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Information)
                             Return False
                         Else
@@ -1240,13 +1241,14 @@ EndOf_Actual:
                     gr.Pages.Remove(gr.Pages(1))
                 End If
                 gr.ExportToImage(stream, options)
+                stream.Position = 0
 
                 ' The exported image is placed in xrDummy so that it can be inserted as a normal
                 ' report page. In web output the title therefore appears as a picture, not as
                 ' text.
                 Dim xrdummy As New xrDummy
                 With xrdummy
-                    .XrPictureBox2.Image = Image.FromStream(stream)
+                    .XrPictureBox2.Image = New Bitmap(Image.FromStream(stream))
                     .CreateDocument()
                 End With
                 .Pages.Insert(0, xrdummy.Pages.Item(0))
@@ -1308,6 +1310,7 @@ EndOf_Report:
         ' folders must be given with backslashes. For example, "C:\out\A/B.pdf" is written as
         ' "C:\out\A-B.pdf".
         Graphics.ExportToPdf(Path.Replace("/", "-"), opt)
+        Return True
 
     End Function
 
@@ -1320,6 +1323,7 @@ EndOf_Report:
         With opt
         End With
         Graphics.ExportToPdf(Path.Replace("/", "-"), opt)
+        Return True
 
     End Function
 
