@@ -27,9 +27,9 @@ Public Class clsThemeCartTitleGfxBase
             If _abPicture Is Nothing OrElse _abPicture.Length = 0 Then
                 Return Nothing
             End If
-            Using ms As New IO.MemoryStream(_abPicture)
-                Return Image.FromStream(ms)
-            End Using
+            ' The stream stays open for the image's lifetime, as GDI+ requires.
+            Dim ms As New IO.MemoryStream(_abPicture)
+            Return Image.FromStream(ms)
         End Get
     End Property
     ''' <summary>
@@ -140,9 +140,9 @@ Public Class clsThemeCartTitleGfxBase
                         .Read()
                         If Not IsDBNull(.Item("Picture")) Then
                             abData = .Item("Picture")
-                            Using ms As New IO.MemoryStream(abData)
-                                imReturn = Image.FromStream(ms)
-                            End Using
+                            ' The stream stays open for the image's lifetime, as GDI+ requires.
+                            Dim ms As New IO.MemoryStream(abData)
+                            imReturn = Image.FromStream(ms)
                         End If
                         .Close()
                     End With
