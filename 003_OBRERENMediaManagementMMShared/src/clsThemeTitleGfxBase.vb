@@ -43,9 +43,8 @@ Public Class clsThemeTitleGfxBase
             If _abPicture Is Nothing OrElse _abPicture.Length = 0 Then
                 Return Nothing
             Else
-                Using Strm As New IO.MemoryStream(_abPicture)
-                    Return Image.FromStream(Strm)
-                End Using
+                ' The stream stays open for the lifetime of the image, as GDI+ requires.
+                Return Image.FromStream(New IO.MemoryStream(_abPicture))
             End If
         End Get
     End Property
@@ -177,10 +176,8 @@ Public Class clsThemeTitleGfxBase
                         If Not IsDBNull(.Item("Picture")) Then
 
                             strm = CType(.Item("Picture"), Byte())
-                            Using strmPicture As New IO.MemoryStream(strm)
-                                GetPicture = Image.FromStream(strmPicture)
-
-                            End Using
+                            ' The stream stays open for the lifetime of the image, as GDI+ requires.
+                            GetPicture = Image.FromStream(New IO.MemoryStream(strm))
                         End If
                         .Close()
                     End With
