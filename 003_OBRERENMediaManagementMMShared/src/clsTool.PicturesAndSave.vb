@@ -211,12 +211,12 @@ Partial Public Class clsTool
         Select Case enutdDirection
             Case enumToolDirection.DoubleHolder
                 Dest = _Files.File3DGIF_Re
-            ' Only DV takes the left GIF here, while Refresh3DPictures uses the left pictures
-            ' only for Left.
+            ' DV and Left take the left GIF here, while Refresh3DPictures uses the left
+            ' pictures only for Left.
             Case enumToolDirection.DV
                 Dest = _Files.File3DGIF_Li
             Case enumToolDirection.Left
-                Dest = _Files.File3DGIF_Re
+                Dest = _Files.File3DGIF_Li
             Case enumToolDirection.None
                 Dest = _Files.File3DGIF_Re
             Case enumToolDirection.Right
@@ -369,13 +369,12 @@ Partial Public Class clsTool
 MessageBoxIcon.Information)
                 Return False
             End If
-            ' Only the enabled branch sets Enabled and writes Torque, Pressure, SpindleSpeed,
-            ' Transmission and DirectionOfRotation; the other statement leaves those columns
-            ' as they are, even though all parameters are added below.
+            ' Both branches write Torque, Pressure, SpindleSpeed, Transmission and
+            ' DirectionOfRotation; they differ only in the Enabled value written.
             If Enabled Then
                 mySQL = "Update tblDocument Set MNR=@MNR, KTXT=@KTXT, Comment=@Comment,Enabled='true',Torque=@Torque,Pressure=@Pressure,SpindleSpeed=@SpindleSpeed,Transmission=@Transmission,DirectionOfRotation=@DirectionOfRotation,Description3=@Description3,Document2=@Document2, Document=@Document, FK_tblSTSAllocationID=@FK_tblSTSAllocationID, X=@X, IK=@IK, Adjustment=@Adjustment, ToolDirection=@ToolDirection,DocumentHash=@DocumentHash,CommentHash=@CommentHash  where tblDocumentID=@ID"
             Else
-                mySQL = "Update tblDocument Set MNR=@MNR, KTXT=@KTXT, Comment=@Comment,Description3=@Description3, Document=@Document, Document2=@Document2,  FK_tblSTSAllocationID=@FK_tblSTSAllocationID, X=@X, IK=@IK, Adjustment=@Adjustment, ToolDirection=@ToolDirection,DocumentHash=@DocumentHash,CommentHash=@CommentHash  where tblDocumentID=@ID"
+                mySQL = "Update tblDocument Set MNR=@MNR, KTXT=@KTXT, Comment=@Comment,Enabled='false',Torque=@Torque,Pressure=@Pressure,SpindleSpeed=@SpindleSpeed,Transmission=@Transmission,DirectionOfRotation=@DirectionOfRotation,Description3=@Description3, Document=@Document, Document2=@Document2,  FK_tblSTSAllocationID=@FK_tblSTSAllocationID, X=@X, IK=@IK, Adjustment=@Adjustment, ToolDirection=@ToolDirection,DocumentHash=@DocumentHash,CommentHash=@CommentHash  where tblDocumentID=@ID"
             End If
             Using command As New SqlCommand(mySQL, Connection)
                 With command
