@@ -76,6 +76,7 @@ Partial Public Class clsTool
                 MessageBox.Show("Fehler beim Laden der Werkzeug STS aus der Dorveren Datenbank für MNR " & strMNR & ".", "Hinweis...", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         End If
+        Return dtToolSTS.Rows.Count = 1
     End Function
 
 
@@ -324,6 +325,9 @@ Partial Public Class clsTool
             Dim result As New MemoryStream
             Bmp.Save(result, Imaging.ImageFormat.Png)
 
+            Grap.Dispose()
+            Lupe.Dispose()
+
             SrcImage.Dispose()
             SrcImage = Nothing
 
@@ -362,6 +366,8 @@ Partial Public Class clsTool
             If Height > Width Then
                 'Bei Portraitausrichtung
                 rect = New Rectangle(0, 0, 891, 1260)
+                Grap.Dispose()
+                Bmp.Dispose()
                 Bmp = CType(Bitmap.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "master_prev_portrait.png")), Bitmap)
                 Grap = Graphics.FromImage(Bmp)
                 With Grap
@@ -374,6 +380,8 @@ Partial Public Class clsTool
             Else
                 'Bei Landscapeformat
                 rect = New Rectangle(0, 0, 1260, 891)
+                Grap.Dispose()
+                Bmp.Dispose()
                 Bmp = CType(Bitmap.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "master_prev_landscape.png")), Bitmap)
                 Grap = Graphics.FromImage(Bmp)
                 With Grap
@@ -411,8 +419,9 @@ Partial Public Class clsTool
         Dim NewReportPort As New xrDrawingPortrait
         Dim Options As New PdfExportOptions
         Dim PdfMem As New MemoryStream
+        Dim SrcImage As Image = Nothing
         Try
-            Dim SrcImage As Image = Image.FromStream(File)
+            SrcImage = Image.FromStream(File)
             Options.PasswordSecurityOptions.PermissionsOptions.ChangingPermissions = CType(-1, ChangingPermissions)
             Options.PasswordSecurityOptions.PermissionsOptions.EnableCopying = True
             Options.PasswordSecurityOptions.PermissionsOptions.PrintingPermissions = CType(-1, PrintingPermissions)
@@ -435,6 +444,9 @@ Partial Public Class clsTool
             Return PdfMem
 
         Catch ex As Exception
+            If SrcImage IsNot Nothing Then SrcImage.Dispose()
+            NewReportLand.Dispose()
+            NewReportPort.Dispose()
             RaiseEvent ErrorOccurred(New ErrorArgs("clsToolComplete", "PrepPNGWasserzeichen", ex, "Beim Erstellen des PNG mit Wasserzeichen trat ein Fehler auf."))
             Return Nothing
         End Try
