@@ -48,7 +48,7 @@ Partial Public Class clsTool
                 Return False
             Else
                 ' * Create command object
-                Using cmDorveren As SqlClient.SqlCommand = New SqlClient.SqlCommand("Select * from tblArtikel where MNR like @MNR", cnnDorveren)
+                Using cmDorveren As SqlClient.SqlCommand = New SqlClient.SqlCommand("Select * from tblArtikel where MNR = @MNR", cnnDorveren)
                     With cmDorveren
                         .Parameters.Add("MNR", SqlDbType.NVarChar)
                         .Parameters("MNR").Value = strMNR
