@@ -28,7 +28,7 @@ Partial Public Class clsTool
         Dim Has3D As Boolean = False
 
         With _Files
-            FilesTemp = SourceZip.GetFiles("*" & strMNR & "*.gif")
+            FilesTemp = SourceZip.GetFiles(strMNR & "_*.gif")
             For Each FileSTLGIF In FilesTemp
                 ClearTemp()
                 ' The pattern in GetFiles ignores case but EndsWith does not, so "_A.GIF" is
@@ -42,7 +42,7 @@ Partial Public Class clsTool
                 End If
             Next
 
-            files = Source.GetFiles("*" & strMNR & "*.bmp")
+            files = Source.GetFiles(strMNR & "_*.bmp")
             For Each FileSTLBMP In files
                 ' "_S.bmp" does not match "_S2.bmp", so at most one of the four suffixes
                 ' applies to a file: _S color right, _S2 color left, _G gray right, _G2 gray
@@ -75,7 +75,7 @@ Partial Public Class clsTool
             Next
             ' The "_A.gif" check runs again here for the graphics folder; the first loop only
             ' covered the 3D export folder.
-            FilesTemp = Source.GetFiles("*" & strMNR & "*.gif")
+            FilesTemp = Source.GetFiles(strMNR & "_*.gif")
             For Each FileSTLGIF In FilesTemp
                 ClearTemp()
 
@@ -234,7 +234,7 @@ Partial Public Class clsTool
     Private Function Update3DFiles() As Boolean
         Dim SourceZip As New DirectoryInfo(AppSettings.NativSettingsObject.ExportFolder3D & "\")
         Dim filesTemp() As FileInfo
-        filesTemp = SourceZip.GetFiles("*" & strMNR & "*.zip")
+        filesTemp = SourceZip.GetFiles(strMNR & ".*.zip").Concat(SourceZip.GetFiles(strMNR & "_*.zip")).ToArray()
 
         Dim tmp As New List(Of String)
         ' The single new entry name is the short text, so the entries of each CAD zip are

@@ -108,9 +108,9 @@ Partial Public Class clsTool
 
                     With SqlCommand
                         .Parameters.Add("ID", SqlDbType.Int).Value = _iID
-                        ' The stored value is the PlmIdentity property, and the record is
+                        ' The stored value is the PlmIdentity argument, and the record is
                         ' chosen by _iID.
-                        .Parameters.Add("PlmIdentity", SqlDbType.Int).Value = _iPlmIdentity
+                        .Parameters.Add("PlmIdentity", SqlDbType.Int).Value = PlmIdentity
                     End With
 
                     ' True only if exactly one row changed. An unknown _iID updates nothing
@@ -306,7 +306,7 @@ Partial Public Class clsTool
                 ' Only the first line of the CSV is read, as ASCII and split on ";". Field 0
                 ' is the dimensioning ID, which CInt must be able to parse. The remaining
                 ' non-empty fields are trimmed and joined.
-                strValues = InspectionObject.ReadLine.Split(CChar(";"))
+                strValues = If(InspectionObject.ReadLine, "").Split(CChar(";"))
                 InspectionObject.Close()
 
                 ' leere Dimension ID = leere Dimensionszeichnung
@@ -324,7 +324,7 @@ Partial Public Class clsTool
                 Next
                 ' This strips the trailing separator, so the fields "12; A ;;B" become ID 12
                 ' and dimension "A;B". Any "ersatz" text is then removed.
-                strDimension = strDimension.Remove(strDimension.Length - 1, 1)
+                If strDimension <> "" Then strDimension = strDimension.Remove(strDimension.Length - 1, 1)
                 strDimension = strDimension.Replace("ersatz", "")
 
                 With SqlCommand
@@ -370,15 +370,15 @@ Partial Public Class clsTool
         Dim PNGFile As FileInfo
         Dim ExportDir As New DirectoryInfo(AppSettings.NativSettingsObject.ExportFolder & "\PDF\")
         ' The array is sized from one folder scan and filled from a second scan with the same
-        ' pattern. The pattern "*" & MNR & "*.pdf" matches every PDF whose name contains the
-        ' MNR anywhere, not only names that start with it.
-        Dim arrAllFiles(My.Computer.FileSystem.GetFiles(AppSettings.NativSettingsObject.ExportFolder & "\PDF\", FileIO.SearchOption.SearchTopLevelOnly, "*" & strMNR & "*.pdf").Count - 1) As String
+        ' pattern. The pattern MNR & "_*.pdf" matches only PDFs whose name starts with the
+        ' MNR followed by "_".
+        Dim arrAllFiles(My.Computer.FileSystem.GetFiles(AppSettings.NativSettingsObject.ExportFolder & "\PDF\", FileIO.SearchOption.SearchTopLevelOnly, strMNR & "_*.pdf").Count - 1) As String
         Dim strValues() As String
         Dim strFilename As String
         Dim FileInfo As FileInfo
         Dim OToDoDrawing As New clsDrawingToDoDataRecord
 
-        My.Computer.FileSystem.GetFiles(AppSettings.NativSettingsObject.ExportFolder & "\PDF\", FileIO.SearchOption.SearchTopLevelOnly, "*" & strMNR & "*.pdf").CopyTo(arrAllFiles, 0)
+        My.Computer.FileSystem.GetFiles(AppSettings.NativSettingsObject.ExportFolder & "\PDF\", FileIO.SearchOption.SearchTopLevelOnly, strMNR & "_*.pdf").CopyTo(arrAllFiles, 0)
         ' Files are ordered by creation time before the loop. With several exports for one
         ' MNR, this decides which file sets the version and document number last.
         SortFilesByDate(arrAllFiles, clsToolBase.EnumFileAttributes.CreationTime, False)
