@@ -1013,7 +1013,9 @@ Public Class clsToolBase
                     ' GetThumbnailImage is given the exact target size, so the aspect ratio is
                     ' not preserved. For example, a 1000 x 1600 source is stretched to 1414 x
                     ' 2000.
-                    .DrawImage(srcImage.GetThumbnailImage(1414, 2000, myCallback, myCallback2), r)
+                    Using thumb As Image = srcImage.GetThumbnailImage(1414, 2000, myCallback, myCallback2)
+                        .DrawImage(thumb, r)
+                    End Using
                     ' The rotation is applied after DrawImage, so only the text is rotated.
                     ' The DrawString coordinates are in the rotated space, which is why the
                     ' starting point has a negative x.
@@ -1026,7 +1028,9 @@ Public Class clsToolBase
                 img = My.Resources.master_pdf_landscape
                 g = Graphics.FromImage(img)
                 With g
-                    .DrawImage(srcImage.GetThumbnailImage(2000, 1414, myCallback, myCallback2), r)
+                    Using thumb As Image = srcImage.GetThumbnailImage(2000, 1414, myCallback, myCallback2)
+                        .DrawImage(thumb, r)
+                    End Using
                     .RotateTransform(-31.3)
                     .DrawString(Chr(169) & " OBREREN Tool Technologies", fontl, text, -300, 1000)
                 End With
@@ -1037,6 +1041,11 @@ Public Class clsToolBase
             ' After Save the stream position is at its end. A reader of the returned stream
             ' must seek to 0 first.
             img.Save(ms, Imaging.ImageFormat.Png)
+
+            g.Dispose()
+            fontl.Dispose()
+            fontp.Dispose()
+            text.Dispose()
 
             srcImage.Dispose()
             srcImage = Nothing
@@ -1160,7 +1169,7 @@ Public Class clsToolBase
 
     Public Overridable Sub Clear()
         _strErr = ""
-        Me.ToolID = 0
+        _iID = 0
     End Sub
 
     Protected Enum EnumFileAttributes
