@@ -34,8 +34,8 @@ Public Class clsTyp
     End Function
 
     Public Overrides Function Load(tblHerstellerID As Integer) As Boolean
-        ' Only LoadFromDatabase's result is returned; MyBase.Load's result is not checked.
-        MyBase.Load(tblHerstellerID)
+        ' Returns False when MyBase.Load fails; otherwise LoadFromDatabase's result is returned.
+        If Not MyBase.Load(tblHerstellerID) Then Return False
         Return LoadFromDatabase(tblHerstellerID)
     End Function
 
@@ -163,8 +163,8 @@ Public Class clsSpecification
     End Function
 
     Public Overrides Function Load(tblHerstellerID As Integer) As Boolean
-        ' Only LoadFromDatabase's result is returned; MyBase.Load's result is not checked.
-        MyBase.Load(tblHerstellerID)
+        ' Returns False when MyBase.Load fails; otherwise LoadFromDatabase's result is returned.
+        If Not MyBase.Load(tblHerstellerID) Then Return False
         Return LoadFromDatabase(tblHerstellerID)
     End Function
 
@@ -286,8 +286,8 @@ Public Class clsCategory
     End Function
 
     Public Overrides Function Load(tblHerstellerID As Integer) As Boolean
-        ' Only LoadFromDatabase's result is returned; MyBase.Load's result is not checked.
-        MyBase.Load(tblHerstellerID)
+        ' Returns False when MyBase.Load fails; otherwise LoadFromDatabase's result is returned.
+        If Not MyBase.Load(tblHerstellerID) Then Return False
         Return LoadFromDatabase(tblHerstellerID)
     End Function
 

@@ -76,16 +76,15 @@ Public Class clsVendor
         If _itblHerstellerID = -1 Then
             Return Nothing
         Else
-            ' The result of the base load is discarded. Only the type-list query decides the
-            ' return value.
-            MyBase.Load(_itblHerstellerID)
+            ' Returns False when MyBase.Load fails; otherwise the type-list query decides.
+            If Not MyBase.Load(_itblHerstellerID) Then Return False
             Return LoadFromDatabase(_itblHerstellerID)
         End If
 
     End Function
 
     Public Overrides Function Load(tblHerstellerID As Int32) As Boolean
-        MyBase.Load(tblHerstellerID)
+        If Not MyBase.Load(tblHerstellerID) Then Return False
         Return LoadFromDatabase(tblHerstellerID)
     End Function
 
