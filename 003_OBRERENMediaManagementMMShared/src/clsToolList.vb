@@ -128,6 +128,12 @@ Public Class clsToolList
                         sqlda.Fill(_dtToolList)
 
                     Catch ex As Exception
+                        Dim de As New ErrorArgs
+                        de.ClassName = "clsToolList"
+                        de.FunctionName = "LoadList"
+                        de.SystemException = ex
+                        RaiseEvent ErrorOccurred(de)
+                        Return False
                     End Try
                 End Using
             End Using
