@@ -138,14 +138,15 @@ Public Class clsToolListAnalyzeMachineAllocation
             For Each aCount In objCheckTool(i).QueueTmp
                 If _colGroups.ContainsKey(aCount.Group.Name) = False Then
                     objGroupAnalyzeSTSContainer = New clsGroupToolSTSAllocationContainer
-                    ' The container is stored under its own Name, but the next line looks it up by
-                    ' aCount.Group.Name. Both must match, and Load must succeed, or that lookup
-                    ' throws KeyNotFoundException.
+                    ' The container is stored under aCount.Group.Name, the key the next lines look
+                    ' it up by. If Load fails, no container is stored and the record is skipped.
                     If objGroupAnalyzeSTSContainer.Load(CInt(aCount.Group.GroupID)) = True Then
-                        _colGroups.Add(objGroupAnalyzeSTSContainer.Name, objGroupAnalyzeSTSContainer)
+                        _colGroups.Add(aCount.Group.Name, objGroupAnalyzeSTSContainer)
                     End If
                 End If
-                _colGroups(aCount.Group.Name).Add(aCount)
+                If _colGroups.ContainsKey(aCount.Group.Name) Then
+                    _colGroups(aCount.Group.Name).Add(aCount)
+                End If
 
             Next
         Next
