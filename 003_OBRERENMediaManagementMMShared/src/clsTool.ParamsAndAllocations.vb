@@ -48,7 +48,7 @@ Partial Public Class clsTool
         ' Every matching entry overwrites tmp, so if a field appears more than once, the last one
         ' wins.
         For Each Value In splitdimension
-            If Value.Split("=")(0) = Field Then
+            If Value.Split("=")(0) = Field AndAlso Value.Contains("=") Then
                 tmp = CDbl(Value.Split("=")(1).Replace("mm", ""))
             End If
         Next

@@ -175,12 +175,13 @@ Public Class clsToolWS
                 _ToolMachineUseWS = _Tool.GetMachineVerwendungWS
 
                 ' "X=12.5;Y=3" gives DimensionData {X:12.5, Y:3} and FilterData ("X","12.5"). An
-                ' entry without "=" makes KeyValueArray(1) throw, and so does an empty Dimension
+                ' entry without "=" is skipped, and so is an empty Dimension
                 ' string.
                 Dim Splitted() As String = _Tool.Dimension.Split(";")
                 Dim KeyValueArray() As String
                 For Each Dimension As String In Splitted
                     KeyValueArray = Dimension.Split("=")
+                    If KeyValueArray.Length < 2 Then Continue For
                     _DimensionData.Add(KeyValueArray(0), KeyValueArray(1))
 
                     ' Case-insensitive match, so "x=4" also feeds the filter under the key "X".
