@@ -50,13 +50,11 @@ Public Class clsTypBase
     ''' </summary>
     Public ReadOnly Property Picture As Image
         Get
-            If _abPicture.Length = 0 Then
+            If _abPicture Is Nothing OrElse _abPicture.Length = 0 Then
                 Return Nothing
             Else
-                Using ms As New MemoryStream(_abPicture)
-                    Return Image.FromStream(ms)
-
-                End Using
+                ' The stream stays open for the lifetime of the image, as GDI+ requires.
+                Return Image.FromStream(New MemoryStream(_abPicture))
             End If
         End Get
     End Property
