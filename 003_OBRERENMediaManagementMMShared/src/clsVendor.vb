@@ -167,9 +167,15 @@ Public Class clsVendor
             Return Nothing
         End If
 
-        ' Load honours the current Filter. With isp or ispextended set, a manufacturer whose
-        ' types have no matching suggestion allocation also counts as empty and is deleted.
-        Call Load()
+        ' The check always loads every type of the manufacturer, whatever Filter is set.
+        ' The current Filter is kept for later loads.
+        Dim savedFilter As LoadFillter = _Filter
+        _Filter = LoadFillter.none
+        Try
+            Call Load()
+        Finally
+            _Filter = savedFilter
+        End Try
         If _dtVendorTypList.Rows.Count = 0 Then
             Call Delete()
             CheckCleanUp = True
