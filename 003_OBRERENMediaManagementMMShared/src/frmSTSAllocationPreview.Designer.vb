@@ -196,9 +196,9 @@ Partial Public Class frmSTSAllocationPreview
     '
     'sfdExcel
     '
-    Me.sfdExcel.DefaultExt = "*.xls"
+    Me.sfdExcel.DefaultExt = "xls"
     Me.sfdExcel.FileName = "*.xls"
-    Me.sfdExcel.Filter = "*.xls|Excel Arbeitsmappe"
+    Me.sfdExcel.Filter = "Excel Arbeitsmappe|*.xls"
     '
     'ListView1
     '
