@@ -134,8 +134,10 @@ Public Class frmSTSAllocationPreview
             Exit Sub
         End If
 
-        ' Needs a selected list item; with MultiSelect off, index 0 is the only one.
-        ListView1.SelectedItems(0).SubItems(1).Text = Now.ToShortDateString
+        ' Updates the selected list item, if any; with MultiSelect off, index 0 is the only one.
+        If ListView1.SelectedItems.Count > 0 Then
+            ListView1.SelectedItems(0).SubItems(1).Text = Now.ToShortDateString
+        End If
 
         For Each objRow As UltraGridRow In Me.ugNotAllocated.Rows
             If objRow.Cells("ucCheck").Value = True Then
