@@ -174,6 +174,7 @@ Partial Public Class dsZuordnungenMaschinen
             MyBase.Columns.Add(Me.columnSTS20)
             Me.columnfk_tblKategorieID = New Global.System.Data.DataColumn("fk_tblKategorieID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnfk_tblKategorieID)
+            Me.columntblGroupSTSAllocationID.AutoIncrement = true
             Me.columntblGroupSTSAllocationID.AutoIncrementSeed = -1
             Me.columntblGroupSTSAllocationID.AutoIncrementStep = -1
             Me.columntblGroupSTSAllocationID.AllowDBNull = false

@@ -267,6 +267,7 @@ Partial Public Class dsTool
             MyBase.Columns.Add(Me.columnKategorieTyp)
             Me.columntblKategorieID = New Global.System.Data.DataColumn("tblKategorieID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columntblKategorieID)
+            Me.columntblDocumentID.AutoIncrement = true
             Me.columntblDocumentID.AutoIncrementSeed = -1
             Me.columntblDocumentID.AutoIncrementStep = -1
             Me.columntblDocumentID.AllowDBNull = false
