@@ -50,9 +50,12 @@ Namespace tool.files
         ' Drops the last four characters as a dot plus a three-letter extension, e.g.
         ' "123456_Z01_A.PDF" gives "123456_Z01_A". A name shorter than four characters throws.
         origName = xFile.Name.Substring(0, xFile.Name.Length - 4)                           ' Cut the Format
-        ' At least two underscores are required because index 2 is read below. Fewer underscores
-        ' throw, and parts after the third are ignored.
+        ' At least two underscores are required because index 2 is read below. Files with fewer
+        ' underscores are skipped, and parts after the third are ignored.
         splittedNr = origName.Split("_"c)                                                   ' Trenner "_" splitten
+        If splittedNr.Length < 3 Then
+          Continue For
+        End If
         DxfInfo = New IO.FileInfo(txtCADExportDXFPath + "\" + origName + ".DXF")            ' cadexport Infos um Dateigröße und Änderungsdatum zu übertragen.
         JpgInfo = New IO.FileInfo(txtCADExportPNGPath + "\" + origName + ".PNG")
 
