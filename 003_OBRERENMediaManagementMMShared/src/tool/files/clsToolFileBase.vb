@@ -115,16 +115,19 @@ Public Class clsToolFileBase
 #End Region
 
 #Region "Costructors"
+    Private _strConnectionString As String
+
     Public Sub New()
         MyBase.New("tblToolFile", AppSettings.NativSettingsObject.GetSettingsBasedKatalogSQLConnection)
+        _strConnectionString = AppSettings.NativSettingsObject.GetSettingsBasedKatalogSQLConnection
     End Sub
 
     ''' <summary>
-    ''' Add and Load always open their own connections from the catalogue settings, not from this
-    ''' string.
+    ''' Add and Load open their own connections with this string.
     ''' </summary>
     Public Sub New(ByVal ConnectionString As String)
         MyBase.New("tblToolFile", ConnectionString)
+        _strConnectionString = ConnectionString
     End Sub
 #End Region
 
@@ -196,11 +199,12 @@ Public Class clsToolFileBase
             If Not ThemeID <> -1 Then
                 Debug.Print("OBRERENTheme konnte nicht gefunden werden")
                 RaiseEvent ErrorOccurred(New Global.OBREREN.Global.ToolBox.ErrorHandling.ErrorArgs("clsToolFileBase", "Add", "Das Theme '" & ThemeName & "' konnte nicht gefunden werden! Speichern abgebrochen."))
+                RemoveHandler clsThemeBase.ErrorOccurred, AddressOf HandleErrorOccurred
                 Return intReturn
             End If
             RemoveHandler clsThemeBase.ErrorOccurred, AddressOf HandleErrorOccurred
 
-            Using SqlCon As New SqlConnection(AppSettings.NativSettingsObject.GetSettingsBasedKatalogSQLConnection)
+            Using SqlCon As New SqlConnection(_strConnectionString)
                 SqlCon.Open()
                 If SqlCon.State = ConnectionState.Open Then
                     Dim ToolFileID As Object
@@ -228,7 +232,7 @@ Public Class clsToolFileBase
                         ' are saved over that existing entry.
                         If MyBase.Load(CInt(ToolFileID)) = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded Then
                             MyBase.Extension = Extension
-                            MyBase.Name = FileName
+                            MyBase.Name = IO.Path.GetFileNameWithoutExtension(FileName)
                             MyBase.File = File
 
                             If MyBase.SaveToDatabase Then
@@ -239,12 +243,15 @@ Public Class clsToolFileBase
                                 intReturn = -1
                                 Return intReturn
                             End If
+                        Else
+                            intReturn = -1
+                            Return intReturn
                         End If
                     Else
                         'Neu anlegen
                         Debug.Print("OBRERENKeine ToolFile gefunden neue wird angelegt")
-                        ' New entries store the name without folder and extension, while the
-                        ' overwrite path stores FileName exactly as passed.
+                        ' New entries and overwritten entries both store the name without folder
+                        ' and extension.
                         ID = MyBase.Add(File, IO.Path.GetFileNameWithoutExtension(FileName), Extension, Compressed)
                         Debug.Print("OBRERENNeue ToolFile angelegt")
                         If ID < 0 Then
@@ -299,7 +306,7 @@ Public Class clsToolFileBase
         ' then read into the tool properties.
         Dim returnObject As OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType = MyBase.Load(ID)
         Try
-            Using SqlConn As New SqlConnection(AppSettings.NativSettingsObject.GetSettingsBasedKatalogSQLConnection)
+            Using SqlConn As New SqlConnection(_strConnectionString)
                 SqlConn.Open()
                 If SqlConn.State <> ConnectionState.Open Then
                     RaiseEvent ErrorOccurred(New Global.OBREREN.Global.ToolBox.ErrorHandling.ErrorArgs("clsToolFileBase", "Load()", Global.OBREREN.Global.ToolBox.ErrorHandling.ErrorArgsDefinitions.FriendlyErrorText.kSQLConnection))
@@ -329,6 +336,8 @@ Public Class clsToolFileBase
                                 If Not IsDBNull(.Item("fk_tblThemeID")) Then Me.fk_tblThemeID = CType(SqlReader("fk_tblThemeID"), Integer)
                                 If Not IsDBNull(.Item("RevPflicht")) Then Me.RevPflicht = CType(SqlReader("RevPflicht"), Boolean)
                             End With
+                        Else
+                            returnObject = Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.NotLoaded
                         End If
                         SqlReader.Close()
                     End Using
@@ -346,9 +355,9 @@ Public Class clsToolFileBase
             RemoveHandler clsThemeBase.ErrorOccurred, AddressOf HandleErrorOccurred
             Return Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.NotLoaded
         End Try
-        ' Loaded is returned whenever the query runs without an exception, whatever the base Load
-        ' reported and even when no row exists.
-        Return Global.OBREREN.Global.ToolBox.File.FileMaster.LoadReturnType.Loaded
+        ' When the query runs without an exception, the base Load result is returned, or NotLoaded
+        ' when no row exists.
+        Return returnObject
     End Function
 #End Region
 End Class
