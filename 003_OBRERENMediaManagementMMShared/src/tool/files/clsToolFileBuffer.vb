@@ -3,8 +3,8 @@ Imports OBREREN.Global.ToolBox.ErrorHandling
 Namespace tool.files
     ''' <summary>
     ''' The buffered files of one tool revision (rows of tblToolFileBuffer for an MNR, CAD revision
-    ''' and CAD version), waiting to be handed over to tblToolFile. clsToolFileBufferBase.Add leaves
-    ''' revision and version NULL, which an empty revision and version find.
+    ''' and CAD version), waiting to be handed over to tblToolFile. The solid workflow buffers its
+    ''' files with an empty revision and version, which an empty revision and version find.
     ''' </summary>
     Public Class clsToolFileBuffer
         Public Event ErrorOccurred(ErrorArgs As ErrorArgs)

@@ -140,7 +140,7 @@ Namespace tool.files
             Dim iResult As Integer = -1
 
             Try
-                iResult = Add(FiFile.OpenRead, FiFile.FullName, FiFile.Extension, DocTyp, FileClass, SubFileClass, ThemeName, RevisionsPflicht, Compressed, Revision, Version, MNR)
+                iResult = Add(FiFile.OpenRead, FiFile.Name, FiFile.Extension, DocTyp, FileClass, SubFileClass, ThemeName, RevisionsPflicht, Compressed, Revision, Version, MNR)
             Catch ex As Exception
                 RaiseEvent ErrorOccurred(New ErrorArgs("clsToolFileBufferBase", "Add(FileInfo)", ex, "Hinzufügen auf die tblToolFileBuffer fehlgeschlagen"))
             End Try
@@ -194,14 +194,17 @@ Namespace tool.files
             Try
                 ' Forwards errors from the theme lookup to this class's ErrorOccurred.
                 AddHandler clsThemeBase.ErrorOccurred, AddressOf HandleErrorOccurred
-                Dim iID As Integer = clsThemeBase.SearchID(ThemeName, clsThemeBase.ThemeSearchTyp.Name)
+                Dim iID As Integer = -1
+                Try
+                    iID = clsThemeBase.SearchID(ThemeName, clsThemeBase.ThemeSearchTyp.Name)
+                Finally
+                    RemoveHandler clsThemeBase.ErrorOccurred, AddressOf HandleErrorOccurred
+                End Try
                 ' The theme is resolved before anything is written, so an unknown theme name
                 ' leaves the table untouched.
                 If iID = -1 Then
                     RaiseEvent ErrorOccurred(New ErrorArgs("clsToolFileBufferBase", "Add", "Das Theme '" & ThemeName & "' konnte nicht gefunden werden! Speichern abgebrochen."))
                     Return iResult
-                Else
-                    RemoveHandler clsThemeBase.ErrorOccurred, AddressOf HandleErrorOccurred
                 End If
 
                 Dim iDocID As Integer = -1
@@ -224,7 +227,7 @@ Namespace tool.files
                         Return iResult
                     End If
 
-                    Using cmd As New SqlClient.SqlCommand("UPDATE tblToolFileBuffer SET DocTyp=@DocTyp,FileClass=@Class,FileSubClass=@SubClass,fk_tblThemeID=@ThemeID,RevPflicht=@RevPflicht,MNR=@MNR WHERE tblToolFileBufferID=@ID", SQLTMPCon)
+                    Using cmd As New SqlClient.SqlCommand("UPDATE tblToolFileBuffer SET DocTyp=@DocTyp,FileClass=@Class,FileSubClass=@SubClass,fk_tblThemeID=@ThemeID,RevPflicht=@RevPflicht,MNR=@MNR,CAD_Version=@Version,CAD_Revision=@Revision WHERE tblToolFileBufferID=@ID", SQLTMPCon)
                         With cmd.Parameters
                             ' SqlClient adds the "@" prefix, so these names match @MNR, @ID and
                             ' the others in the statement.
@@ -236,6 +239,8 @@ Namespace tool.files
                             .Add("SubClass", SqlDbType.Int).Value = SubFileClass
                             .Add("ThemeID", SqlDbType.Int).Value = iID
                             .Add("RevPflicht", SqlDbType.Bit).Value = RevisionsPflicht
+                            .Add("Version", SqlDbType.NVarChar).Value = If(Version Is Nothing, DBNull.Value, CObj(Version))
+                            .Add("Revision", SqlDbType.NVarChar).Value = If(Revision Is Nothing, DBNull.Value, CObj(Revision))
                         End With
 
                         iResult = cmd.ExecuteNonQuery
