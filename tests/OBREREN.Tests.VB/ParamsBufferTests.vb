@@ -55,8 +55,8 @@ Public Class ParamsBufferTests
         buffer.ParamsValueString = "D1=12"
         Assert.True(buffer.Update())
         Assert.Equal("D1=12", Execute("MMKatalog", "SELECT ParamsValueString FROM tblParamsBuffer WHERE tblParamsBufferID=@p0", id))
-        ' Update leaves the parameter set empty, as Load does not read it.
-        Assert.Equal(DBNull.Value, Execute("MMKatalog", "SELECT fk_tblDimensioningID FROM tblParamsBuffer WHERE tblParamsBufferID=@p0", id))
+        ' Update keeps the parameter set that Load read.
+        Assert.Equal(1, Execute("MMKatalog", "SELECT fk_tblDimensioningID FROM tblParamsBuffer WHERE tblParamsBufferID=@p0", id))
         Assert.True(buffer.Delete())
         Assert.Equal(-1, buffer.tblParamsBufferID)
         Assert.Equal(0, buffer.SearchMNR("M" & key))

@@ -198,9 +198,10 @@ Namespace tool.params
                                 ' Only the first row of the result is read.
                                 .Read()
                                 If .HasRows Then
-                                    ' The fk_tblDimensioningID column is not read here, so after
-                                    ' Load the property is -1 until it is set.
+                                    ' A null fk_tblDimensioningID column leaves the property at
+                                    ' -1 after Load.
                                     If Not IsDBNull(.Item("tblParamsBufferID")) Then i_tblParamsBufferID = .Item("tblParamsBufferID")
+                                    If Not IsDBNull(.Item("fk_tblDimensioningID")) Then _fk_tblDimensioningID = .Item("fk_tblDimensioningID")
                                     If Not IsDBNull(.Item("MNR")) Then MNR = .Item("MNR")
                                     If Not IsDBNull(.Item("ParamsValueString")) Then ParamsValueString = .Item("ParamsValueString")
                                     If Not IsDBNull(.Item("Created")) Then i_Created = .Item("Created")
@@ -329,8 +330,8 @@ Namespace tool.params
 
                             .Add("MNR", SqlDbType.VarChar).Value = _strMNR
                             .Add("ParamsValueString", SqlDbType.VarChar).Value = _strParamsValueString
-                            ' -1 is written as NULL. Right after Load this is always the case
-                            ' unless fk_tblDimensioningID was set.
+                            ' -1 is written as NULL. Right after Load this is the case when the
+                            ' stored link is null, unless fk_tblDimensioningID was set.
                             If _fk_tblDimensioningID = -1 Then
                                 .Add("dID", SqlDbType.Int).Value = DBNull.Value
                             Else
@@ -526,6 +527,7 @@ Namespace tool.params
                 VE.Controls.Add(tlP)
                 tlP.Dock = DockStyle.Fill
                 VE.ShowDialog()
+                VE.Dispose()
             End If
             Return True
         End Function
