@@ -57,6 +57,7 @@ Public Class clsSolidHelpPicture
             End Using
         Catch ex As Exception
             RaiseEvent ErrorOccurred(New ErrorArgs("clsSolidHelpPicture", "Load", ex, "Laden fehlgeschlagen."))
+            Exit Function
         End Try
 
         LoadList = True
@@ -98,6 +99,7 @@ Public Class clsSolidHelpPicture
             End Using
         Catch ex As Exception
             RaiseEvent ErrorOccurred(New ErrorArgs("clsSolidHelpPicture", "Load", ex, "Laden fehlgeschlagen."))
+            Exit Function
         End Try
 
         LoadList = True
