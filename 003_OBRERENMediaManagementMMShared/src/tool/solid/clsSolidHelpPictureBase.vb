@@ -91,9 +91,7 @@ Namespace tool.solid
 
                 ' Every read decodes a new Image from the stored bytes, so each access hands the
                 ' caller a separate object, and the caller owns its disposal.
-                Using MemoryStream As New System.IO.MemoryStream(Me._abPicture)
-                    Return Image.FromStream(MemoryStream)
-                End Using
+                Return Image.FromStream(New System.IO.MemoryStream(Me._abPicture))
             End Get
             Set(value As Image)
 
