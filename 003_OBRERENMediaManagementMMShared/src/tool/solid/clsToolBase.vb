@@ -550,9 +550,9 @@ Namespace tool.solid
 
             If FI.Exists = True Then
 
-                ' File.Copy without the overwrite flag throws an IOException if the desktop
-                ' already holds a file of that name. Nothing here catches it.
-                File.Copy(FilePath, Path.Combine(My.Computer.FileSystem.SpecialDirectories.Desktop, Path.GetFileName(FilePath)))
+                ' File.Copy with the overwrite flag replaces a file of that name already on the
+                ' desktop.
+                File.Copy(FilePath, Path.Combine(My.Computer.FileSystem.SpecialDirectories.Desktop, Path.GetFileName(FilePath)), True)
 
             End If
 
