@@ -40,15 +40,19 @@ Inherits xrCorpSmallFooter
         ' defaults.
         Select Case Language
             Case "ko"
+                _ftHeader.Dispose() : _ftTool.Dispose()
                 _ftHeader = New Font("Malgun Gothic", 10, FontStyle.Bold)
                 _ftTool = New Font("Malgun Gothic", 9, FontStyle.Regular)
             Case "zhtw"
+                _ftHeader.Dispose() : _ftTool.Dispose()
                 _ftHeader = New Font("Microsoft JhengHei", 10, FontStyle.Bold)
                 _ftTool = New Font("Microsoft JhengHei", 9, FontStyle.Regular)
             Case "he"
+                _ftHeader.Dispose() : _ftTool.Dispose()
                 _ftHeader = New Font("Gisha", 10, FontStyle.Bold)
                 _ftTool = New Font("Gisha", 9, FontStyle.Regular)
             Case "th"
+                _ftHeader.Dispose() : _ftTool.Dispose()
                 _ftHeader = New Font("Angsana New", 10, FontStyle.Bold)
                 _ftTool = New Font("Angsana New", 9, FontStyle.Regular)
         End Select
