@@ -123,6 +123,7 @@ Public Class clsParamsDefinition
             Return Result
         End Try
 
+        RemoveHandler dtDimensioning.tblDimensioningRowChanged, AddressOf HandleAfterLoadDefinitionRowChanged
         AddHandler dtDimensioning.tblDimensioningRowChanged, AddressOf HandleAfterLoadDefinitionRowChanged
         Result = True
         Return Result
@@ -674,8 +675,8 @@ Public Class clsParamsDefinition
     End Function
 
     ''' <summary>
-    ''' An error is shown and reported as False, the same result as "no allocation". DeleteRow then
-    ''' goes on with the delete.
+    ''' An error is shown and reported as True, the same result as "allocated". DeleteRow then
+    ''' does not delete.
     ''' </summary>
     Public Function CheckForAllocationConnection(ByVal ID As Integer) As Boolean
         Dim Result As Boolean = False
@@ -695,6 +696,7 @@ Public Class clsParamsDefinition
             End Using
         Catch ex As Exception
             MessageBox.Show("clsParamsDefinition - CheckForAllocationConnection" & vbCrLf & ex.Message, "Fehler...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Result = True
             Exit Try
         End Try
         Return Result
@@ -770,7 +772,11 @@ Public Class clsParamsDefinition
             ' The image is scaled to exactly 1000×700 regardless of its aspect ratio and stored as
             ' JPEG. For example, a 2000×1000 TIFF is halved in width and scaled by 0.7 in height.
             ' On error the function returns Nothing after raising ErrorHandling.
-            Image.FromFile(FullName).GetThumbnailImage(1000, 700, GetThumbnailImageAbort, Nothing).Save(MemoryStream, Imaging.ImageFormat.Jpeg)
+            Using SourceImage As Image = Image.FromFile(FullName)
+                Using Thumbnail As Image = SourceImage.GetThumbnailImage(1000, 700, GetThumbnailImageAbort, Nothing)
+                    Thumbnail.Save(MemoryStream, Imaging.ImageFormat.Jpeg)
+                End Using
+            End Using
             Return MemoryStream.ToArray
         Catch Exp As Exception
             RaiseEvent ErrorHandling(New OBREREN.Global.ToolBox.ErrorHandling.ErrorArgs("clsParamsDefinition", "CreateKatalogPicForTif", Exp, "Fehler beim erstellen der Grafik aus einem .TIF"))
