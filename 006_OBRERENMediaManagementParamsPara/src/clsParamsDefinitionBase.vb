@@ -170,9 +170,9 @@ Public Class clsParamsDefinitionBase
             ' new Image from the bytes.
             If IsNothing(_abPictureKatalog) = True Then Return Nothing
             If _abPictureKatalog.Length = 0 Then Return Nothing
-            Using ms As MemoryStream = New MemoryStream(_abPictureKatalog)
-                Return Image.FromStream(ms)
-            End Using
+            ' The stream stays open for the lifetime of the Image, as GDI+ requires.
+            Dim ms As MemoryStream = New MemoryStream(_abPictureKatalog)
+            Return Image.FromStream(ms)
         End Get
 
     End Property
@@ -195,9 +195,8 @@ Public Class clsParamsDefinitionBase
         Get
             If IsNothing(_abPictureCad) = True Then Return Nothing
             If _abPictureCad.Length = 0 Then Return Nothing
-            Using ms As MemoryStream = New MemoryStream(_abPictureCad)
-                Return Image.FromStream(ms)
-            End Using
+            Dim ms As MemoryStream = New MemoryStream(_abPictureCad)
+            Return Image.FromStream(ms)
         End Get
 
     End Property
@@ -363,19 +362,19 @@ Public Class clsParamsDefinitionBase
     End Function
 
     Private Function LoadFromDatabase(ByVal IDLoad As Integer) As Boolean
-        ' Clear resets only the comment, the dimension and the ID. All other fields are
-        ' overwritten below only where the column is not NULL, so they can keep values from an
-        ' earlier record.
+        ' Clear resets the comment, the dimension, the ID, the pictures, the drawing and the
+        ' translation IDs. The remaining fields are overwritten below only where the column is
+        ' not NULL, so they can keep values from an earlier record.
         Clear()
 
         Using cn As SqlClient.SqlConnection = New SqlClient.SqlConnection(AppSettings.NativSettingsObject.KatalogSQLSettings.ConnectionString)
-            cn.Open()
-            If cn.State <> ConnectionState.Open Then
-                RaiseEvent ErrorOccurred(New ErrorArgs("clsParamsDefinitionBase", "LoadFromDatabase", "Laden fehlgeschlagen." & vbNewLine & "Es konnte keine Verbindung aufgebaut werden." & vbNewLine & "Bitte überprüfen Sie Ihre Netzwerkverbindung"))
-                ' Leaving here returns the Boolean default, False.
-                Exit Function
-            End If
             Try
+                cn.Open()
+                If cn.State <> ConnectionState.Open Then
+                    RaiseEvent ErrorOccurred(New ErrorArgs("clsParamsDefinitionBase", "LoadFromDatabase", "Laden fehlgeschlagen." & vbNewLine & "Es konnte keine Verbindung aufgebaut werden." & vbNewLine & "Bitte überprüfen Sie Ihre Netzwerkverbindung"))
+                    ' Leaving here returns the Boolean default, False.
+                    Exit Function
+                End If
                 'Ausführen des SQL Statements
                 Using cmd As SqlClient.SqlCommand = New SqlClient.SqlCommand("SELECT * from tblDimensioning where tblDimensioningID=@tblDimensioningID", cn)
                     With cmd
@@ -661,9 +660,9 @@ Public Class clsParamsDefinitionBase
                         .Add("Dimensioning", SqlDbType.NVarChar).Value = _strDimension
 
                     End With
-                    ' ExecuteNonQuery returns the affected row count here, so True also results
+                    ' ExecuteNonQuery returns the affected row count here, so False results
                     ' when no row had this ID.
-                    If cmdUpdate.ExecuteNonQuery() <> -1 Then
+                    If cmdUpdate.ExecuteNonQuery() > 0 Then
                         bRetVal = True
                     End If
                 End Using
@@ -671,7 +670,7 @@ Public Class clsParamsDefinitionBase
 
             End Using
 
-            RaiseEvent DataChanged()
+            If bRetVal Then RaiseEvent DataChanged()
 
         Catch ex As Exception
             RaiseEvent ErrorOccurred(New ErrorArgs("clsParamsDefinitionBase", "Update", ex, "Fehler beim Update"))
@@ -734,12 +733,18 @@ Public Class clsParamsDefinitionBase
     End Sub
 
     ''' <summary>
-    ''' Resets only the comment, the dimension and the ID, each with PropertyChanged. Pictures, the
-    ''' drawing, translation IDs and stamps keep their values.
+    ''' Resets the comment, the dimension, the ID, the pictures, the drawing and the translation IDs,
+    ''' each with PropertyChanged. Stamps and PrintOnDemandTyp keep their values.
     ''' </summary>
     Private Sub ClearMe()
         i_Comment = ""
         i_Dimension = ""
+
+        abPictureKatalog = Nothing
+        abPictureCad = Nothing
+        i_DimensionDrawing = Nothing
+        i_DocumentTranslationID = -1
+        i_CommentTranslationID = -1
 
         i_tblDimensioningID = -1
 
