@@ -25,9 +25,13 @@ Public Class MMSharedToolJobTests
         Dim mnr = "M2-" & key
         MMSharedStandIns.AddAllocation("1.", key, "Bohrhalter " & key, "Innenkuehlung " & key)
         MMSharedStandIns.AddArticle(mnr, "Bohrhalter VDI " & key, "1.", key, "RLRL", "IK", "25 Nm")
+        ' The exported drawing of another tool whose MNR begins with this one is left alone.
+        Dim otherDrawing = Path.Combine(Directory.CreateDirectory(Path.Combine(MMSharedStandIns.ExportFolder, "PDF")).FullName, mnr & "0_Z01_B.pdf")
+        File.WriteAllText(otherDrawing, "x")
 
         Dim tool As New MM.clsTool("", "de")
         Assert.True(tool.AddNew(mnr, True))
+        Assert.True(File.Exists(otherDrawing))
 
         Dim id = CInt(Execute("MMKatalog", "SELECT tblDocumentID FROM tblDocument WHERE MNR=@p0", mnr))
         Dim loaded As New MM.clsTool(id, "", "de")

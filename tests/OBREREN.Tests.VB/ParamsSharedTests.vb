@@ -123,10 +123,17 @@ Public Class ParamsSharedTests
         Assert.Equal(2, record.PrintOnDemandTyp)
         Assert.Equal("B=5", record.Dimension)
 
+        ' Another definition loaded into the same object does not keep this one's picture.
+        record.abPictureKatalog = {1, 2, 3}
+        Assert.True(record.Update())
+        Assert.True(record.Load(New clsParamsDefinitionBase().AddNew(_name & "-2")))
+        Assert.Null(record.abPictureKatalog)
+        Assert.True(record.Delete() AndAlso record.Load(id))
+
         Assert.True(record.Delete())
         Assert.Equal(-1, record.tblDimensioningID)
         Assert.False(record.Delete())
-        Assert.Equal(3, changed)
+        Assert.Equal(5, changed)
     End Sub
 
     <Fact>

@@ -71,7 +71,8 @@ Public Class PdfAnalysisTests
             .Text(50, 250, "987654").Text(50, 262, "(0020)").Text(130, 250, "Bohrer").Text(520, 250, "5") _
             .Text(50, 300, "555555").Text(50, 312, "(0030)").Text(130, 300, "Bemerkung Versand").Text(520, 300, "1") _
             .Text(50, 350, "AB12").Text(90, 350, "3456").Text(130, 350, "Fraeser").Text(50, 362, "(0040)").Text(520, 350, "3") _
-            .Text(50, 820, "Seite 1 von 1").Save()
+            .Text(50, 820, "Seite 1 von 1") _
+            .NewPage().Text(50, 150, "Gesamtmenge 11").Save() ' a last page without column headings is passed over
         Dim reader As New PicklistReader
         reader.PDF = pdf
 

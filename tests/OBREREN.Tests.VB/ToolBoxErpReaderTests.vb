@@ -62,7 +62,8 @@ Public Class ToolBoxErpReaderTests
     <Fact>
     Public Sub QuoteTakesHeaderFromFirstRowAndDiscountPercentFromPositions()
         Dim cols = "ANR,IPOS,SAINT,SETBEZUGRNR,MNR,KTXT,BELEGNRANG,BELEGDATANG,RABSUM,NETTO1,NETTO2,SEGM1_MENG,SOKNZ27"
-        Insert("RELFBA", cols, "AG-1", 1, 10, 0, "K-1", "Kunde GmbH", "BA-1", "2024-03-01", 50, 0, 0, 0, 0)
+        ' The header's net price with no quantity must not divide by zero in the query.
+        Insert("RELFBA", cols, "AG-1", 1, 10, 0, "K-1", "Kunde GmbH", "BA-1", "2024-03-01", 50, 0, 100, 0, 0)
         Insert("RELFBA", cols, "AG-1", 2, 10, 0, "M-100", "Bohrer", "BA-1", "2024-03-01", 0, 600, 600, 3, 0)
         Insert("RELFBA", cols, "AG-1", 3, 10, 0, "M-200", "Fraeser", "BA-1", "2024-03-01", 0, 400, 400, 1, 0)
         ' Left out of the discount base (SOKNZ27 set) and a set component (SAINT 90 with a reference) left out entirely.
@@ -90,6 +91,7 @@ Public Class ToolBoxErpReaderTests
         Dim order As New Auftrag.Auftrag(Cs)
         Assert.True(order.Load("AU-1"))
         Assert.Equal("AU-1", order.Auftragsnummer)
+        Assert.Equal(New Date(2024, 3, 1), order.BELEGDATAUFT)
         Assert.Equal("Kunde GmbH", order.Kundenbezeichnung)
         Assert.Equal("mm", order.Sachbearbeiter)
         Assert.Equal(New Date(2024, 3, 1), order.BelegdatumAuftrag)

@@ -24,7 +24,8 @@ Public Class ToolCadExportTests
                                CInt(Execute("MMKatalog", "INSERT INTO tblDocumentTranslation (de) VALUES (@p0); SELECT SCOPE_IDENTITY()", "Fraeser"))))
         Dim toolID = CInt(Execute("MMKatalog", "INSERT INTO tblDocument (MNR, KTXT, FK_tblSTSAllocationID, Enabled) VALUES (@p0, @p1, @p2, 1); SELECT SCOPE_IDENTITY()",
                                   "M" & key, "VHM-Fraeser D8 " & key, sal))
-        For Each name In {"M" & key & "_Z01_B.PDF", "N" & key & "_Z02_.PDF", "Thumbs.db"}
+        ' A PDF whose name is not MNR_Doc_Version is passed over.
+        For Each name In {"M" & key & "_Z01_B.PDF", "N" & key & "_Z02_.PDF", "Notiz.PDF", "Thumbs.db"}
             File.WriteAllText(Path.Combine(pdfDir, name), "x")
         Next
         File.WriteAllText(Path.Combine(dxfDir, "M" & key & "_Z01_B.DXF"), "x")
