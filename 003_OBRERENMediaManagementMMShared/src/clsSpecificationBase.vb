@@ -30,8 +30,7 @@ Public Class clsSpecificationBase
         Get
             If _abPicture Is Nothing OrElse _abPicture.Length = 0 Then Return Nothing
             ' The stream stays open for the lifetime of the returned image, which reads from it.
-            Dim ms As New MemoryStream(_abPicture)
-            Return Image.FromStream(ms)
+            Return Image.FromStream(New MemoryStream(_abPicture))
         End Get
     End Property
 

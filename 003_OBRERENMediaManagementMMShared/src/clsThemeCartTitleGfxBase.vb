@@ -28,8 +28,7 @@ Public Class clsThemeCartTitleGfxBase
                 Return Nothing
             End If
             ' The stream stays open for the image's lifetime, as GDI+ requires.
-            Dim ms As New IO.MemoryStream(_abPicture)
-            Return Image.FromStream(ms)
+            Return Image.FromStream(New IO.MemoryStream(_abPicture))
         End Get
     End Property
     ''' <summary>
@@ -141,8 +140,7 @@ Public Class clsThemeCartTitleGfxBase
                         If Not IsDBNull(.Item("Picture")) Then
                             abData = .Item("Picture")
                             ' The stream stays open for the image's lifetime, as GDI+ requires.
-                            Dim ms As New IO.MemoryStream(abData)
-                            imReturn = Image.FromStream(ms)
+                            imReturn = Image.FromStream(New IO.MemoryStream(abData))
                         End If
                         .Close()
                     End With

@@ -171,8 +171,7 @@ Public Class clsParamsDefinitionBase
             If IsNothing(_abPictureKatalog) = True Then Return Nothing
             If _abPictureKatalog.Length = 0 Then Return Nothing
             ' The stream stays open for the lifetime of the Image, as GDI+ requires.
-            Dim ms As MemoryStream = New MemoryStream(_abPictureKatalog)
-            Return Image.FromStream(ms)
+            Return Image.FromStream(New MemoryStream(_abPictureKatalog))
         End Get
 
     End Property
@@ -195,8 +194,7 @@ Public Class clsParamsDefinitionBase
         Get
             If IsNothing(_abPictureCad) = True Then Return Nothing
             If _abPictureCad.Length = 0 Then Return Nothing
-            Dim ms As MemoryStream = New MemoryStream(_abPictureCad)
-            Return Image.FromStream(ms)
+            Return Image.FromStream(New MemoryStream(_abPictureCad))
         End Get
 
     End Property

@@ -182,8 +182,7 @@ Namespace ToolCatalog
                 If _abPicture.Length = 0 Then Return Nothing
 
                 ' The stream stays open for the lifetime of the image, as GDI+ requires.
-                Dim ms As New System.IO.MemoryStream(_abPicture)
-                Return Image.FromStream(ms)
+                Return Image.FromStream(New System.IO.MemoryStream(_abPicture))
 
             End Get
             Set(ByVal value As Image)

@@ -93,8 +93,7 @@ Namespace ToolCatalog
                     If _abPicture.Length = 0 Then
                         Return Nothing
                     Else
-                        Dim ms As MemoryStream = New MemoryStream(_abPicture)
-                        Return Image.FromStream(ms)
+                        Return Image.FromStream(New MemoryStream(_abPicture))
                     End If
                 End If
             End Get

@@ -135,8 +135,7 @@ Public Class clsStep4MainPArams
             If _abPicture.Length = 0 Then Return Nothing
 
             ' The stream stays open for the lifetime of the returned image, as GDI+ requires.
-            Dim ms As New IO.MemoryStream(_abPicture)
-            Return Image.FromStream(ms)
+            Return Image.FromStream(New IO.MemoryStream(_abPicture))
         End Get
     End Property
 

@@ -119,8 +119,7 @@ Public Class clsStep1MainBase
                 Return Nothing
             End If
             ' The stream stays open for the lifetime of the returned image.
-            Dim mstream As New MemoryStream(_abPicture)
-            Return Image.FromStream(mstream)
+            Return Image.FromStream(New MemoryStream(_abPicture))
         End Get
         Set(value As Image)
             'Wird seperat über das Byte array bearbeitet

@@ -86,8 +86,7 @@ Public Class clsStep2MainBase
             If IsNothing(_abPicture) = True Then Return Nothing
             If _abPicture.Length = 0 Then Return Nothing
             ' The stream must stay open for the lifetime of the returned Image.
-            Dim oStream As New IO.MemoryStream(_abPicture)
-            Return Drawing.Image.FromStream(oStream)
+            Return Drawing.Image.FromStream(New IO.MemoryStream(_abPicture))
         End Get
     End Property
 

@@ -81,8 +81,7 @@ Public Class clsStep3MainBase
             If _abPicture.Length = 0 Then Return Nothing
             ' The stream must stay open for the lifetime of the returned Image, so it is not
             ' disposed here. A MemoryStream holds no unmanaged resources.
-            Dim oMS As New IO.MemoryStream(_abPicture)
-            Return Image.FromStream(oMS)
+            Return Image.FromStream(New IO.MemoryStream(_abPicture))
         End Get
     End Property
     Public Property abPicture As Byte()
