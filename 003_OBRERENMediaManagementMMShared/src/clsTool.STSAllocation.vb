@@ -748,18 +748,16 @@ Partial Public Class clsTool
                 ' (case-sensitive), dX is forced to 0 whatever the class.
                 If IsDBNull(.Rows(0).Item("STS10")) = False Then
                     If .Rows(0).Item("STS10").ToString.Contains("TKW") = False Then
-                        ' These keys carry no trailing dot ("17", "19", "31", "50" and so on),
-                        ' unlike the orientation switch above, and matching is exact after
-                        ' Trim. An STS1 of "17." therefore does not enter these branches, and
-                        ' neither does any unlisted class. Both fall into Case Else, which
-                        ' leaves dX as it was.
+                        ' The keys are written as in the orientation switch above ("17.",
+                        ' "19.", "31.", "50" and so on), and matching is exact after Trim. An
+                        ' unlisted class falls into Case Else, which leaves dX as it was.
                         Select Case .Rows(0).Item("STS1").ToString.Trim
                             ' Source order for the X value: the dimension text via
                             ' GetXValueFromDimensions when strDimension is not empty, then
                             ' STS11, then STS12. Each later source is consulted only while dX
                             ' is still 0. A real 0 from an earlier source cannot be told apart
                             ' from "nothing found", so the later sources still run.
-                            Case "17"
+                            Case "17."
                                 If strDimension <> "" Then
                                     dX = GetXValueFromDimensions("x")
                                 Else
@@ -830,7 +828,7 @@ Partial Public Class clsTool
                                     End If
                                 End Try
                             ' Same source order and error handling as "17".
-                            Case "19"
+                            Case "19."
                                 If strDimension <> "" Then
                                     dX = GetXValueFromDimensions("x")
                                 Else
@@ -886,7 +884,7 @@ Partial Public Class clsTool
                                         MsgBox("Fehlerhafter X Value in STS11 für Artikel " & strMNR)
                                     End If
                                 End Try
-                            Case "31"
+                            Case "31."
                                 If strDimension <> "" Then
                                     dX = GetXValueFromDimensions("x")
                                 Else

@@ -90,7 +90,7 @@ Public Class MMSharedToolJobTests
         Dim mnr = "M4-" & key, oldMnr = "M4ALT-" & key
         Dim allocID = MMSharedStandIns.AddAllocation("17.", key, "Stechhalter " & key, "")
         MMSharedStandIns.AddArticle(mnr, "Stechhalter " & key, "17.", key, "L", "", "40 Nm")
-        SqlStandIn.Execute("DORVEREN", "UPDATE tblArtikel SET STS14='3000 1/min', STS16_TEXT='80 bar' WHERE MNR=@p0", mnr)
+        SqlStandIn.Execute("DORVEREN", "UPDATE tblArtikel SET STS14='3000 1/min', STS16_TEXT='80 bar', STS10='Stechen', STS11='X=12 mm' WHERE MNR=@p0", mnr)
         Dim id = Insert("MMKatalog", "INSERT INTO tblDocument (MNR, Category, Enabled) VALUES (@p0, 'Massblatt', 1)", mnr)
 
         ' A tool without allocation is repaired from the ERP's STS fields.
@@ -100,6 +100,7 @@ Public Class MMSharedToolJobTests
         Assert.Equal({"Stechhalter " & key, "Stechhalter " & key, "Ausr60L.jpg", "40", "3000", "80"},
                      {tool.KTXT, tool.Document, tool.WerkzeugAusrichtung, tool.Torque, tool.SpindleSpeed, tool.Pressure})
         Assert.Equal(MM.enumToolDirection.Left, tool.ToolDirection)
+        Assert.Equal(12.0, tool.X)
 
         ' The ERP changes the article to a two-sided double holder; the update copies the STS fields,
         ' takes the params file of the CAD export (dimensioning ID;values) and refreshes the allocation.
@@ -167,8 +168,10 @@ Public Class MMSharedToolJobTests
         Assert.False(CBool(Execute("MMKatalog", "SELECT Enabled FROM tblDocument WHERE tblDocumentID=@p0", id)))
         tool.enable()
         Assert.True(CBool(Execute("MMKatalog", "SELECT Enabled FROM tblDocument WHERE tblDocumentID=@p0", id)))
+        SqlStandIn.Execute("MMKatalog", "INSERT INTO tblToolFile (fk_tblDocumentID, Name, DocTyp, FileClass, FileSubClass) VALUES (@p0, @p1, 0, 0, 0)", id, "M7-" & key)
         Assert.True(tool.Delete())
         Assert.Equal(0, CInt(Execute("MMKatalog", "SELECT COUNT(*) FROM tblDocument WHERE tblDocumentID=@p0", id)))
+        Assert.Equal(0, CInt(Execute("MMKatalog", "SELECT COUNT(*) FROM tblToolFile WHERE fk_tblDocumentID=@p0", id)))
     End Sub
 
     <Fact>
@@ -301,6 +304,17 @@ Public Class MMSharedToolJobTests
         Assert.Equal({New Drawing.Size(240, 172), New Drawing.Size(1260, 891)}, {tool.Files.FilePreview_Thumb.Picture.Size, tool.Files.FilePreview.Picture.Size})
         Assert.Equal({mnr & "_PreviewThumb", mnr & "_Preview"}, {tool.Files.FilePreview_Thumb.Name, tool.Files.FilePreview.Name})
         File.Delete(picturePath)
+
+        ' The DIN4000 archives, one added from a path and one from a stream, are found after a reload.
+        Dim din4000 = Path.Combine(Path.GetTempPath(), mnr & "_DIN4000.zip")
+        File.WriteAllBytes(din4000, {80, 75, 5, 6})
+        Assert.True(tool.Files.AddZIP_DIN4000_SIMPLE(din4000, "notThemeable"))
+        Using stream = File.OpenRead(din4000)
+            Assert.True(tool.Files.AddZIP_DIN4000_DIN26100_stream(stream, mnr & "_DIN26100", ".zip", "notThemeable"))
+        End Using
+        Assert.True(tool.Files.LoadList(id))
+        Assert.True(tool.Files.Exists_ZIP_DIN4000_SIMPLE.Exists And tool.Files.Exists_ZIP_DIN4000_DIN26100.Exists)
+        File.Delete(din4000)
     End Sub
 
     <Fact>

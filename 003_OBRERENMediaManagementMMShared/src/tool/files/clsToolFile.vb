@@ -1754,7 +1754,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.xmlDIN400, clsDefinition.FileClass.Miscellaneous, clsDefinition.SubFileClass.Miscellaneous_ZIP_DIN4000_SIMPLE, Theme) < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Zip, clsDefinition.FileClass.Miscellaneous, clsDefinition.SubFileClass.Miscellaneous_ZIP_DIN4000_SIMPLE, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -1764,7 +1764,7 @@ Public Class clsToolFile
         If _ifk_tblDocumentID = 0 Then
             Exit Function
         End If
-        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.xmlDIN400, clsDefinition.FileClass.Miscellaneous, clsDefinition.SubFileClass.Miscellaneous_ZIP_DIN4000_DIN26100, Theme) < 0 Then
+        If Add(theFileStream, FileName, _ifk_tblDocumentID, FileExt, Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Zip, clsDefinition.FileClass.Miscellaneous, clsDefinition.SubFileClass.Miscellaneous_ZIP_DIN4000_DIN26100, Theme) < 0 Then
             Return False
         End If
         Return True
@@ -2270,21 +2270,33 @@ Public Class clsToolFile
                 If _Exists_PNGOrig.Exists = True Then Continue For
                 _Exists_PNGOrig.Exists = True
                 _Exists_PNGOrig.ID = CInt(theRow.Item("tblToolFileID"))
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.xmlDIN400 AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass.Miscellaneous AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.Miscellaneous_XML_DIN4000 Then
+                If _Exists_XMLDIN4000.Exists = True Then Continue For
+                _Exists_XMLDIN4000.Exists = True
+                _Exists_XMLDIN4000.ID = CInt(theRow.Item("tblToolFileID"))
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Zip AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass.Miscellaneous AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.Miscellaneous_ZIP_DIN4000_SIMPLE Then
+                If _Exists_ZIP_DIN4000_SIMPLE.Exists = True Then Continue For
+                _Exists_ZIP_DIN4000_SIMPLE.Exists = True
+                _Exists_ZIP_DIN4000_SIMPLE.ID = CInt(theRow.Item("tblToolFileID"))
+            ElseIf CShort(theRow.Item("DocTyp")) = Global.OBREREN.Global.Enums.Definitions.Enums.DocTyp.Zip AndAlso CShort(theRow.Item("FileClass")) = clsDefinition.FileClass.Miscellaneous AndAlso CShort(theRow.Item("FileSubClass")) = clsDefinition.SubFileClass.Miscellaneous_ZIP_DIN4000_DIN26100 Then
+                If _Exists_ZIP_DIN4000_DIN26100.Exists = True Then Continue For
+                _Exists_ZIP_DIN4000_DIN26100.Exists = True
+                _Exists_ZIP_DIN4000_DIN26100.ID = CInt(theRow.Item("tblToolFileID"))
             End If
         Next
         Return True
     End Function
 #Region "Delete From DB based on ifk_tblDocumentID"
     ''' <summary>
-    ''' Deletes every tblToolFile row whose fk_tblDocumentID equals Me.tblFileID, the base-class
-    ''' value, not _ifk_tblDocumentID. Returns the number of rows ExecuteNonQuery reports, which can
-    ''' be 0. Returns -1 when tblFileID is -1 or the delete did not run.
+    ''' Deletes every tblToolFile row of the loaded document (_ifk_tblDocumentID). Returns the number
+    ''' of rows ExecuteNonQuery reports, which can be 0. Returns -1 when no document is loaded or the
+    ''' delete did not run.
     ''' </summary>
     Public Function Delete() As Integer
         Dim Ret As Integer = -1
 
-        ' With tblFileID at -1 nothing is deleted, no event is raised, and -1 is returned.
-        If Me.tblFileID = -1 Then
+        ' Without a loaded document nothing is deleted, no event is raised, and -1 is returned.
+        If _ifk_tblDocumentID = 0 Then
         Else
             Try
                 ' The appended Application Name keyword labels this connection as seen on the SQL
@@ -2298,7 +2310,7 @@ Public Class clsToolFile
                     End If
                     Using cmd As New SqlClient.SqlCommand("delete from tblToolFile where fk_tblDocumentID=@ID", con)
                         With cmd.Parameters
-                            .Add("ID", Data.SqlDbType.Int).Value = Me.tblFileID
+                            .Add("ID", Data.SqlDbType.Int).Value = _ifk_tblDocumentID
                         End With
                         ' Ret takes the deleted row count before the local state is cleared and
                         ' reloaded below.
@@ -2306,7 +2318,7 @@ Public Class clsToolFile
                     End Using
                     con.Close()
                     ' Clears the local list, then reloads with the last successful LoadList
-                    ' arguments. That document can differ from the tblFileID just deleted.
+                    ' arguments.
                     Me.ClearMe()
                     Me.HandleDataChanged()
                 End Using
