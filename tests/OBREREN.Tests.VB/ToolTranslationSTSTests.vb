@@ -50,6 +50,10 @@ Public Class ToolTranslationSTSTests
         Assert.True(sts.Copy("SF Kopie " & key, False), String.Join("; ", errors))
         Dim copy = Listed(sts, "SF Kopie " & key)
         Assert.Equal(New Object() {"SF", "R" & key, "Schaftfräser " & key, DBNull.Value}, {copy("STS1"), copy("STS2"), copy("Document"), copy("Comment")})
+        ' An advanced copy takes the comment link too; a link that was never set stays NULL.
+        Assert.True(sts.Copy("SF Kopie2 " & key, True), String.Join("; ", errors))
+        Assert.Equal("mit Radius " & key, Listed(sts, "SF Kopie2 " & key)("Comment"))
+        Assert.IsType(Of DBNull)(Execute("MMKatalog", "SELECT FK_tblDescription3TranslationID FROM tblSTSAllocation WHERE Description=@p0", "SF Kopie2 " & key))
 
         ' Unlinking the comment, then deleting the allocation.
         Assert.True(sts.DeleteForeignKeys(MM.tool.translations.clsToolTranslationSTSBase.ForeignKeys.FK_tblCommentTranslationID), String.Join("; ", errors))

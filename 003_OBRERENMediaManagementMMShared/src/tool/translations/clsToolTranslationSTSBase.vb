@@ -917,16 +917,17 @@ Namespace tool.translations
                             .Add("STS19", SqlDbType.NVarChar).Value = _strSTS19
                             .Add("STS20", SqlDbType.NVarChar).Value = _strSTS20
                             ' The document link is always copied. The comment, description and
-                            ' second-document links stay NULL unless Advanced is True.
-                            .Add("DocID", SqlDbType.Int).Value = _FK_tblDocumentTranslationID
+                            ' second-document links stay NULL unless Advanced is True. A link held
+                            ' as -1 (NULL when loaded) is written as NULL, as Update does.
+                            .Add("DocID", SqlDbType.Int).Value = If(_FK_tblDocumentTranslationID = -1, DBNull.Value, CObj(_FK_tblDocumentTranslationID))
                             .Add("ComID", SqlDbType.Int).Value = DBNull.Value
                             .Add("Descr3ID", SqlDbType.Int).Value = DBNull.Value
                             .Add("Doc2ID", SqlDbType.Int).Value = DBNull.Value
 
                             If Advanced = True Then
-                                .Item("ComID").Value = _FK_tblCommentTranslationID
-                                .Item("Descr3ID").Value = _FK_tblDescription3TranslationID
-                                .Item("Doc2ID").Value = _FK_tblDocument2TranslationID
+                                .Item("ComID").Value = If(_FK_tblCommentTranslationID = -1, DBNull.Value, CObj(_FK_tblCommentTranslationID))
+                                .Item("Descr3ID").Value = If(_FK_tblDescription3TranslationID = -1, DBNull.Value, CObj(_FK_tblDescription3TranslationID))
+                                .Item("Doc2ID").Value = If(_FK_tblDocument2TranslationID = -1, DBNull.Value, CObj(_FK_tblDocument2TranslationID))
                             End If
                         End With
 
