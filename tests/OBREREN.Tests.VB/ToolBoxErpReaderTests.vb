@@ -98,6 +98,9 @@ Public Class ToolBoxErpReaderTests
         Assert.Equal(1, order.Positionen.Count)
         Assert.Equal("M-100", order.Positionen(0).MNR)
         Assert.Equal(2.5D, order.Positionen(0).Menge)
+        order.Clear()
+        Assert.Equal({"", ""}, {order.Auftragsnummer, order.Kundenbezeichnung})
+        Assert.Equal(0, order.Positionen.Count)
         Assert.False(order.Load("AU-9"))
     End Sub
 
@@ -134,6 +137,9 @@ Public Class ToolBoxErpReaderTests
         Assert.Equal("BE-1", purchase.BelegnummerBestellung)
         Assert.Equal(1, purchase.Positionen.Count)
         Assert.Equal(4D, purchase.Positionen(0).Menge)
+        Dim byNumber As New Bestellung.Bestellung(Cs)
+        Assert.True(byNumber.LoadBelegNr("BE-1"))
+        Assert.Equal("Lieferant AG", byNumber.Kundenbezeichnung)
     End Sub
 
     <Fact>

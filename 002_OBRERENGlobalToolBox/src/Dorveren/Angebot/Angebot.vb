@@ -447,10 +447,11 @@ Namespace Dorveren.Angebot
         End Function
         ''' <summary>
         ''' Overloads hides AngebotBase.Clear; through a base reference only the positions are
-        ''' cleared. Header values are not reset here.
+        ''' cleared.
         ''' </summary>
         Public Overloads Sub Clear()
             MyBase.Clear()
+            ClearMe()
             CType(_AnschriftAngebot, AnsprechpartnerBase).Clear()
             CType(_AnschriftAuftrag, AnsprechpartnerBase).Clear()
             CType(_AnschriftLieferschein, AnsprechpartnerBase).Clear()

@@ -614,11 +614,12 @@ Namespace Dorveren.Auftrag
 
     ''' <summary>
     ''' Declared Overloads, not Overrides, so a call through an AuftragBase reference runs only the
-    ''' base Clear and leaves the four addresses untouched. Clears the base data and the addresses,
-    ''' not this class's own fields.
+    ''' base Clear and leaves the four addresses untouched. Clears the base data, the addresses
+    ''' and this class's own fields.
     ''' </summary>
     Public Overloads Sub Clear()
       MyBase.Clear()
+      ClearMe()
       _AnschriftAngebot.Clear()
       _AnschriftAuftrag.Clear()
       _AnschriftLieferschein.Clear()

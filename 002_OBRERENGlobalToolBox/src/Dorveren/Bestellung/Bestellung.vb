@@ -348,11 +348,11 @@ Namespace Dorveren.Bestellung
             Load = True
         End Function
         ''' <summary>
-        ''' Works only on the rows already in Positionen. It needs at least one row, otherwise
-        ''' Rows(0) in FillFields throws.
+        ''' Loads the order by its document number, as Load does.
         ''' </summary>
         Public Overloads Function LoadBelegNr(ByVal Belegnummer As String) As Boolean
             LoadBelegNr = False
+            If MyBase.Load(Belegnummer) = False Then Return False
             If FillFields() = False Then Return False
             Return True
 
@@ -484,11 +484,12 @@ Namespace Dorveren.Bestellung
         End Function
 
         ''' <summary>
-        ''' Clears the order lines and the four addresses. The customer, document number and date
-        ''' fields keep their values.
+        ''' Clears the order lines, the customer, document number and date fields and the four
+        ''' addresses.
         ''' </summary>
         Public Overloads Sub Clear()
             MyBase.Clear()
+            ClearMe()
             ' Each Clear is called through the AnsprechpartnerBase type.
             CType(_AnschriftAngebot, Kommunikation.AnsprechpartnerBase).Clear()
 

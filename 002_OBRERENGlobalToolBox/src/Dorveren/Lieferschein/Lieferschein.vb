@@ -344,11 +344,11 @@ Namespace Dorveren.Lieferschein
 
         End Function
         ''' <summary>
-        ''' Resets the base and the four addresses, but not the string values. Those are reset only
-        ''' by ClearMe at the start of Load.
+        ''' Resets the base, the string values and the four addresses.
         ''' </summary>
         Public Overloads Sub Clear()
             MyBase.Clear()
+            ClearMe()
             _AnschriftAngebot.Clear()
             _AnschriftAuftrag.Clear()
             _AnschriftLieferschein.Clear()
