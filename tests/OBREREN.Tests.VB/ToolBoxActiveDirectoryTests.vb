@@ -16,6 +16,7 @@ Public Class ToolBoxActiveDirectoryTests
         Assert.Equal(513, user.PrimäreGruppe)
         Assert.True(user.EnabledUser)
         Assert.Equal(New Date(2024, 1, 15, 8, 30, 0), user.Created)
+        ' Konstruktion is a group in two OUs; it keeps one key.
         Assert.Equal({"Konstruktion", "VPN-Benutzer"}, user.MemberOf.Keys)
         Assert.Equal(2, user.MailAdresseCollection.Count)
 

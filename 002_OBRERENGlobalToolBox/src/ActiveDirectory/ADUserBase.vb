@@ -348,8 +348,8 @@ Namespace ActiveDirectory
             NotifyPropertyChanged("DistinguishedName")
             ' Each group DN is keyed by the value of its first component. For example,
             ' CN=Sales,OU=Groups,DC=corp gives the key Sales, with the full DN rejoined as the
-            ' value. SortedList.Add throws on a repeated key, so two groups with the same
-            ' first-component value stop the fill.
+            ' value. Two groups with the same first-component value share one key, which holds
+            ' the later DN.
             For Each member As String In GetPropertyArray(SearchResult, "memberof")
                 Dim TempSplitedMember As String() = member.Split(",")
                 ' Index 1 exists only when the first component contains an equals sign.
@@ -362,7 +362,7 @@ Namespace ActiveDirectory
                         TempLocationPath &= "," & TempSplitedMember(i)
                     End If
                 Next
-                _kvpColMemberOf.Add(TempSplitedItem(1), TempLocationPath)
+                _kvpColMemberOf(TempSplitedItem(1)) = TempLocationPath
             Next
             For Each maile As String In GetPropertyArray(SearchResult, "msexchshadowproxyaddresses")
                 _ListMailAdresseCollection.Add(maile)
