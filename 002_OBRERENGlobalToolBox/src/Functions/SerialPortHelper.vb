@@ -164,18 +164,16 @@ Public Class SerialPortHelper
 
         Private Sub Received() Handles _ComPort.DataReceived
             ' Only the bytes available now are read, so one scan can arrive in several events.
-            ' Each event overwrites Barcode, possibly before the posted handler runs.
+            ' Each event posts its own bytes; Barcode is set from them when the handler runs.
             Dim count As Integer = _ComPort.BytesToRead
             Dim buffer = New Byte(count - 1) {}
             _ComPort.Read(buffer, 0, count)
-            ' Bytes above 127 become "?".
-            Barcode = System.Text.Encoding.ASCII.GetString(buffer)
-
-            'Throw the event to the main thread.
-            AsyncSerialDataReceived.Post(New System.Threading.SendOrPostCallback(AddressOf AsyncPostHandler), Nothing)
+            'Throw the event to the main thread. Bytes above 127 become "?".
+            AsyncSerialDataReceived.Post(New System.Threading.SendOrPostCallback(AddressOf AsyncPostHandler), System.Text.Encoding.ASCII.GetString(buffer))
         End Sub
 
         Private Sub AsyncPostHandler(Barcode As Object)
+            Me.Barcode = CStr(Barcode)
             RaiseDataReceivedEvent()
         End Sub
 
